@@ -1,0 +1,383 @@
+Imports System.Data.OleDb
+Imports System.Text.RegularExpressions
+Partial Public Class BudgetWeekly
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Pattern applied to every bill's stored text; the handlers depend on its named groups.
+    ''' </summary>
+    Dim agf As String
+    ''' <summary>
+    ''' Names both the DataSet table read from and the database table updated, so the two must refer
+    ''' to the same table.
+    ''' </summary>
+    Dim agj As String
+    ''' <summary>
+    ''' Cleared and refilled through CF1A0 before each update in every handler.
+    ''' </summary>
+    Dim agk As System.Data.DataSet
+    Dim CF1A0 As System.Data.OleDb.OleDbDataAdapter
+
+    ''' <summary>
+    ''' Switches Bill10 between paid and unpaid by rewriting its stored text with or without the
+    ''' cleared marker, driven by the button caption.
+    ''' </summary>
+    Private Sub Billtenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billtenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            ' Any caption other than "UnPaid" counts as paid and is switched back to "UnPaid".
+            If Billtenbtn.Text = "UnPaid" Then
+                Billtenbtn.Text = "Paid"
+                ' Column 14 is read as Bill10, the column the update below writes. Each handler
+                ' uses the bill number plus 4, so Bill16 is column 20. If index and column
+                ' disagree, the WHERE finds no row and nothing is saved. An empty table makes
+                ' Rows(0) throw, which is caught below.
+                g2 = agk.Tables(agj).Rows(0).Item(14).ToString
+                ' agf must define the groups value, one, two and three, and a group it lacks
+                ' yields an empty string. With no match the loop is skipped and nothing is
+                ' written, though the caption has already switched.
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    ' Only the four groups are kept, joined by single spaces, so text that agf
+                    ' does not capture is dropped. E.g. one "Rent", value "500", two "a", three
+                    ' "b" gives "Rent_?!Cleared $500 a b".
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    ' The set is emptied first so Fill does not add rows on top of the old ones;
+                    ' g2 was read before this and keeps the earlier text.
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    ' A table name cannot be a parameter, so agj is joined into the SQL text. The
+                    ' WHERE clause changes every row whose Bill10 equals g2, not only row 0.
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    ' OLE DB binds ? placeholders by position and ignores these names, so the new
+                    ' value must be added before the old one.
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    ' Every pass compares against the original g2, so once the first update has
+                    ' rewritten the column, updates for later matches find no row.
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billtenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(14).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    ' The paid marker "_?!Cleared" is exactly 10 characters, so removing 10 from
+                    ' the last "_" in group one strips it; e.g. "Rent_?!Cleared" becomes "Rent"
+                    ' before " $" is added back. If group one has no "_", LastIndexOf gives -1 and
+                    ' Remove throws. It also throws if fewer than 10 characters follow that "_".
+                    ' Either way the error text is shown.
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            ' ex.ToString includes the exception type and stack trace, and it replaces whatever
+            ' the box held.
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 15 and writing Bill11.
+    ''' </summary>
+    Private Sub Billelevenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billelevenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billelevenbtn.Text = "UnPaid" Then
+                Billelevenbtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(15).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billelevenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(15).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 16 and writing Bill12.
+    ''' </summary>
+    Private Sub Billtwelvebtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billtwelvebtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billtwelvebtn.Text = "UnPaid" Then
+                Billtwelvebtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(16).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billtwelvebtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(16).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 17 and writing Bill13.
+    ''' </summary>
+    Private Sub Billthirteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billthirteenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billthirteenbtn.Text = "UnPaid" Then
+                Billthirteenbtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(17).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billthirteenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(17).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 18 and writing Bill14.
+    ''' </summary>
+    Private Sub Billfourteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billfourteenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billfourteenbtn.Text = "UnPaid" Then
+                Billfourteenbtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(18).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billfourteenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(18).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 19 and writing Bill15.
+    ''' </summary>
+    Private Sub Billfifteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billfifteenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billfifteenbtn.Text = "UnPaid" Then
+                Billfifteenbtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(19).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billfifteenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(19).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the Bill10 handler, reading column 20 and writing Bill16.
+    ''' </summary>
+    Private Sub Billsixteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billsixteenbtn.Click
+        Try
+            CAAA0(e, o)
+            Dim g2 As String = ""
+            Dim g5 As String = ""
+            If Billsixteenbtn.Text = "UnPaid" Then
+                Billsixteenbtn.Text = "Paid"
+                g2 = agk.Tables(agj).Rows(0).Item(20).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            Else
+                Billsixteenbtn.Text = "UnPaid"
+                g2 = agk.Tables(agj).Rows(0).Item(20).ToString
+                For Each m As Match In Regex.Matches(g2, agf)
+                    Dim pre As Group = m.Groups("value")
+                    Dim pre1 As Group = m.Groups("one")
+                    Dim pre2 As Group = m.Groups("two")
+                    Dim pre3 As Group = m.Groups("three")
+                    g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
+
+                    agk.Clear()
+                    CF1A0.Fill(agk, agj)
+                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    abn.Parameters.AddWithValue("@newvalue", g5)
+                    abn.Parameters.AddWithValue("@oldvalue", g2)
+                    abn.ExecuteNonQuery()
+                Next
+            End If
+            CAAA0(e, o)
+        Catch ex As Exception
+            txtMessages.Text = "Error Detected" + ex.ToString
+        End Try
+    End Sub
+End Class

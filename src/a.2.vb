@@ -1,0 +1,492 @@
+Imports System.Data.OleDb
+Imports MySql.Data.MySqlClient
+Imports System.Text.RegularExpressions
+
+Partial Public Class a
+    Inherits System.Windows.Forms.Form
+
+#Region " Global Variables "
+    Private fh As String
+    Public B5AAA As String
+
+    Private ha As Boolean
+
+    Private Sub ResetCurrency()
+
+        Dim cmd As New Data.OleDb.OleDbCommand
+
+        '1. To reset the currency settings - Deletion
+        If fp.Tables(FG04A.dmc).Rows.Count > 0 Then
+            ' Read the key before calling Delete, because a deleted DataRow's current values can
+            ' no longer be read.
+            Dim rowdel = fp.Tables(FG04A.dme).Rows(0)(0).ToString
+            fp.Tables(FG04A.dmg).Rows(0).Delete()
+            cmd.CommandText = FG04A.dmi & rowdel & "'"
+            cmd.Connection = gl
+            ge.DeleteCommand = cmd
+            ' Only the first row is removed, so the table ends with exactly one currency row only
+            ' if it held at most one before.
+            ge.Update(fp, FG04A.dmk)
+        End If
+        '2. To reset the currency settings - Insertion
+        Dim xrowAd = fp.Tables(FG04A.dmm).NewRow()
+        xrowAd(FG04A.BF3AA) = gp
+        fp.Tables(FG04A.CF3AA).Rows.Add(xrowAd)
+
+        ' The same command object serves as both DeleteCommand and InsertCommand, so the delete
+        ' Update must run before CommandText is overwritten here. Otherwise the delete would run
+        ' the insert text.
+        cmd.CommandText = FG04A.dmo & gp & FG04A.dmq
+        cmd.Connection = gl
+        ge.InsertCommand = cmd
+        ge.Update(fp, FG04A.dms)
+
+        frv.BackColor = Color.White
+
+        Try
+            'Set the currency name and symbol
+            Select Case fuh.Text
+                Case FG04A.dmu
+                    fru.Text = FG04A.dmw
+                    B5AAA = FG04A.dmy
+                Case FG04A.dna
+                    fru.Text = FG04A.dnc
+                    B5AAA = FG04A.dne
+                Case FG04A.dng
+                    fru.Text = FG04A.BG3AA
+                    B5AAA = "$"
+                Case FG04A.CG3AA
+                    fru.Text = FG04A.dni
+                    B5AAA = "$"
+                Case FG04A.dnk
+                    fru.Text = FG04A.dnm
+                    B5AAA = FG04A.dno
+                Case FG04A.dnq
+                    fru.Text = FG04A.dns
+                    B5AAA = "$"
+                Case FG04A.dnu
+                    fru.Text = FG04A.dnw
+                    B5AAA = "$"
+                Case Else
+                    fru.Text = FG04A.dny
+                    B5AAA = "$"
+            End Select
+            ftm.Text = B5AAA
+            ftq.Text = gp
+
+            ' In VB a Nothing string compares equal to "", so ic runs only when gc holds text.
+            If Not gc = Nothing Or Not gc = "" Then
+                ic()
+            End If
+        Catch ex As Exception
+            frv.BackColor = Color.LightYellow
+            ' ex.ToString puts the full exception text, with stack trace, into the status box. The
+            ' yellow colour marks an error until the next action resets it to white.
+            frv.Text = FG04A.doa & ex.ToString
+        End Try
+    End Sub
+
+    Public Sub ig()
+
+        frv.BackColor = Color.White
+
+        Try
+            ' When ha is True, the current gp is kept. Otherwise the currency comes from the
+            ' options form, and gp is then copied back from the box.
+            If ha = True Then
+                fuh.Text = gp
+            Else
+                fuh.Text = My.Forms.OptionsForm.GetCurrency()
+            End If
+            gp = fuh.Text
+
+            Dim cmd As New Data.OleDb.OleDbCommand
+
+            'Empty Prev One
+            If fp.Tables(FG04A.BH3AA).Rows.Count > 0 Then
+                Dim rowdel = fp.Tables(FG04A.CH3AA).Rows(0)(0).ToString
+                fp.Tables(FG04A.doc).Rows(0).Delete()
+                cmd.CommandText = FG04A.doe & rowdel & "'"
+                cmd.Connection = gl
+                ge.DeleteCommand = cmd
+                ge.Update(fp, FG04A.dog)
+            End If
+
+            'Update new
+            Dim xrowAd = fp.Tables(FG04A.doi).NewRow()
+            xrowAd(FG04A.dok) = gp
+            fp.Tables(FG04A.dom).Rows.Add(xrowAd)
+
+            cmd.CommandText = FG04A.doo & gp & FG04A.doq
+            cmd.Connection = gl
+            ge.InsertCommand = cmd
+            ge.Update(fp, FG04A.dos)
+
+            'Set the currency name and symbol
+            Select Case fuh.Text
+                Case FG04A.dou
+                    fru.Text = FG04A.BA4AA
+                    B5AAA = FG04A.CA4AA
+                Case FG04A.dow
+                    fru.Text = FG04A.doy
+                    B5AAA = FG04A.dpa
+                Case FG04A.dpc
+                    fru.Text = FG04A.dpe
+                    B5AAA = "$"
+                Case FG04A.dpg
+                    fru.Text = FG04A.dpi
+                    B5AAA = "$"
+                Case FG04A.dpk
+                    fru.Text = FG04A.dpm
+                    B5AAA = FG04A.dpo
+                Case FG04A.B04AA
+                    fru.Text = FG04A.C04AA
+                    B5AAA = "$"
+                Case FG04A.dpq
+                    fru.Text = FG04A.dps
+                    B5AAA = "$"
+                Case Else
+                    fru.Text = FG04A.dpu
+                    B5AAA = "$"
+            End Select
+            ftm.Text = B5AAA
+            ftq.Text = gp
+
+            'Set the rates of the chosen currency
+            Select Case gp
+                ' Each rate array needs at least seven entries. Any other currency shows 1 in
+                ' every box, so the products below equal the quantity.
+                Case FG04A.dpw
+                    fuj.Text = gs(0)
+                    ful.Text = gs(1)
+                    fun.Text = gs(2)
+                    fup.Text = gs(3)
+                    fur.Text = gs(4)
+                    fut.Text = gs(5)
+                    fuv.Text = gs(6)
+                Case FG04A.dpy
+                    fuj.Text = gt(0)
+                    ful.Text = gt(1)
+                    fun.Text = gt(2)
+                    fup.Text = gt(3)
+                    fur.Text = gt(4)
+                    fut.Text = gt(5)
+                    fuv.Text = gt(6)
+                Case FG04A.dqa
+                    fuj.Text = B2AAA(0)
+                    ful.Text = B2AAA(1)
+                    fun.Text = B2AAA(2)
+                    fup.Text = B2AAA(3)
+                    fur.Text = B2AAA(4)
+                    fut.Text = B2AAA(5)
+                    fuv.Text = B2AAA(6)
+                Case FG04A.dqc
+                    fuj.Text = gu(0)
+                    ful.Text = gu(1)
+                    fun.Text = gu(2)
+                    fup.Text = gu(3)
+                    fur.Text = gu(4)
+                    fut.Text = gu(5)
+                    fuv.Text = gu(6)
+                Case FG04A.dqe
+                    fuj.Text = gv(0)
+                    ful.Text = gv(1)
+                    fun.Text = gv(2)
+                    fup.Text = gv(3)
+                    fur.Text = gv(4)
+                    fut.Text = gv(5)
+                    fuv.Text = gv(6)
+                Case FG04A.dqg
+                    fuj.Text = gw(0)
+                    ful.Text = gw(1)
+                    fun.Text = gw(2)
+                    fup.Text = gw(3)
+                    fur.Text = gw(4)
+                    fut.Text = gw(5)
+                    fuv.Text = gw(6)
+                Case FG04A.dqi
+                    fuj.Text = gr(0)
+                    ful.Text = gr(1)
+                    fun.Text = gr(2)
+                    fup.Text = gr(3)
+                    fur.Text = gr(4)
+                    fut.Text = gr(5)
+                    fuv.Text = gr(6)
+                Case Else
+                    fuj.Text = 1
+                    ful.Text = 1
+                    fun.Text = 1
+                    fup.Text = 1
+                    fur.Text = 1
+                    fut.Text = 1
+                    fuv.Text = 1
+            End Select
+
+            If Not gc = Nothing Or Not gc = "" Then
+                ic()
+            End If
+        Catch ex As Exception
+            frv.BackColor = Color.LightYellow
+            frv.Text = FG04A.B14AA & ex.ToString
+        End Try
+    End Sub
+
+    Public Function ih() As Object
+        Return ez
+    End Function
+
+#End Region
+
+#Region " UpdateInvoice "
+
+    Private Sub UpdateInvoice(ByVal sender As Object, ByVal e As EventArgs) Handles B1AAA.Click
+
+        Dim col As Integer = 9
+        Dim tempColBreak As String = ""
+        Dim columnText As String
+        Dim columnText2 As String = ""
+
+        frv.BackColor = Color.White
+
+        Try
+
+            If gc <> Nothing Then
+
+                Dim cho As String = fsq.SelectedItem
+
+                ' These six lists are filled in step, one item each per matching row, so the same
+                ' index refers to the same row in all of them.
+                fwc.Items.Clear()
+                fue.Items.Clear()
+                fwh.Items.Clear()
+                fwf.Items.Clear()
+                fwi.Items.Clear()
+                fwt.Items.Clear()
+
+                For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+
+                    ' gp picks which row column, 3 to 9, supplies the amount and its prefix. Every
+                    ' row must have at least col + 1 columns.
+                    Select Case gp
+                        Case FG04A.C14AA
+                            col = 3
+                            columnText = FG04A.dqk
+                        Case FG04A.dqm
+                            col = 4
+                            columnText = FG04A.dqo
+                        Case FG04A.dqq
+                            col = 5
+                            columnText = "$"
+                        Case FG04A.dqs
+                            col = 6
+                            columnText = "$"
+                        Case FG04A.dqu
+                            col = 7
+                            columnText = FG04A.dqw
+                        Case FG04A.dqy
+                            col = 8
+                            columnText = "$"
+                        Case FG04A.dra
+                            col = 9
+                            columnText = "$"
+                        Case Else
+                            col = 9
+                            columnText = "$"
+                    End Select
+
+                    ' The search runs on columns 0, 1, 2 and the amount joined into one string, so
+                    ' a term can match any of them.
+                    columnText2 = fo.Tables(gc).Rows(C61A0)(0) & FG04A.drc & fo.Tables(gc).Rows(C61A0)(1) & FG04A.B24AA & fo.Tables(gc).Rows(C61A0)(2) & FG04A.C24AA & columnText & fo.Tables(gc).Rows(C61A0)(col)
+
+                    ' The match is a case-insensitive substring test. With nothing selected, cho
+                    ' is Nothing and ToLower throws, which ends up as the status message.
+                    If columnText2.ToLower.Contains(cho.ToLower) Then
+                        fue.Items.Add(fo.Tables(gc).Rows(C61A0)(0))
+                        fwh.Items.Add(fo.Tables(gc).Rows(C61A0)(1))
+
+                        With Me
+                            If .fo.Tables(gc).Rows(C61A0)(2).ToString.Contains(FG04A.dre) Then
+
+                                ' Removes the last "_" and the nine characters after it, e.g.
+                                ' "AB_123456789" gives "AB". Fewer than ten characters from the
+                                ' last "_", or no "_" at all, throws.
+                                tempColBreak = .fo.Tables(gc).Rows(C61A0)(2).ToString.Remove(.fo.Tables(gc).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
+
+                                ' "X" marks rows whose column 2 had its suffix stripped.
+                                fwt.Items.Add("X")
+                            Else
+                                fwt.Items.Add(" ")
+                                tempColBreak = .fo.Tables(gc).Rows(C61A0)(2)
+                            End If
+
+                            .fwf.Items.Add(tempColBreak)
+                        End With
+
+                        fwi.Items.Add(columnText & fo.Tables(gc).Rows(C61A0)(col))
+
+                        fwc.Items.Add(0)
+
+                    End If
+                Next
+
+                ' Multiplying the two Text values converts both strings to Double, e.g. "3" *
+                ' "1.5" gives 4.5. Non-numeric text throws InvalidCastException and is reported
+                ' below.
+                fwk.Text = CStr(fsp.Text * fuj.Text)
+                ftl.Text = CStr(fsp.Text * ful.Text)
+                fsh.Text = CStr(fsp.Text * fun.Text)
+                fsi.Text = CStr(fsp.Text * fup.Text)
+                fsj.Text = CStr(fsp.Text * fur.Text)
+                fsk.Text = CStr(fsp.Text * fut.Text)
+                fsx.Text = CStr(fsp.Text * fuv.Text)
+
+                frv.Text = FG04A.drg
+            End If
+
+        Catch ex As Exception
+            frv.BackColor = Color.LightYellow
+            frv.Text = FG04A.dri & ex.ToString
+        End Try
+    End Sub
+
+    Private Sub UpdateInvoice2(ByVal sender As Object, ByVal e As EventArgs) Handles fsr.Click
+
+        Dim col As Integer
+        Dim str2 As String
+        Dim taxGroup As Group
+        Dim m4 As Match
+        Dim tempColBreak As String = ""
+        Dim str5, str3 As String
+        Dim beforetext As String = ""
+
+        ' col is never changed in this handler, so amounts always come from column 9, whatever
+        ' currency is chosen.
+        col = 9
+
+        frv.BackColor = Color.White
+
+
+        Try
+            If gc <> Nothing Then
+
+                Dim cho2 As String = fss.SelectedItem
+
+                ' Maps the displayed tax choice to the code compared against each row. A choice
+                ' not listed is compared as it stands.
+                Select Case cho2
+                    Case FG04A.drk
+                        cho2 = FG04A.drm
+                    Case FG04A.dro
+                        cho2 = FG04A.drq
+                    Case FG04A.drs
+                        cho2 = FG04A.dru
+                    Case FG04A.drw
+                        cho2 = FG04A.B34AA
+                    Case FG04A.C34AA
+                        cho2 = FG04A.dry
+                    Case FG04A.dsa
+                        cho2 = FG04A.dsc
+                    Case FG04A.dse
+                        cho2 = FG04A.dsg
+                    Case FG04A.dsi
+                        cho2 = FG04A.dsk
+                    Case FG04A.dsm
+                        cho2 = FG04A.dso
+                    Case FG04A.dsq
+                        cho2 = FG04A.B44AA
+                    Case FG04A.C44AA
+                        cho2 = FG04A.dss
+                    Case FG04A.dsu
+                        cho2 = FG04A.dsw
+                End Select
+
+                fwc.Items.Clear()
+                fue.Items.Clear()
+                fwh.Items.Clear()
+                fwf.Items.Clear()
+                fwi.Items.Clear()
+                fwt.Items.Clear()
+
+                For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+
+                    ' After this loop, m4 holds the last match of fh in column 1, and that match
+                    ' supplies the tax group below.
+                    For Each m4 In Regex.Matches(fo.Tables(gc).Rows(C61A0)(1), fh)
+
+                    Next
+
+                    ' IsMatch guards m4, which otherwise still holds the previous row's match or
+                    ' Nothing.
+                    If Regex.IsMatch(fo.Tables(gc).Rows(C61A0)(1), fh) Then
+
+                        taxGroup = m4.Groups(FG04A.dsy)
+                        ' The group value needs at least two characters, or Chars(1) throws and
+                        ' the whole filter stops.
+                        str2 = taxGroup.Value.ToString.Chars(0)
+                        str3 = taxGroup.Value.ToString.Chars(1)
+
+                        'This is the Concatenated information pertaining a particular Docket in the different lines.
+                        beforetext = fo.Tables(gc).Rows(C61A0)(0) & FG04A.dta & fo.Tables(gc).Rows(C61A0)(1) & FG04A.dtc & fo.Tables(gc).Rows(C61A0)(2) & FG04A.dte & str5 & fo.Tables(gc).Rows(C61A0)(col)
+
+                        ' A "/" in second place is dropped, so "A/" compares as "A" and "AB" as
+                        ' "AB".
+                        If str3 <> "/" Then
+                            str2 &= str3
+                        End If
+
+                        If str2 = cho2 Then
+                            fue.Items.Add(fo.Tables(gc).Rows(C61A0)(0))
+                            fwh.Items.Add(fo.Tables(gc).Rows(C61A0)(1))
+
+                            With Me
+                                If .fo.Tables(gc).Rows(C61A0)(2).ToString.Contains(FG04A.dtg) Then
+
+                                    tempColBreak = .fo.Tables(gc).Rows(C61A0)(2).ToString.Remove(.fo.Tables(gc).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
+
+                                    fwt.Items.Add("X")
+
+                                Else
+
+                                    fwt.Items.Add(" ")
+                                    tempColBreak = .fo.Tables(gc).Rows(C61A0)(2)
+
+                                End If
+
+
+                                .fwf.Items.Add(tempColBreak)
+                            End With
+
+                            ' The prefix here is the currency symbol set by ig or ResetCurrency,
+                            ' not a per-column symbol.
+                            fwi.Items.Add(B5AAA & fo.Tables(gc).Rows(C61A0)(col))
+
+                            fwc.Items.Add(0)
+
+                        End If
+
+                    End If
+
+                Next
+            End If
+
+            ' These products run even when gc is empty, so the rate boxes update without a table.
+            fwk.Text = CStr(fsp.Text * fuj.Text)
+            ftl.Text = CStr(fsp.Text * ful.Text)
+            fsh.Text = CStr(fsp.Text * fun.Text)
+            fsi.Text = CStr(fsp.Text * fup.Text)
+            fsj.Text = CStr(fsp.Text * fur.Text)
+            fsk.Text = CStr(fsp.Text * fut.Text)
+            fsx.Text = CStr(fsp.Text * fuv.Text)
+
+            frv.Text = FG04A.dti
+
+        Catch ex As Exception
+            frv.BackColor = Color.LightYellow
+            frv.Text = FG04A.dtk & ex.ToString
+        End Try
+
+    End Sub
+
+#End Region
+
+End Class

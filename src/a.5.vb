@@ -1,0 +1,523 @@
+Imports System.Data.OleDb
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+Imports System.Text.RegularExpressions
+Imports System.IO
+
+Partial Public Class a
+    Inherits System.Windows.Forms.Form
+
+    Dim fb As String
+    Dim fc As String
+    Dim C31A0 As Boolean
+    Dim fe As String
+    Dim ff As String
+    Dim fg As String
+
+    Dim hm As Integer
+    Dim C81A0 As Integer
+
+    ''' <summary>
+    ''' Reads the file a line at a time. The date, amount and memo patterns in fb, fe and ff each
+    ''' fill their field, and a line matching FG04A.B07AA posts the collected fields through ib.
+    ''' Nothing is reset after a post, so each field keeps its value until a later line matches its
+    ''' pattern again.
+    ''' </summary>
+    Private Sub C4AA0(ByVal e As Object, ByVal o As System.EventArgs) Handles fvt.Click
+
+        Try
+            Dim result As Integer
+            If ((gc <> "") Or (gc <> Nothing)) Then
+                Dim fileName As String = ""
+                Dim textLine As String = ""
+                Dim memo As String = ""
+
+                fvr.InitialDirectory = ez
+                fvr.Title = FG04A.fes
+                fvr.Filter = FG04A.feu
+                fvr.Multiselect = False
+                fvr.CheckFileExists = True
+                result = fvr.ShowDialog()
+
+                ' Cancel shows a message and leaves before any file is opened.
+                If result = Windows.Forms.DialogResult.Cancel Then MsgBox(FG04A.few) : Exit Sub
+                fileName = fvr.FileName()
+                fileName.Trim(CType(" ", Char))
+
+                If fileName <> "" Then
+
+                    Dim reader As New System.IO.StreamReader(fileName)
+                    While reader.Peek() <> -1
+                        textLine = reader.ReadLine()
+                        If ((textLine <> Nothing) Or (textLine <> "")) Then
+                            Dim dateMatch As Match
+                            Dim dateGroup As System.Text.RegularExpressions.Group
+                            ' If a line holds several matches, the last one wins.
+                            For Each dateMatch In Regex.Matches(textLine, fb)
+                                dateGroup = dateMatch.Groups(FG04A.fey)
+                                fc = dateGroup.Value.ToString()
+                            Next
+
+                            Dim amountMatch As Match
+                            Dim amountGroup As System.Text.RegularExpressions.Group
+                            For Each amountMatch In Regex.Matches(textLine, fe)
+                                amountGroup = amountMatch.Groups(FG04A.ffa)
+                                frt.Value = CDbl(amountGroup.Value)
+                            Next
+
+                            Dim memoMatch As Match
+                            Dim memoGroup As System.Text.RegularExpressions.Group
+                            For Each memoMatch In Regex.Matches(textLine, ff)
+                                memoGroup = memoMatch.Groups(FG04A.ffc)
+                                C2AAA.Text = memoGroup.Value.ToString()
+                                memo = memoGroup.Value.ToString()
+                            Next
+
+                            For Each endMatch As Match In Regex.Matches(textLine, FG04A.B07AA)
+                                ' An empty memo is replaced by the FG04A.C07AA text for display,
+                                ' while the memo variable is kept empty.
+                                If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.C07AA : memo = ""
+                                ' Records with a zero amount are not posted. C31A0 is raised only
+                                ' for the length of the ib call and lowered right after it.
+                                If frt.Value <> 0 Then C31A0 = True : ib(e, o) : C31A0 = False
+                            Next
+                        End If
+                    End While
+                    reader.Close()
+                    ' C81A0 and hm are reported and then set back to zero, so the next import's
+                    ' totals start from nothing.
+                    MsgBox(FG04A.ffe & C81A0 & FG04A.ffg & hm & FG04A.ffi)
+                    hm = 0 : C81A0 = 0
+                Else
+
+                End If
+            Else
+                MsgBox(FG04A.ffk)
+                Exit Sub
+            End If
+        Catch err1 As Exception
+            MessageBox.Show(FG04A.ffm & err1.Source & FG04A.ffo & err1.Message, FG04A.ffq, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the register as four lines per row: "D" with column 1, "T" with the amount column,
+    ''' "P" with column 2, and a "^" line that ends the row.
+    ''' </summary>
+    Private Sub jg(ByVal e As Object, ByVal o As System.EventArgs) Handles fvv.Click
+        Dim fileName As String = ""
+        Dim column As Integer = 9
+        Try
+            If ((gc <> "") Or (gc <> Nothing)) Then
+                fvr.InitialDirectory = ez
+                fvr.Title = FG04A.ffs
+                fvr.Filter = FG04A.ffu
+                fvr.Multiselect = False
+                ' CheckFileExists is off so a new file name can be given. StreamWriter replaces
+                ' the contents of a file that already exists.
+                fvr.CheckFileExists = False
+                Dim result As Integer = fvr.ShowDialog()
+                If result = Windows.Forms.DialogResult.Cancel Then MsgBox(FG04A.ffw) : Exit Sub
+                fileName = fvr.FileName()
+                fileName.Trim(CType(" ", Char))
+                If fileName <> "" Then
+                    Dim writer As New System.IO.StreamWriter(fileName)
+                    ' gp picks the amount column, from 3 to 9. For example, gp equal to FG04A.ffy
+                    ' exports column 5. Any value not listed falls back to column 9.
+                    Select Case gp
+                        Case FG04A.B17AA
+                            column = 3
+                        Case FG04A.C17AA
+                            column = 4
+                        Case FG04A.ffy
+                            column = 5
+                        Case FG04A.fga
+                            column = 6
+                        Case FG04A.fgc
+                            column = 7
+                        Case FG04A.fge
+                            column = 8
+                        Case FG04A.fgg
+                            column = 9
+                        Case Else
+                            column = 9
+                    End Select
+                    ' Fill adds rows to what the dataset already holds, so the dataset is cleared
+                    ' first. Otherwise rows could appear twice, and the export reflects the table
+                    ' as it is now.
+                    fo.Clear()
+                    gd.Fill(fo, gc)
+                    writer.WriteLine(FG04A.fgi)
+                    ' C61A0 is a form-level counter that several methods also use as their loop
+                    ' variable.
+                    For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+                        writer.WriteLine("D" & fo.Tables(gc).Rows(C61A0).Item(1))
+                        writer.WriteLine("T" & fo.Tables(gc).Rows(C61A0).Item(column))
+                        writer.WriteLine("P" & fo.Tables(gc).Rows(C61A0).Item(2))
+                        writer.WriteLine("^")
+                    Next
+                    writer.Close()
+                    MsgBox(FG04A.fgk)
+                Else
+
+                End If
+            Else
+                MsgBox(FG04A.fgm)
+                Exit Sub
+            End If
+        Catch err1 As Exception
+            MessageBox.Show(FG04A.fgo & err1.Source & FG04A.fgq & err1.Message, FG04A.B27AA, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
+    ''' column 2, then the amount column chosen by gp.
+    ''' </summary>
+    Private Sub jh(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
+        Dim fileName As String = ""
+        Dim column As Integer = 9
+        Try
+            If ((gc <> "") Or (gc <> Nothing)) Then
+                fvr.InitialDirectory = ez
+                fvr.Title = FG04A.C27AA
+                fvr.Filter = FG04A.fgs
+                fvr.Multiselect = False
+                fvr.CheckFileExists = False
+                Dim result As Integer = fvr.ShowDialog()
+                If result = Windows.Forms.DialogResult.Cancel Then MsgBox(FG04A.fgu) : Exit Sub
+                fileName = fvr.FileName()
+                fileName.Trim(CType(" ", Char))
+                If fileName <> "" Then
+                    Dim writer As New System.IO.StreamWriter(fileName)
+                    Select Case gp
+                        Case FG04A.fgw
+                            column = 3
+                        Case FG04A.fgy
+                            column = 4
+                        Case FG04A.fha
+                            column = 5
+                        Case FG04A.fhc
+                            column = 6
+                        Case FG04A.fhe
+                            column = 7
+                        Case FG04A.fhg
+                            column = 8
+                        Case FG04A.fhi
+                            column = 9
+                        Case Else
+                            column = 9
+                    End Select
+                    fo.Clear()
+                    gd.Fill(fo, gc)
+                    writer.WriteLine(FG04A.fhk)
+                    For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+                        writer.WriteLine(fo.Tables(gc).Rows(C61A0).Item(1) & "," & fo.Tables(gc).Rows(C61A0).Item(2) & "," & fo.Tables(gc).Rows(C61A0).Item(column))
+                    Next
+                    writer.Close()
+                    MsgBox(FG04A.B37AA)
+                Else
+
+                End If
+            Else
+                MsgBox(FG04A.C37AA)
+                Exit Sub
+            End If
+        Catch err1 As Exception
+            MessageBox.Show(FG04A.fhm & err1.Source & FG04A.fho & err1.Message, FG04A.fhq, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads the whole file at once, and each match of the fg pattern is one transaction.
+    ''' </summary>
+    Private Sub ji(ByVal e As Object, ByVal o As System.EventArgs) Handles fvx.Click
+        Try
+            If ((gc <> "") Or (gc <> Nothing)) Then
+                Dim fileName, fileText, memo As String : fileName = "" : fileText = "" : memo = "" : Dim dayText, monthText, yearText As String : dayText = "" : monthText = "" : yearText = "" : Dim result As Integer
+                fvr.InitialDirectory = ez
+                fvr.Title = FG04A.fhs
+                fvr.Filter = FG04A.fhu
+                fvr.Multiselect = False
+                fvr.CheckFileExists = True
+                result = fvr.ShowDialog()
+                If result = Windows.Forms.DialogResult.Cancel Then MsgBox(FG04A.fhw) : Exit Sub
+                fileName = fvr.FileName()
+                fileName.Trim(CType(" ", Char))
+                If fileName <> "" Then
+                    Dim reader As New System.IO.StreamReader(fileName)
+                    fileText = reader.ReadToEnd
+                    reader.Close()
+                    Dim fieldGroup As System.Text.RegularExpressions.Group
+                    For Each transactionMatch As Match In Regex.Matches(fileText, fg)
+                        If Regex.IsMatch(fileText, fg) Then
+                            fieldGroup = transactionMatch.Groups(FG04A.fhy)
+                            fc = fieldGroup.Value.ToString()
+                            ' The date group is read as eight characters in year, month, day
+                            ' order, YYYYMMDD, and rebuilt as MM/DD/YYYY. A group shorter than
+                            ' eight characters throws here, and the outer Catch ends the import at
+                            ' that record.
+                            dayText = fc.Chars(6) & fc.Chars(7)
+                            monthText = fc.Chars(4) & fc.Chars(5)
+                            yearText = fc.Chars(0) & fc.Chars(1) & fc.Chars(2) & fc.Chars(3)
+                            fc = monthText & "/" & dayText & "/" & yearText
+                            fieldGroup = transactionMatch.Groups(FG04A.fia)
+                            frt.Value = CDbl(fieldGroup.Value)
+                            fieldGroup = transactionMatch.Groups(FG04A.fic)
+                            C2AAA.Text = fieldGroup.Value.ToString() : memo = fieldGroup.Value.ToString()
+                            ' An empty memo shows the FG04A.fie text while memo itself stays
+                            ' empty.
+                            If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.fie : memo = ""
+                            ' Zero amounts are skipped. C31A0 is True only while ib runs for this
+                            ' record.
+                            If frt.Value <> 0 Then C31A0 = True : ib(e, o) : C31A0 = False
+                        End If
+                    Next
+                    MsgBox(FG04A.B47AA & C81A0 & FG04A.C47AA & hm & FG04A.fig)
+                    ' Totals are shown and then zeroed for the next import.
+                    hm = 0 : C81A0 = 0
+                Else
+
+                End If
+            Else
+                MsgBox(FG04A.fii)
+                Exit Sub
+            End If
+        Catch err1 As Exception
+            MessageBox.Show(FG04A.fik & err1.Source & FG04A.fim & err1.Message, FG04A.fio, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    Private Sub jj(ByVal e As Object, ByVal o As System.EventArgs) Handles fvz.Click
+        Dim dec As New WindowsApplication1.DebtReduce
+        dec.Show()
+    End Sub
+
+    Private Sub jk(ByVal e As Object, ByVal o As System.EventArgs) Handles BC0AA.Click
+        Dim sit As New WindowsApplication1.SaveIt
+        sit.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Asks first, and only a Yes goes on. The command built from FG04A.fiu and the selected table
+    ''' name is run, then the table list is rebuilt from the connection's schema.
+    ''' </summary>
+    Private Sub C5AA0(ByVal e As Object, ByVal o As System.EventArgs) Handles fwa.Click, fwb.Click, C5AAA.Click
+        Dim answer As Long = MsgBox(FG04A.fiq, MsgBoxStyle.YesNo, FG04A.fis)
+        ' MsgBox returns the button's numeric value, so the compare is made against the Yes value
+        ' as an integer.
+        If answer = CInt(MsgBoxResult.Yes) Then
+            Try
+                If fve.SelectedItem() <> "" Or fve.SelectedItem() <> Nothing Then
+                    Dim tableName As String = fve.SelectedItem.ToString()
+                    Dim command As New System.Data.OleDb.OleDbCommand(FG04A.fiu & tableName, gl)
+                    command.ExecuteNonQuery()
+                    ' The first three restrictions are left as Nothing, so they do not filter.
+                    ' Only the fourth, FG04A.fiw, narrows the schema rows.
+                    Dim restrictions(3) As String
+                    restrictions(0) = Nothing
+                    restrictions(1) = Nothing
+                    restrictions(2) = Nothing
+                    restrictions(3) = FG04A.fiw
+                    fn = gl.GetSchema(FG04A.fiy, restrictions)
+                    fve.Items.Clear()
+                    For C61A0 = 0 To fn.Rows.Count - 1
+                        ' Column 2 of each schema row is taken as the name, and only names
+                        ' containing FG04A.B57AA are listed.
+                        If fn.Rows(C61A0).Item(2).ToString().Contains(FG04A.B57AA) Then
+                            fve.Items.Add(fn.Rows(C61A0).Item(2).ToString())
+                        End If
+                    Next
+                    ' The register lists are emptied because they may have been showing the table
+                    ' that was just removed.
+                    fwc.Items.Clear() : fue.Items.Clear() : fwh.Items.Clear() : fwf.Items.Clear() : fwi.Items.Clear()
+                    fsp.BackColor = Color.LightGray : fsp.Text = FG04A.C57AA : frv.Text = FG04A.fja
+                Else
+                    frv.BackColor = Color.LightYellow
+                    frv.Text = FG04A.fjc
+                End If
+            Catch ex As Exception
+                frv.BackColor = Color.LightYellow : frv.Text = FG04A.fje & ex.ToString()
+            End Try
+            Exit Sub
+        End If
+        ' Reached only when the answer was not Yes.
+        frv.Text = FG04A.fjg
+    End Sub
+
+    Private Sub jl(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fue.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            ' Right-click opens the fwm menu at the pointer, in the list's own coordinates.
+            fwm.Show(fue, o.Location())
+        Else
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Each register list copies its selected index to the others, so choosing a row in any list
+    ''' selects the same row in all of them. The lists must hold the same number of rows in the same
+    ''' order. Otherwise the assignment throws and the status line shows the message.
+    ''' </summary>
+    Private Sub jm(ByVal e As Object, ByVal o As System.EventArgs) Handles fue.SelectedIndexChanged
+        Try
+            ' Setting SelectedIndex on another list raises that list's own SelectedIndexChanged
+            ' handler, which copies the index back out again.
+            fwc.SelectedIndex() = fue.SelectedIndex()
+            fwh.SelectedIndex() = fue.SelectedIndex()
+            fwf.SelectedIndex() = fue.SelectedIndex()
+            fwi.SelectedIndex() = fue.SelectedIndex()
+            fwt.SelectedIndex() = fue.SelectedIndex()
+        Catch stex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fji
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Each amount is drawn in a colour by its sign: Tomato below zero, SpringGreen above, Black at
+    ''' zero. Items are compared with zero by late binding, so each one must convert to a number.
+    ''' Otherwise the status line shows the error.
+    ''' </summary>
+    Private Sub jn(ByVal e As Object, ByVal o As System.Windows.Forms.DrawItemEventArgs) Handles fwc.DrawItem
+        frv.BackColor = Color.White
+        Try
+            Dim textBrush As System.Drawing.Brush
+            fwc.DrawMode = Windows.Forms.DrawMode.OwnerDrawFixed
+            ' The background and focus rectangle are drawn by the event arguments, so the selected
+            ' row still shows as selected.
+            o.DrawBackground()
+            ' Index is -1 when the list has no item to draw.
+            If o.Index > -1 Then
+                If (fwc.Items(o.Index)) < 0 Then
+                    textBrush = System.Drawing.Brushes.Tomato
+                ElseIf (fwc.Items(o.Index)) > 0 Then
+                    textBrush = System.Drawing.Brushes.SpringGreen
+                Else
+                    textBrush = System.Drawing.Brushes.Black
+                End If
+                o.Graphics.DrawString(fwc.Items(o.Index), o.Font, textBrush, New System.Drawing.RectangleF(o.Bounds.X, o.Bounds.Y, o.Bounds.Width, o.Bounds.Height))
+                o.DrawFocusRectangle()
+            End If
+        Catch ex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fjk & ex.ToString()
+        End Try
+    End Sub
+
+    Private Sub jo(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwc.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwm.Show(fwc, o.Location())
+        End If
+    End Sub
+
+    Private Sub jp(ByVal e As Object, ByVal o As System.EventArgs) Handles fwc.SelectedIndexChanged
+        Try
+            fue.SelectedIndex() = fwc.SelectedIndex()
+            fwh.SelectedIndex() = fwc.SelectedIndex()
+            fwf.SelectedIndex() = fwc.SelectedIndex()
+            fwi.SelectedIndex() = fwc.SelectedIndex()
+            fwt.SelectedIndex() = fwc.SelectedIndex()
+        Catch stex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fjm
+        End Try
+    End Sub
+
+    Private Sub C6AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwi.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwm.Show(fwi, o.Location())
+        End If
+    End Sub
+
+    Private Sub jq(ByVal e As Object, ByVal o As System.EventArgs) Handles fwi.SelectedIndexChanged
+        Try
+            fue.SelectedIndex() = fwi.SelectedIndex()
+            fwh.SelectedIndex() = fwi.SelectedIndex()
+            fwf.SelectedIndex() = fwi.SelectedIndex()
+            fwc.SelectedIndex() = fwi.SelectedIndex()
+            fwt.SelectedIndex() = fwi.SelectedIndex()
+        Catch stex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fjo
+        End Try
+    End Sub
+
+    Private Sub jr(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwh.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwm.Show(fwh, o.Location())
+        End If
+    End Sub
+
+    Private Sub js(ByVal e As Object, ByVal o As System.EventArgs) Handles fwh.SelectedIndexChanged
+        Try
+            fue.SelectedIndex() = fwh.SelectedIndex()
+            fwh.SelectedIndex() = fwh.SelectedIndex()
+            fwf.SelectedIndex() = fwh.SelectedIndex()
+            fwi.SelectedIndex() = fwh.SelectedIndex()
+            fwc.SelectedIndex() = fwh.SelectedIndex()
+            fwt.SelectedIndex() = fwh.SelectedIndex()
+        Catch stex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fjq
+        End Try
+    End Sub
+
+    Private Sub jt(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwf.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwm.Show(fwf, o.Location())
+        End If
+    End Sub
+
+    Private Sub ju(ByVal e As Object, ByVal o As System.EventArgs) Handles fwf.SelectedIndexChanged
+        Try
+            fue.SelectedIndex() = fwf.SelectedIndex()
+            fwh.SelectedIndex() = fwf.SelectedIndex()
+            fwi.SelectedIndex() = fwf.SelectedIndex()
+            fwc.SelectedIndex() = fwf.SelectedIndex()
+            fwt.SelectedIndex() = fwf.SelectedIndex()
+        Catch stex As Exception
+            frv.BackColor = Color.LightYellow : frv.Text = FG04A.fjs
+        End Try
+    End Sub
+
+    Private Sub C7AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseDoubleClick
+        ' A double-click on the table list runs iz with the same arguments.
+        iz(e, o)
+    End Sub
+
+    Private Sub jv(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            ' The table list uses the fwl menu, not the fwm menu used by the register lists.
+            fwl.Show(fve, o.Location())
+        Else
+
+        End If
+    End Sub
+
+    Private Sub jw(ByVal e As Object, ByVal o As System.EventArgs) Handles fwo.Click
+        Dim stocks As New WindowsApplication1.Stocks
+        stocks.Show()
+    End Sub
+
+    Private Sub jx(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwj.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwm.Show(fwj, o.Location())
+        End If
+    End Sub
+
+    Private Sub jy(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvf.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            fwl.Show(fvf, o.Location())
+        End If
+    End Sub
+
+    Private Sub jz(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvj.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            ' fvj and fvh share the C3AAA menu.
+            C3AAA.Show(fvj, o.Location())
+        End If
+    End Sub
+
+    Private Sub C8AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvh.MouseUp
+        If o.Button = Windows.Forms.MouseButtons.Right Then
+            C3AAA.Show(fvh, o.Location())
+        End If
+    End Sub
+
+End Class
