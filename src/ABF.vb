@@ -6,11 +6,11 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Public fo As DataSet
+    Public fo As New DataSet
     Public gc As String
     Public gd As OleDbDataAdapter
 

@@ -61,7 +61,7 @@ Partial Public Class BudgetWeekly
                     ' holding that exact text is rewritten, and a cell that changed since the read
                     ' is left alone.
                     sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     ' OleDb binds "?" by position, not by name. The new text must be added first
                     ' for SET, and the old text second for WHERE.
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
@@ -88,7 +88,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -124,7 +124,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -144,7 +144,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -179,7 +179,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -199,7 +199,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -234,7 +234,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -254,7 +254,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -289,7 +289,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -309,7 +309,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -344,7 +344,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -364,7 +364,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -399,7 +399,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -419,7 +419,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.WeekConnectionBQ)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()

@@ -28,7 +28,7 @@ Partial Public Class BudgetWeekly
     ''' <summary>
     ''' Private WithEvents confines its print events to Handles clauses in this class.
     ''' </summary>
-    Private WithEvents printdocument1 As System.Drawing.Printing.PrintDocument
+    Private WithEvents printdocument1 As New System.Drawing.Printing.PrintDocument
 
     ''' <summary>
     ''' One handler serves both exit menu items. Close raises FormClosing, so a handler there can

@@ -234,7 +234,7 @@ Partial Public Class BudgetWeekly
                 ' The delete must reach the database before the insert, because the new record
                 ' reuses ID 1.
                 SqlCmd.CommandText = "DELETE FROM " & xTableName & " WHERE( ID = " & oldrowid & ")"
-                SqlCmd.Connection = Form1.cnn
+                SqlCmd.Connection = Form1.gl
                 DA.DeleteCommand = SqlCmd
                 ' This update sends only the pending delete. The later update then finds only the
                 ' added row pending.
@@ -300,7 +300,7 @@ Partial Public Class BudgetWeekly
                 SqlCmd.Parameters.AddWithValue("?", xRows(i))
             Next
 
-            SqlCmd.Connection = Form1.cnn
+            SqlCmd.Connection = Form1.gl
 
             DA.InsertCommand = SqlCmd
             DA.Update(dsMaster, xTableName)

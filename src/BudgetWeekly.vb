@@ -203,7 +203,6 @@ Partial Public Class BudgetWeekly
     Dim dblCurrencyValue As Double
     Dim biCreatedBudgetDatabase As Boolean = False
     Private bm1 As System.Drawing.Bitmap
-    Private printdocument1 As New System.Drawing.Printing.PrintDocument
     Private mstrFindString As String = ""
     Dim CatBudgetDataSet As New DataSet
     ''' <summary>

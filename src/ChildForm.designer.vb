@@ -1,4 +1,4 @@
-Partial Class ChildForm
+Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents C2AAA As System.Windows.Forms.ComboBox

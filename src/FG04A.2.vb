@@ -182,4 +182,9 @@ Partial Public Class FG04A
     ''' else or Nothing.
     ''' </summary>
     Public Shared fqs, fqt, fqu, fqv, fqw, fqx, fqy, fqz, fra, frb, frc, frd, fre, frf, frg, frh, fri, frj, frk, frl, BH7A, BH7AA, CH7A, CH7AA As String
+    ' The texts that InitializeComponent reads; hidden strings like the fields above, so they hold no text.
+    Public Shared TC_1, TC_2, TC_3, TC_4, TC_5, TC_6, TC_7, TC_8, TC_9, TC_10, TC_11, TC_12, TC_13, TC_14, TC_15, TC_16, TC_17, TC_18, TC_19, TC_20, TC_21, TC_22, TC_23, TC_24 As String
+    Public Shared TC_25, TC_26, TC_27, TC_28, TC_29, TC_30, TC_31, TC_32, TC_33, TC_34, TC_35, TC_36, TC_37, TC_38, TC_39, TC_40, TC_41, TC_42, TC_43, TC_44, TC_45, TC_46, TC_47, TC_48 As String
+    Public Shared TC_49, TC_50, TC_51, TC_52, TC_53, TC_54, TC_55, TC_56, TC_57, TC_58, TC_59, TC_60, TC_61, TC_62, TC_63, TC_65, TC_66, TC_67, TC_68, TC_69, TC_70, TC_71, TC_72, TC_73 As String
+    Public Shared TC_74, TC_75, TC_76, TC_77, TC_78, TC_79, TC_80, TC_81, TC_82, TC_83, TC_84, TC_85, TC_86, TC_87, TC_88, TC_89, TC_90, TC_91, TC_92, TC_93 As String
 End Class

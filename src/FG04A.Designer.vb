@@ -1,4 +1,4 @@
-Partial Class FG04A
+Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -1607,5 +1607,341 @@ Partial Class FG04A
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
+    End Sub
+
+    ' InitializeComponent creates the form's components under these names; BindComponents hands each
+    ' one to the field that the code names, which wires its Handles clauses.
+    Private FG04A_Category As System.Windows.Forms.ComboBox
+    Private FG04A_Amount As System.Windows.Forms.NumericUpDown
+    Private FG04A_AddCat As System.Windows.Forms.Button
+    Private FG04A_Category2 As System.Windows.Forms.ComboBox
+    Private FG04A_Notes As System.Windows.Forms.TextBox
+    Private FG04A_AddNtoL As System.Windows.Forms.Button
+    Private FG04A_TransByCat As System.Windows.Forms.ListBox
+    Private FG04B_MenuStrip1 As System.Windows.Forms.MenuStrip
+    Private FG04A_Bt_File As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Print As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_ClearTrans As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Info As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Logout As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Exit As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_bt_Quit As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_qt_nosave As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_File_S As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_File_X As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Edit As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Edit_CtrlDel As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Edit_Del As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Edit_Sep1 As System.Windows.Forms.ToolStripSeparator
+    Private FG04A_Bt_Edit_O As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Edit_E As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_Edit_T As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Edit_Sep2 As System.Windows.Forms.ToolStripSeparator
+    Private FG04A_Bt_ClearCat As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_AddCat As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_NewAcount As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Format_Cat As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_W_Format_5 As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_B_Format_3 As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_R_Format_3 As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_bt_Columns As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_LockCol As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_CPI As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Bt_CPO As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_History_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Basic_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Trans_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Edit_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Overview_Help As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Label11 As System.Windows.Forms.Label
+    Private FG04A_Label8 As System.Windows.Forms.Label
+    Private FG04A_Label7 As System.Windows.Forms.Label
+    Private FG04A_AddCat2 As System.Windows.Forms.Button
+    Private FG04A_TBox_AddCat As System.Windows.Forms.TextBox
+    Private FG04A_Label12 As System.Windows.Forms.Label
+    Private FG04A_Label2 As System.Windows.Forms.Label
+    Private FG04A_Label13 As System.Windows.Forms.Label
+    Private FG04A_Label1 As System.Windows.Forms.Label
+    Private FG04A_Label3 As System.Windows.Forms.Label
+    Private FG04A_Label4 As System.Windows.Forms.Label
+    Private FG04A_Label5 As System.Windows.Forms.TextBox
+    Private FG04A_Label6 As System.Windows.Forms.TextBox
+    Private FG04A_TAcountNum As System.Windows.Forms.TextBox
+    Private FG04A_TCheckNum As System.Windows.Forms.TextBox
+    Private FG04A_TDeposit As System.Windows.Forms.TextBox
+    Private FG04A_Label_TDate As System.Windows.Forms.Label
+    Private FG04A_Label_TD As System.Windows.Forms.Label
+    Private FG04A_Date As System.Windows.Forms.DateTimePicker
+    Private FG04A_Label10 As System.Windows.Forms.Label
+    Private FG04A_Balance As System.Windows.Forms.TextBox
+    Private FG04A_AddTrans As System.Windows.Forms.Button
+    Private FG04A_Account As System.Windows.Forms.ListBox
+    Private FG04A_ClearAcounts As System.Windows.Forms.Button
+    Private FG04A_Cat As System.Windows.Forms.ListBox
+    Private FG04A_ToolTip As System.Windows.Forms.ToolTip
+    Private FG04A_Format_Frequency As System.Windows.Forms.ComboBox
+    Private FG04A_ErrorProv1 As System.Windows.Forms.ErrorProvider
+    Private FG04A_TFormat_Frequency As System.Windows.Forms.TextBox
+    Private FG04A_Label14 As System.Windows.Forms.Label
+    Private FG04A_Account_Trans As System.Windows.Forms.Label
+    Private FG04A_Cat_Trans As System.Windows.Forms.Label
+    Private FG04A_Label_Month As System.Windows.Forms.Label
+    Private FG04A_Label_Year As System.Windows.Forms.Label
+    Private FG04A_Label_Day As System.Windows.Forms.Label
+    Private FG04A_Label_Week As System.Windows.Forms.Label
+    Private FG04A_Label_OneTime As System.Windows.Forms.Label
+    Private FG04A_PrintDialog1 As System.Windows.Forms.PrintDialog
+    Private FG04A_PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Private FG04A_Label_Interest As System.Windows.Forms.Label
+    Private FG04A_NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Private FG04B_Label_Move_A_C As System.Windows.Forms.Label
+    Private FG04B_Label_Total_Cat_Ac As System.Windows.Forms.Label
+    Private FG04B_TNotes As System.Windows.Forms.TextBox
+    Private FG04B_Label_Notes As System.Windows.Forms.Label
+    Private FG04B_PictureBox As System.Windows.Forms.PictureBox
+    Private FG04B_Edit As System.Windows.Forms.ContextMenuStrip
+    Private FG04B_Edit_Cat As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Acc As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Loc As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Sep1 As System.Windows.Forms.ToolStripSeparator
+    Private FG04B_Edit_Loc_All As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Cat_All As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Acc_All As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Def As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Out_Def As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Out_Acc As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Sep2 As System.Windows.Forms.ToolStripSeparator
+    Private FG04B_Out_Cat As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Sep3 As System.Windows.Forms.ToolStripSeparator
+    Private FG04B_Out_Loc As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Out_Extra As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Edit_Sep4 As System.Windows.Forms.ToolStripSeparator
+    Private FG04B_Out_Acc_L_Name As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Label_Total_Acc As System.Windows.Forms.Label
+    Private FG04B_Label_Cat As System.Windows.Forms.Label
+    Private FG04B_Cat_List_Trans_Edit As System.Windows.Forms.ListBox
+    Private FG04A_StatusStrip1 As System.Windows.Forms.StatusStrip
+    Private FG04B_Status_TransByCat As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_TC_Categories As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_TC_Credit As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_TC_Label As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_TC_Debit As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_AccB As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_AccT_Balance As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_TransByAcc As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_Acc As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_Acc_Label As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_Acc_Value As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_C As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_Cur_Total_Ac As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_Total As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_CB As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_CB_Total As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Status_Cat As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_C_T As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_C_Total As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_CB_Total_Ac As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04A_Status_C_CB_Total As System.Windows.Forms.ToolStripStatusLabel
+    Private FG04B_Cat_List_Total As System.Windows.Forms.ListBox
+    Private FG04B_Cat_Listbox_Name As System.Windows.Forms.TextBox
+    Private FG04B_Label_Enter_Cat As System.Windows.Forms.Button
+    Private FG04A_Buttom_Cat_Add As System.Windows.Forms.Button
+    Private FG04A_GroupBox_Cat_Trans As System.Windows.Forms.GroupBox
+    Private FG04A_GroupBox_Acc_Trans_Edit As System.Windows.Forms.GroupBox
+    Private FG04A_TWithdrawl As System.Windows.Forms.TextBox
+    Private FG04A_Account_CT As System.Windows.Forms.GroupBox
+    Private FG04A_GroupBox_Acc_Trans_Edit_Balance As System.Windows.Forms.GroupBox
+    Private FG04A_GroupBox_Notes As System.Windows.Forms.GroupBox
+    Private FG04A_GroupBox_Lists As System.Windows.Forms.GroupBox
+    Private FG04A_Timer_Sort As System.Windows.Forms.Timer
+    Private FG04A_OpenFileD1 As System.Windows.Forms.OpenFileDialog
+    Private FG04A_Account_Trans_Edit As System.Windows.Forms.ListBox
+    Private FG04B_Label_By_Acc As System.Windows.Forms.Label
+    Private FG04B_Label_By_Total As System.Windows.Forms.Label
+    Private FG04B_Label_By_Month As System.Windows.Forms.Label
+    Private FG04A_Listbox_ByMonth_Edit As System.Windows.Forms.ListBox
+    Private FG04A_Label9 As System.Windows.Forms.Label
+    Private FG04B_Listbox_Trans_Month As System.Windows.Forms.ListBox
+    Private FG04B_Label_By_Cat As System.Windows.Forms.Label
+    Private FG04B_Cat_List_Trans_Acc As System.Windows.Forms.ListBox
+    Private FG04A_GroupBox_ByMonth As System.Windows.Forms.GroupBox
+    Private FG04B_Listbox_Total_Sort As System.Windows.Forms.ListBox
+    Private FG04B_LSSort As System.Windows.Forms.Label
+    Private FG04A_Boc_Check_Out_Cat As System.Windows.Forms.ContextMenuStrip
+    Private FG04B_Out_Cat_Name As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Check_Out_Account As System.Windows.Forms.ContextMenuStrip
+    Private FG04B_Out_Acc_Name As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Menu_Out_F_Cat_Name As System.Windows.Forms.ToolStripMenuItem
+    Private FG04B_Menu_Out_L_Acc_Name As System.Windows.Forms.ToolStripMenuItem
+    Private FG04A_Timer_CB As System.Windows.Forms.Timer
+    Private FG04A_Timer_Status As System.Windows.Forms.Timer
+
+    Private Sub BindComponents()
+        C2AAA = FG04A_Category
+        frt = FG04A_Amount
+        B0AAA = FG04A_AddCat
+        fru = FG04A_Category2
+        frv = FG04A_Notes
+        frw = FG04A_AddNtoL
+        C40AA = FG04A_TransByCat
+        frx = FG04B_MenuStrip1
+        B9AAA = FG04A_Bt_File
+        ftg = FG04A_Bt_Print
+        mnuItem13 = FG04A_Bt_ClearTrans
+        fvt = FG04A_Bt_Info
+        fvx = FG04A_Bt_Logout
+        fvu = FG04A_Bt_Exit
+        fvv = FG04A_bt_Quit
+        fvw = FG04A_Bt_qt_nosave
+        BD0AA = FG04A_Bt_File_S
+        fth = FG04A_Bt_File_X
+        C6AAA = FG04A_Bt_Edit
+        fwa = FG04A_Bt_Edit_CtrlDel
+        fta = FG04A_Bt_Edit_Del
+        sep8 = FG04A_Edit_Sep1
+        ftk = FG04A_Bt_Edit_O
+        fvl = FG04A_Bt_Edit_E
+        fwo = FG04A_Bt_Edit_T
+        sep4 = FG04A_Edit_Sep2
+        BAAAA = FG04A_Bt_ClearCat
+        fww = FG04A_Bt_AddCat
+        fwx = FG04A_Bt_NewAcount
+        fry = FG04A_Format_Cat
+        fuz = FG04A_W_Format_5
+        fva = FG04A_B_Format_3
+        C60AA = FG04A_R_Format_3
+        mnuItem19 = FG04A_bt_Columns
+        fvz = FG04A_Bt_LockCol
+        BC0AA = FG04A_Bt_CPI
+        B71AA = FG04A_Bt_CPO
+        fuy = FG04B_Help
+        fsv = FG04A_History_Help
+        fsw = FG04A_Basic_Help
+        fsz = FG04A_Trans_Help
+        fvp = FG04A_Edit_Help
+        fwq = FG04A_Overview_Help
+        frz = FG04A_Label11
+        CHAAA = FG04A_Label8
+        fsa = FG04A_Label7
+        fsb = FG04A_AddCat2
+        fsc = FG04A_TBox_AddCat
+        fsd = FG04A_Label12
+        fse = FG04A_Label2
+        C10AA = FG04A_Label13
+        fsf = FG04A_Label1
+        fsg = FG04A_Label3
+        CFAAA = FG04A_Label4
+        ftl = FG04A_Label5
+        fsh = FG04A_Label6
+        fsi = FG04A_TAcountNum
+        fsj = FG04A_TCheckNum
+        fsk = FG04A_TDeposit
+        fsl = FG04A_Label_TDate
+        fsm = FG04A_Label_TD
+        fsn = FG04A_Date
+        fso = FG04A_Label10
+        fsp = FG04A_Balance
+        B1AAA = FG04A_AddTrans
+        fsq = FG04A_Account
+        fsr = FG04A_ClearAcounts
+        fss = FG04A_Cat
+        fst = FG04A_ToolTip
+        ftn = FG04A_Format_Frequency
+        fsu = FG04A_ErrorProv1
+        fsx = FG04A_TFormat_Frequency
+        fsy = FG04A_Label14
+        ftb = FG04A_Account_Trans
+        ftc = FG04A_Cat_Trans
+        ftd = FG04A_Label_Month
+        fte = FG04A_Label_Year
+        ftf = FG04A_Label_Day
+        C30AA = FG04A_Label_Week
+        C20AA = FG04A_Label_OneTime
+        fti = FG04A_PrintDialog1
+        ftj = FG04A_PrintDocument1
+        ftm = FG04A_Label_Interest
+        fto = FG04A_NumericUpDown1
+        ftq = FG04B_Label_Move_A_C
+        ftp = FG04B_Label_Total_Cat_Ac
+        ftr = FG04B_TNotes
+        fts = FG04B_Label_Notes
+        ftt = FG04B_PictureBox
+        C3AAA = FG04B_Edit
+        ftu = FG04B_Edit_Cat
+        ftv = FG04B_Edit_Acc
+        ftw = FG04B_Edit_Loc
+        fty = FG04B_Edit_Sep1
+        ftx = FG04B_Edit_Loc_All
+        B8AAA = FG04B_Edit_Cat_All
+        fvm = FG04B_Edit_Acc_All
+        fvn = FG04B_Edit_Def
+        fvq = FG04B_Out_Def
+        fwb = FG04B_Out_Acc
+        ftz = FG04B_Edit_Sep2
+        fua = FG04B_Out_Cat
+        sepMenu1 = FG04B_Edit_Sep3
+        fuc = FG04B_Out_Loc
+        fud = FG04B_Out_Extra
+        sep6 = FG04B_Edit_Sep4
+        fwz = FG04B_Out_Acc_L_Name
+        lblCaption1 = FG04B_Label_Total_Acc
+        C4AAA = FG04B_Label_Cat
+        fue = FG04B_Cat_List_Trans_Edit
+        StatusStrip1 = FG04A_StatusStrip1
+        lblStatus1 = FG04B_Status_TransByCat
+        fuh = FG04B_Status_TC_Categories
+        lblStatus3 = FG04B_Status_TC_Credit
+        lblStatus4 = FG04B_Status_TC_Label
+        fuj = FG04B_Status_TC_Debit
+        lblStatus6 = FG04A_Status_AccB
+        ful = FG04A_Status_AccT_Balance
+        lblStatus8 = FG04A_Status_TransByAcc
+        fun = FG04B_Status_Acc
+        lblStatus10 = FG04A_Status_Acc_Label
+        fup = FG04A_Status_Acc_Value
+        lblStatus12 = FG04A_Status_C
+        fur = FG04A_Status_Cur_Total_Ac
+        lblStatus14 = FG04B_Status_Total
+        fut = FG04A_Status_CB
+        lblStatus16 = FG04A_Status_CB_Total
+        fuv = FG04B_Status_Cat
+        lblStatus18 = FG04A_Status_C_T
+        lblStatus19 = FG04A_Status_C_Total
+        tsslCount = FG04A_Status_CB_Total_Ac
+        fws = FG04A_Status_C_CB_Total
+        fve = FG04B_Cat_List_Total
+        fvd = FG04B_Cat_Listbox_Name
+        fvc = FG04B_Label_Enter_Cat
+        fvb = FG04A_Buttom_Cat_Add
+        fvf = FG04A_GroupBox_Cat_Trans
+        grpBox2 = FG04A_GroupBox_Acc_Trans_Edit
+        fwk = FG04A_TWithdrawl
+        fvh = FG04A_Account_CT
+        grpBox4 = FG04A_GroupBox_Acc_Trans_Edit_Balance
+        fvj = FG04A_GroupBox_Notes
+        grpBox6 = FG04A_GroupBox_Lists
+        fvo = FG04A_Timer_Sort
+        fvr = FG04A_OpenFileD1
+        fwc = FG04A_Account_Trans_Edit
+        lblCaption3 = FG04B_Label_By_Acc
+        lblCaption4 = FG04B_Label_By_Total
+        lblCaption6 = FG04B_Label_By_Month
+        fwh = FG04A_Listbox_ByMonth_Edit
+        lblCaption5 = FG04A_Label9
+        fwf = FG04B_Listbox_Trans_Month
+        Label1 = FG04B_Label_By_Cat
+        fwi = FG04B_Cat_List_Trans_Acc
+        fwj = FG04A_GroupBox_ByMonth
+        fwt = FG04B_Listbox_Total_Sort
+        lblAgiOffsets = FG04B_LSSort
+        fwl = FG04A_Boc_Check_Out_Cat
+        C5AAA = FG04B_Out_Cat_Name
+        fwm = FG04B_Check_Out_Account
+        fwn = FG04B_Out_Acc_Name
+        C50AA = FG04B_Menu_Out_F_Cat_Name
+        fwv = FG04B_Menu_Out_L_Acc_Name
+        fwp = FG04A_Timer_CB
+        tmrAutoBackup = FG04A_Timer_Status
     End Sub
 End Class

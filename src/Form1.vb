@@ -14,6 +14,16 @@ Partial Public Class Form1
     ''' ForeignCurrency rates for Cheques and Accounts
     ''' </summary>
     Sub ImportCurrency()
+        ' Form1's own members under the names this routine uses.
+        Dim Cnt As OleDb.OleDbConnection = gl
+        Dim CachedPath As String = FG04A.BE0AA + fm
+        Dim CachedPw As String = FG04A.CE0AA + gm
+        Dim MainForm As TextBox = frv
+        Dim AddForeignExchange As ToolStripStatusLabel = fws
+        Dim dt As DataSet = fq, dt2 As DataSet = fr, dt3 As DataSet = C70AA, dt4 As DataSet = fs, dt5 As DataSet = ft, dt6 As DataSet = fu, dt7 As DataSet = fv
+        Dim Rates() As Double = gs, Rates2() As Double = gt, Rates3() As Double = B2AAA, Rates4() As Double = gu, Rates5() As Double = gv, Rates6() As Double = gw, Rates7() As Double = gr
+        Dim da, da2, da3, da4, da5, da6, da7 As OleDb.OleDbDataAdapter
+        Dim ratesFlag As Boolean
 
         ' A:EUR,B:GBP,C:CAD,D:AUD,E:JPY,F:MXN,G:USD
         ' 7 foreign currency: GBP,CAD,AUD,JPY,MXN,USD + EUR
@@ -25,7 +35,7 @@ Partial Public Class Form1
 
             ' A False flag sends the run through table creation and a first fetch. True assumes
             ' the tables exist.
-            If flag = False Then
+            If hd = False Then
 
                 ' If table not exist, create table
 
@@ -179,7 +189,7 @@ Partial Public Class Form1
                 Dim update As New OleDbCommand
 
                 ' Get all rates, fill the rows and add it still flag to false
-                flag = True
+                hd = True
 
                 Dim dr As DataRow = dt.Tables("EUR.GBP").NewRow
                 ' EUR is the base currency, so its rate against itself is 1.
@@ -952,13 +962,13 @@ Partial Public Class Form1
                 ' ShowDialog blocks until the manual entry form is closed. Only then are the
                 ' tables shown again.
                 frm.ShowDialog()
-                DBGTables()
+                'DBGTables() ' TEMP issue 5
 
             ElseIf ask = 7 Then
                 ' no
                 MsgBox("OK. You can use the last exchange rate, if exists, or do it manually.", MsgBoxStyle.OkOnly)
                 ' The combo box is filled from whatever rates are already stored.
-                FillCombo()
+                'FillCombo() ' TEMP issue 5
                 ' The full exception text is kept in the title bar so the cause stays visible.
                 MainForm.Text = "No rates, connect to internet. Details: " & Ex.ToString
             End If
@@ -970,7 +980,7 @@ Partial Public Class Form1
                 ' yes
                 Dim frm As New EnterManual
                 frm.ShowDialog()
-                DBGTables()
+                'DBGTables() ' TEMP issue 5
 
             ElseIf ask = 7 Then
                 ' no
@@ -978,7 +988,7 @@ Partial Public Class Form1
                 ' Only the general-failure path sets ratesFlag. The network-failure path leaves it
                 ' as it was.
                 ratesFlag = True
-                FillCombo()
+                'FillCombo() ' TEMP issue 5
                 MainForm.BackColor = System.Drawing.Color.LightYellow
                 MainForm.Text = "Problems with web service. Details: " & exc.ToString
             End If

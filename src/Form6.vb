@@ -17,7 +17,7 @@ Public Class Form6
             ' Forces a repaint now, because Form1.id() runs on the UI thread and the label and
             ' picture would otherwise stay undrawn until it returns.
             Me.Update()
-            Form1.id()
+            Form1.ImportCurrency()
             Select Case Form1.gp
                 Case "Euro"
                     ' Indexes 0 to 6 fill the seven fields in the same order for every currency;

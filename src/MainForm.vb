@@ -1,46 +1,12 @@
 Imports System.IO
 Imports System.Data.OleDb
 
-Partial Public Class MainForm
+Partial Public Class Form1
   Inherits System.Windows.Forms.Form
 
 
 #Region "Anotace fieldů"
-  Private fc As String
-  Private C31A0 As Boolean
   Private fd As Boolean
-#End Region
-
-#Region "Anotace publicfieldů"
-
-  Public fo As DataSet
-  Public fq As DataSet
-  Public fr As DataSet
-  Public C70AA As DataSet
-  Public fs As DataSet
-  Public ft As DataSet
-  Public fu As DataSet
-  Public fv As DataSet
-  Public gc As String
-  Public gd As OleDb.OleDbDataAdapter
-  Public gf As OleDb.OleDbDataAdapter
-  Public gg As OleDb.OleDbDataAdapter
-  Public B70AA As OleDb.OleDbDataAdapter
-  Public gh As OleDb.OleDbDataAdapter
-  Public gi As OleDb.OleDbDataAdapter
-  Public gj As OleDb.OleDbDataAdapter
-  Public gk As OleDb.OleDbDataAdapter
-  Public gl As OleDb.OleDbConnection
-  Public gp As String
-  Public B5AAA As String
-#End Region
-
-#Region "Deklarace Pomocne"
-  Private C61A0 As Integer
-  Private ha As Boolean
-  Private hm As Integer
-  Private C81A0 As Integer
-  Private hn As Boolean
 #End Region
 
   Private Sub ib(ByVal sender As Object, ByVal e As System.EventArgs) Handles B0AAA.Click
@@ -396,7 +362,7 @@ Partial Public Class MainForm
 
       fsp.Text = total.ToString("N")
 
-      AddHandler fwi.DrawItem, AddressOf iv
+      AddHandler fwi.DrawItem, AddressOf DueList_DrawItem
 
       AddHandler fwc.DrawItem, AddressOf jn
 

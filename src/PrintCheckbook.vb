@@ -17,52 +17,52 @@ Public Class PrintCheckbook
         Dim cryRpt2 As New ExchDataReport
         Dim cryRpt3 As New StockReport1
 
-        If Form1.PrintReport = True Then
+        If Form1.he = True Then
 
-            cryRpt.SetDataSource(Form1.DS.Tables(Form1.SelectedTab))
+            cryRpt.SetDataSource(Form1.fo.Tables(Form1.gc))
 
             CrystalReportViewer1.ReportSource = cryRpt
 
         ElseIf USDExchData.PrintUSD = True Then
 
             ' The one exchange report serves every currency; only the table name changes.
-            cryRpt2.SetDataSource(Form1.USDExchDS.Tables("USDExchanges"))
+            cryRpt2.SetDataSource(Form1.fv.Tables("USDExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintMXN = True Then
 
-            cryRpt2.SetDataSource(Form1.MXNExchDS.Tables("MXNExchanges"))
+            cryRpt2.SetDataSource(Form1.fu.Tables("MXNExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintJPY = True Then
 
-            cryRpt2.SetDataSource(Form1.JPYExchDS.Tables("JPYExchanges"))
+            cryRpt2.SetDataSource(Form1.ft.Tables("JPYExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintAUD = True Then
 
-            cryRpt2.SetDataSource(Form1.AUDExchDS.Tables("AUDExchanges"))
+            cryRpt2.SetDataSource(Form1.fs.Tables("AUDExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintCAD = True Then
 
-            cryRpt2.SetDataSource(Form1.CADExchDS.Tables("CADExchanges"))
+            cryRpt2.SetDataSource(Form1.C70AA.Tables("CADExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintGBP = True Then
 
-            cryRpt2.SetDataSource(Form1.GBPExchDS.Tables("GBPExchanges"))
+            cryRpt2.SetDataSource(Form1.fr.Tables("GBPExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintEUR = True Then
 
-            cryRpt2.SetDataSource(Form1.EURExchDS.Tables("ExchangeRates"))
+            cryRpt2.SetDataSource(Form1.fq.Tables("ExchangeRates"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports MySql.Data.MySqlClient
 Imports System.Text.RegularExpressions
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region " Global Variables "

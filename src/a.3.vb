@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Text.RegularExpressions
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region " Variables "

@@ -4,7 +4,7 @@ Imports CrystalDecisions.Shared
 Imports System.Text.RegularExpressions
 Imports System.IO
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim fb As String
@@ -478,7 +478,7 @@ Partial Public Class a
 
     Private Sub C7AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseDoubleClick
         ' A double-click on the table list runs iz with the same arguments.
-        iz(e, o)
+        OpenTable_Click(e, o)
     End Sub
 
     Private Sub jv(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseUp

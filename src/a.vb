@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.IO
 
-Partial Public Class a
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -327,7 +327,7 @@ cont1:
                     gp = fuh.Text
                     ftq.Text = fuh.Text
 
-                    ie()
+                    ResetCurrency()
                 Else
 
                     ge = New OleDb.OleDbDataAdapter(FG04A.byg, gl)
@@ -338,7 +338,7 @@ cont1:
                     gp = fp.Tables(FG04A.byk).Rows.Item(0).ItemArray(0).ToString
                     fuh.Text = gp
                     ftq.Text = gp
-                    ie()
+                    ResetCurrency()
                 End If
 
                 If ho Then
@@ -349,7 +349,7 @@ cont1:
                     ' This reads row 0, so an empty table goes to the general catch. When the
                     ' value equals FG04A.byo, kb runs with the Load arguments.
                     If fw.Tables(FG04A.CH0AA).Rows.Item(0).ItemArray(0).ToString = FG04A.byo Then
-                        kb(e, o)
+                        CheckForUpdates(e, o)
                         ho = False
                     End If
                 Else
@@ -605,19 +605,19 @@ cont1:
     Private fl As String
     Public fm As String
     Public fn As DataTable
-    Private fp As DataSet
-    Public fq As DataSet
-    Public fr As DataSet
-    Public C70AA As DataSet
-    Public fs As DataSet
-    Public ft As DataSet
-    Public fu As DataSet
-    Public fv As DataSet
-    Public fw As DataSet
+    Private fp As New DataSet
+    Public fq As New DataSet
+    Public fr As New DataSet
+    Public C70AA As New DataSet
+    Public fs As New DataSet
+    Public ft As New DataSet
+    Public fu As New DataSet
+    Public fv As New DataSet
+    Public fw As New DataSet
     Public fx As OleDb.OleDbDataAdapter
-    Public fy As DataSet
+    Public fy As New DataSet
     Public fz As OleDb.OleDbDataAdapter
-    Public ga As DataSet
+    Public ga As New DataSet
     Public gb As OleDb.OleDbDataAdapter
     Private ge As OleDb.OleDbDataAdapter
     Public gf As OleDb.OleDbDataAdapter
@@ -631,21 +631,21 @@ cont1:
     ''' gl and the DataSets are used in Load without being created there, so they must exist before
     ''' Load runs.
     ''' </summary>
-    Public gl As OleDb.OleDbConnection
+    Public gl As New OleDb.OleDbConnection
     Public gm As String
     Private gn As String
     Public gp As String
     ''' <summary>
     ''' Load writes indexes 0 to 6 of these arrays.
     ''' </summary>
-    Public gr() As Double
-    Public gs() As Double
-    Public gt() As Double
-    Public gu() As Double
-    Public B2AAA() As Double
-    Public gv() As Double
-    Public gw() As Double
-    Public gy() As Double
+    Public gr(7) As Double
+    Public gs(7) As Double
+    Public gt(7) As Double
+    Public gu(7) As Double
+    Public B2AAA(7) As Double
+    Public gv(7) As Double
+    Public gw(7) As Double
+    Public gy(7) As Double
     Private gz As Integer
     Private C61A0 As Integer
     Private hc As Boolean

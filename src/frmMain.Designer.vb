@@ -1,69 +1,69 @@
-Partial Class frmMain
+Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents sepMenu1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mnuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fuc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fud As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblCaption1 As System.Windows.Forms.Label
-    Friend WithEvents lblCaption2 As System.Windows.Forms.Label
-    Friend WithEvents lstItems1 As System.Windows.Forms.ListBox
+    Friend WithEvents C4AAA As System.Windows.Forms.Label
+    Friend WithEvents fue As System.Windows.Forms.ListBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents lblStatus1 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fuh As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus4 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fuj As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus6 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus7 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ful As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus8 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus9 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fun As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus10 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus11 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fup As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus12 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus13 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fur As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus14 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus15 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fut As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus16 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents lblStatus17 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents fuv As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus18 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus19 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents mnuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents btnAction1 As System.Windows.Forms.Button
-    Friend WithEvents btnAction2 As System.Windows.Forms.Button
-    Friend WithEvents txtInput As System.Windows.Forms.TextBox
-    Friend WithEvents lstItems2 As System.Windows.Forms.ListBox
-    Friend WithEvents grpBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents fuy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fuz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fva As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents C60AA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvb As System.Windows.Forms.Button
+    Friend WithEvents fvc As System.Windows.Forms.Button
+    Friend WithEvents fvd As System.Windows.Forms.TextBox
+    Friend WithEvents fve As System.Windows.Forms.ListBox
+    Friend WithEvents fvf As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents grpBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents fvh As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox4 As System.Windows.Forms.GroupBox
-    Friend WithEvents grpBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents fvj As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox6 As System.Windows.Forms.GroupBox
-    Friend WithEvents mnuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tmrMain As System.Windows.Forms.Timer
-    Friend WithEvents mnuItem11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents dlgOpenFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents fvl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BD0AA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvo As System.Windows.Forms.Timer
+    Friend WithEvents fvp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvq As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvr As System.Windows.Forms.OpenFileDialog
     Friend WithEvents mnuItem13 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem16 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem17 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fvx As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuItem19 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem20 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem21 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem22 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuItem23 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lstItems3 As System.Windows.Forms.ListBox
+    Friend WithEvents fvz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BC0AA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwc As System.Windows.Forms.ListBox
     Friend WithEvents lblCaption3 As System.Windows.Forms.Label
     Friend WithEvents lblCaption4 As System.Windows.Forms.Label
     Friend WithEvents lblCaption5 As System.Windows.Forms.Label
-    Friend WithEvents lstItems4 As System.Windows.Forms.ListBox
+    Friend WithEvents fwf As System.Windows.Forms.ListBox
     Friend WithEvents lblCaption6 As System.Windows.Forms.Label
 End Class

@@ -1,32 +1,32 @@
 Imports System.Data.OleDb, System.IO
 
-Partial Public Class frmMain
+Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lvwActiveCheckbook As System.Windows.Forms.ListBox
+    Friend WithEvents fwh As System.Windows.Forms.ListBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents lvwLoanAccounts As System.Windows.Forms.ListBox
-    Friend WithEvents gbxNotes As System.Windows.Forms.GroupBox
-    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
-    Friend WithEvents CMsNotes As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents mnuSaveNotes As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NNotes As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents mnuBackupDBNow As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuChartSearch As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tmrAuxDB As System.Windows.Forms.Timer
-    Friend WithEvents mnuPrintAuxDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwi As System.Windows.Forms.ListBox
+    Friend WithEvents fwj As System.Windows.Forms.GroupBox
+    Friend WithEvents fwk As System.Windows.Forms.TextBox
+    Friend WithEvents fwl As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents C5AAA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwm As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents fwn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwp As System.Windows.Forms.Timer
+    Friend WithEvents fwq As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsslCount As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tsslReconDate As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents mnuPrintCheckbook As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuPrintLoans As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lvwAgiOffsets As System.Windows.Forms.ListBox
+    Friend WithEvents fws As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents B71AA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BAAAA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwt As System.Windows.Forms.ListBox
     Friend WithEvents lblAgiOffsets As System.Windows.Forms.Label
-    Friend WithEvents mnuReconciliation As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuTrackedReportsSummary As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuPrintLoans2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuReconciliation2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents C50AA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fww As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwx As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents sep6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents mnuTrackedReportsSummary2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fwz As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents sep8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents sep4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tmrAutoBackup As System.Windows.Forms.Timer
