@@ -31,9 +31,6 @@ Partial Public Class Form1
     Friend WithEvents sep4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tmrAutoBackup As System.Windows.Forms.Timer
 
-    Dim sCurrentDBFile As String
-    Public sAuxDBFile As String
-    Public gdbCheckBook As OleDbConnection
 #Region " Form Load "
 
     ''' <summary>
@@ -42,17 +39,17 @@ Partial Public Class Form1
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Any failure skips the remaining steps, so the files may stay visible.
         Try
-            ' Runs before the file calls because relative paths in sAuxDBFile resolve against the
+            ' Runs before the file calls because relative paths in fm resolve against the
             ' current directory.
-            If Directory.GetCurrentDirectory() <> sCurrentDBFile Then
-                Directory.SetCurrentDirectory(sCurrentDBFile)
+            If Directory.GetCurrentDirectory() <> ez Then
+                Directory.SetCurrentDirectory(ez)
             End If
             ' If the connection was never created, this throws and the files are not hidden.
-            gdbCheckBook.Close()
+            gl.Close()
             ' SetAttributes replaces the whole attribute set, so flags such as ReadOnly or Archive
             ' are cleared and only Hidden remains.
-            File.SetAttributes(sAuxDBFile, FileAttributes.Hidden)
-            File.SetAttributes(sCurrentDBFile, FileAttributes.Hidden)
+            File.SetAttributes(fm, FileAttributes.Hidden)
+            File.SetAttributes(ez, FileAttributes.Hidden)
         Catch ex As Exception
 
         End Try
