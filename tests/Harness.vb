@@ -1,0 +1,89 @@
+Imports System.Data.Common
+Imports System.IO
+
+''' <summary>
+''' What the tests share. Load builds Form1's connection text from hidden strings, so a test begins
+''' behind it: it opens Form1's one connection (gl) on a fresh database of its own, as Load would
+''' after the login, and then drives a job through the program's own code.
+''' </summary>
+Friend Module Harness
+
+    Friend ReadOnly Property Main As WindowsApplication1.Form1
+        Get
+            Return WindowsApplication1.My.MyProject.Forms.Form1
+        End Get
+    End Property
+
+    ''' <summary>Creates a database with a password in a new folder and opens Form1's connection on it.</summary>
+    Friend Function OpenTestDatabase() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "checkbook-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Directory.SetCurrentDirectory(folder)
+        Dim file = Path.Combine(folder, "test.mdb")
+        Dim text = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file & ";Jet OLEDB:Database Password=pw;"
+        Dim cat As New ADOX.Catalog
+        cat.Create(text)
+        If Main.gl.State <> ConnectionState.Closed Then Main.gl.Close()
+        Main.gl.ConnectionString = text
+        Main.gl.Open()
+        Main.fm = file
+        Main.gm = "pw"
+        Return file
+    End Function
+
+    ''' <summary>Runs SQL on Form1's connection, e.g. to create the tables a job reads.</summary>
+    Friend Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
+        Dim cmd As DbCommand = Main.gl.CreateCommand()
+        cmd.CommandText = sql
+        For Each v In values
+            Dim p = cmd.CreateParameter()
+            p.Value = v
+            cmd.Parameters.Add(p)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>Reads a whole table through Form1's connection.</summary>
+    Friend Function Query(ByVal sql As String) As DataTable
+        Dim cmd As DbCommand = Main.gl.CreateCommand()
+        cmd.CommandText = sql
+        Dim table As New DataTable
+        table.Load(cmd.ExecuteReader())
+        Return table
+    End Function
+
+    ''' <summary>
+    ''' Runs an action while answering each modal dialog it opens (message boxes, input forms):
+    ''' answer gets the dialog and closes it. Returns the texts of the dialogs in order.
+    ''' </summary>
+    Friend Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        Dim handled As New HashSet(Of Form)
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                                           handled.Add(f)
+                                           seen.Add(f.Text & ": " & DialogText(f))
+                                           If answer IsNot Nothing Then answer(f) Else f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ' A message box draws its text itself (Mono keeps it in a private field); other dialogs show it in controls.
+    Private Function DialogText(ByVal f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field IsNot Nothing Then Return CStr(field.GetValue(f))
+        Return String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+    End Function
+
+End Module
