@@ -1,0 +1,112 @@
+Imports System.IO
+Imports WindowsApplication1
+
+''' <summary>
+''' The start, as My.Application runs it: Form1's default instance is shown and its Load checks the
+''' registration, shows the reg popup and the login, and stops at the hidden connection text. Each
+''' test runs on a thread of its own (default instances are per thread, and Load's
+''' Application.ExitThread ends only that thread's forms).
+''' </summary>
+Public Class MainFormTests
+
+    Private Shared Sub OnOwnThread(ByVal action As Action)
+        Dim err As Exception = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              err = ex
+                                          End Try
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If err IsNot Nothing Then Throw New Exception("failed on the test's thread", err)
+    End Sub
+
+    ' Shows Form1 and answers the start's dialogs: the reg popup (waiting for its OK when asked),
+    ' the login (OK or Cancel) and the message boxes. Returns the dialogs' texts.
+    Private Shared Function Start(ByVal login As Boolean, Optional ByVal waitForPopup As Boolean = False, Optional ByVal user As String = "tester") As List(Of String)
+        Return WithDialogs(Sub() Main.Show(),
+            Sub(f)
+                If TypeOf f Is RegPopup Then
+                    Dim popup = DirectCast(f, RegPopup)
+                    Assert.False(popup.Button1.Enabled)
+                    ' Only the start's own test waits the popup's 10 s.
+                    If Not waitForPopup Then popup.Timer1.Interval = 1
+                    Dim poll As New Timer With {.Interval = 200}
+                    AddHandler poll.Tick, Sub()
+                                              If popup.Button1.Enabled Then poll.Stop() : popup.Button1.PerformClick()
+                                          End Sub
+                    poll.Start()
+                ElseIf TypeOf f Is LoginForm1 Then
+                    Dim lg = DirectCast(f, LoginForm1)
+                    lg.UsernameTextBox.Text = user
+                    lg.PasswordTextBox.Text = "pw"
+                    If login Then lg.OK.PerformClick() Else lg.Cancel.PerformClick()
+                Else
+                    f.Close()
+                End If
+            End Sub)
+    End Function
+
+    ' Shown opens the options, which read the settings that Load would have filled from the
+    ' user's database; the hidden connection text leaves them empty, so the test gives them.
+    Private Shared Sub GiveSettings()
+        Main.fw.Tables.Add("AutoUpdate")
+        Main.fy.Tables.Add("ExchDownload")
+        Main.ga.Tables.Add("StockDownload")
+    End Sub
+
+    <Fact>
+    Public Sub StartChecksTheRegistrationLogsInAndStopsAtTheHiddenConnectionText()
+        OnOwnThread(Sub()
+                        GiveSettings()
+                        Dim seen = Start(True, waitForPopup:=True)
+                        Assert.StartsWith("Please Register", seen(0))
+                        Assert.StartsWith("Login", seen(1))
+                        ' No registration: the licensed items are off and registering is on.
+                        For Each item In {Main.fvl, Main.fuz, Main.fvn, Main.fva, Main.fvm, Main.fta, Main.ftu, Main.BD0AA, Main.fvq, Main.fvu, Main.fwo}
+                            Assert.False(item.Enabled, item.Name)
+                        Next
+                        Assert.True(Main.fvp.Enabled)
+                        ' The user's folder is made from the login, and the database step stops at
+                        ' the hidden connection text.
+                        Assert.True(Directory.Exists(Application.StartupPath & "tester"))
+                        Assert.Equal(Drawing.Color.LightYellow, Main.frv.BackColor)
+                        Assert.True(Main.Visible)
+                        Assert.Equal(6, Main.frx.Items.Count)
+                        Main.Close()
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancellingTheLoginEndsTheProgram()
+        OnOwnThread(Sub()
+                        Dim seen = Start(False, user:="quitter")
+                        Assert.StartsWith("Login", seen(1))
+                        ' Load leaves before the user's folder and database (under My.Application its
+                        ' Application.ExitThread then ends the program's message loop).
+                        Assert.False(Directory.Exists(Application.StartupPath & "quitter"))
+                        Assert.Null(Main.gm)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheExitItemsCloseTheWindowThroughFormClosing()
+        For Each exitItem As Func(Of ToolStripMenuItem) In {Function() Main.fth, Function() Main.B8AAA}
+            OnOwnThread(Sub()
+                            GiveSettings()
+                            Start(True)
+                            Dim file = OpenTestDatabase()
+                            IO.File.SetAttributes(file, FileAttributes.ReadOnly)
+                            exitItem().PerformClick()
+                            ' FormClosing closed the connection and reset the file's attributes.
+                            Assert.Equal(ConnectionState.Closed, Main.gl.State)
+                            Assert.False(IO.File.GetAttributes(file).HasFlag(FileAttributes.ReadOnly))
+                            Assert.False(Main.Visible)
+                        End Sub)
+        Next
+    End Sub
+
+End Class
