@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Public Class Stocks
 
     ' PrintCheckbook shows StockReport1 over MyStockDataSet.Tables(StockName) while PrintStocks is True.
@@ -64,7 +63,7 @@ Public Class Stocks
     End Sub
 
     Private Sub ShowStock()
-        Dim da As New OleDbDataAdapter("SELECT * FROM " & StockName & "", Form1.gl)
+        Dim da As New OleDb.OleDbDataAdapter("SELECT * FROM " & StockName & "", Form1.gl)
         MyStockDataSet.Clear()
         da.Fill(MyStockDataSet, StockName)
         DataGridView1.DataSource = MyStockDataSet.Tables(StockName)

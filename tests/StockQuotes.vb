@@ -1,14 +1,12 @@
-Imports WindowsApplication1
-
 ''' <summary>
 ''' The Stocks form and StockLoad on a test database, quotes from the service stand-in's quotes.txt.
 ''' </summary>
 Public Class StockQuotes
 
-    Private Function OpenStocks(ByVal ParamArray symbols() As String) As Stocks
+    Private Function OpenStocks(ByVal ParamArray symbols() As String) As WindowsApplication1.Stocks
         OpenTestDatabase()
         WindowsApplication1.My.MySettings.Default("CheckBook_net_webservicex_www_StockQuote") = StartServiceStandIn() & "stockquote.asmx"
-        Dim form As New Stocks
+        Dim form As New WindowsApplication1.Stocks
         form.Show()
         For Each symbol In symbols
             form.TextBox1.Text = symbol
@@ -19,7 +17,7 @@ Public Class StockQuotes
 
     ' Clicks a button; the message boxes it opens are closed, StockLoad's own screen runs its course.
     Private Function Click(ByVal button As Button) As List(Of String)
-        Return WithDialogs(AddressOf button.PerformClick, Sub(f) If Not TypeOf f Is StockLoad Then f.Close())
+        Return WithDialogs(AddressOf button.PerformClick, Sub(f) If Not TypeOf f Is WindowsApplication1.StockLoad Then f.Close())
     End Function
 
     Private Function Rows(ByVal table As String) As DataRowCollection
@@ -74,12 +72,12 @@ Public Class StockQuotes
             Dim printed As DataTable = Nothing
             WithDialogs(AddressOf form.Button3.PerformClick,
                         Sub(f)
-                            printed = CType(f, PrintCheckbook).CrystalReportViewer1.Controls.OfType(Of DataGridView).Single().DataSource
+                            printed = CType(f, WindowsApplication1.PrintCheckbook).CrystalReportViewer1.Controls.OfType(Of DataGridView).Single().DataSource
                             f.Close()
                         End Sub)
             Assert.Equal("T_stocks", printed.TableName)
             Assert.Equal("17.19", printed.Rows.Cast(Of DataRow).Single()("Last"))
-            Assert.False(Stocks.PrintStocks)
+            Assert.False(WindowsApplication1.Stocks.PrintStocks)
         End Using
     End Sub
 
