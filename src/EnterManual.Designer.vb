@@ -80,6 +80,7 @@ Partial Class EnterManual
         '
         Me.EURAmount.DecimalPlaces = 4
         Me.EURAmount.Location = New System.Drawing.Point(12, 98)
+        Me.EURAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.EURAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.EURAmount.Name = "EURAmount"
         Me.EURAmount.Size = New System.Drawing.Size(120, 20)
@@ -90,6 +91,7 @@ Partial Class EnterManual
         '
         Me.GBPAmount.DecimalPlaces = 4
         Me.GBPAmount.Location = New System.Drawing.Point(138, 98)
+        Me.GBPAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.GBPAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.GBPAmount.Name = "GBPAmount"
         Me.GBPAmount.Size = New System.Drawing.Size(120, 20)
@@ -100,6 +102,7 @@ Partial Class EnterManual
         '
         Me.CADAmount.DecimalPlaces = 4
         Me.CADAmount.Location = New System.Drawing.Point(264, 98)
+        Me.CADAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.CADAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.CADAmount.Name = "CADAmount"
         Me.CADAmount.Size = New System.Drawing.Size(120, 20)
@@ -110,6 +113,7 @@ Partial Class EnterManual
         '
         Me.AUDAmount.DecimalPlaces = 4
         Me.AUDAmount.Location = New System.Drawing.Point(399, 98)
+        Me.AUDAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.AUDAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.AUDAmount.Name = "AUDAmount"
         Me.AUDAmount.Size = New System.Drawing.Size(120, 20)
@@ -120,6 +124,7 @@ Partial Class EnterManual
         '
         Me.JPYAmount.DecimalPlaces = 4
         Me.JPYAmount.Location = New System.Drawing.Point(525, 98)
+        Me.JPYAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.JPYAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.JPYAmount.Name = "JPYAmount"
         Me.JPYAmount.Size = New System.Drawing.Size(120, 20)
@@ -130,6 +135,7 @@ Partial Class EnterManual
         '
         Me.USDAmount.DecimalPlaces = 4
         Me.USDAmount.Location = New System.Drawing.Point(777, 98)
+        Me.USDAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.USDAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.USDAmount.Name = "USDAmount"
         Me.USDAmount.Size = New System.Drawing.Size(120, 20)
@@ -140,6 +146,7 @@ Partial Class EnterManual
         '
         Me.MXNAmount.DecimalPlaces = 4
         Me.MXNAmount.Location = New System.Drawing.Point(651, 98)
+        Me.MXNAmount.Maximum = New Decimal(New Integer() {100000, 0, 0, 0})
         Me.MXNAmount.Minimum = New Decimal(New Integer() {1, 0, 0, 262144})
         Me.MXNAmount.Name = "MXNAmount"
         Me.MXNAmount.Size = New System.Drawing.Size(120, 20)

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Partial Public Class FG04A
+Partial Public Class Form1
     Inherits Form
 
     ''' <summary>
@@ -8,7 +8,16 @@ Partial Public Class FG04A
     ''' per calendar day. It then shows the row for the base chosen in strBzrat. It only runs when
     ''' chNewDB is True; otherwise it just flags that a save is needed.
     ''' </summary>
-    Private Sub AppendRateRecord()
+    Private Sub DBGTables()
+        ' Form1's own members under the names this routine uses (as ImportCurrency has them).
+        Dim cnAccess As OleDbConnection = gl, AccessFile As String = fm, AccessPassword As String = gm
+        Dim chNewDB As Boolean = Yes_No, valMySql As Boolean = hd, strBzrat As String = gp
+        ' fCN: the rates EnterManual took; then EUR, GBP, CAD, AUD, JPY, MXN and USD based rates.
+        Dim fCN() As Double = gy, FloatCn() As Double = gs, FloatCn6() As Double = gt, B7AAA() As Double = gu, B8AAA() As Double = gv, B9AAA() As Double = gw, B10AAA() As Double = gr
+        Dim gBindRate As DataSet = fq, gDesignById As DataSet = fr, gDDesignByPs As DataSet = C70AA, gDesignByPd As DataSet = fs, gBuildById As DataSet = ft, gBuildByPs As DataSet = fu, gBuildByPd As DataSet = fv
+        Dim txtOhRate As ToolStripStatusLabel = fuj, txtCnRate As ToolStripStatusLabel = ful, txtDeRate As ToolStripStatusLabel = fun, txtPsRate As ToolStripStatusLabel = fup, txtPeRate As ToolStripStatusLabel = fur, txtPdRate As ToolStripStatusLabel = fut, txtCmRate As ToolStripStatusLabel = fuv
+        ' Each adapter, once made, is kept as Form1's gf, gg, B70AA, gh, gi, gj, gk.
+        Dim AdaptergvBindRate, AdapterDesignByid, AdapterDesignByPs, AdapterDesignByPd, AdapterBuildById, AdapterBuildByPs, AdapterBuildByPd As OleDbDataAdapter
 
         Try
             ' When chNewDB is False nothing is read or written. chSaveNeeded is raised and the
@@ -203,6 +212,7 @@ Partial Public Class FG04A
                 MyDB = Nothing
                 ' command add
                 AdaptergvBindRate = New OleDbDataAdapter(sgvBindRate, cnAccess)
+                gf = AdaptergvBindRate
                 gBindRate.Clear()
                 AdaptergvBindRate.Fill(gBindRate, DesignRateTable)
                 Dim GLcommand As New OleDbCommand
@@ -248,6 +258,7 @@ Partial Public Class FG04A
                 ' Existing file: reuse today's stored rates if a row for today is already there.
                 ' Otherwise store fCN as today's rates.
                 AdaptergvBindRate = New OleDbDataAdapter(sgvBdRtN, cnAccess)
+                gf = AdaptergvBindRate
                 gBindRate.Clear()
                 AdaptergvBindRate.Fill(gBindRate, DesignRateTable)
                 Dim DateRecord As String = ""
@@ -339,6 +350,7 @@ Partial Public Class FG04A
 
             ' command add
             AdapterDesignByid = New OleDbDataAdapter(sgvDesignById, cnAccess)
+            gg = AdapterDesignByid
             ' Every derived table follows the same once-a-day rule. Fill it, then insert today's
             ' row only if no row for today already exists.
             gDesignById.Clear()
@@ -413,6 +425,7 @@ Partial Public Class FG04A
 
             ' Same once-a-day insert as above, this time with the B2AAA values.
             AdapterDesignByPs = New OleDbDataAdapter(sgvDesignByPs, cnAccess)
+            B70AA = AdapterDesignByPs
             gDDesignByPs.Clear()
             AdapterDesignByPs.Fill(gDDesignByPs, DesignByPs)
 
@@ -481,6 +494,7 @@ Partial Public Class FG04A
 
             ' Same once-a-day insert, this time with the B7AAA values.
             AdapterDesignByPd = New OleDbDataAdapter(sgvDesignByPd, cnAccess)
+            gh = AdapterDesignByPd
             gDesignByPd.Clear()
             AdapterDesignByPd.Fill(gDesignByPd, DesignByPd)
             If gDesignByPd.Tables(DesignByPd).Rows.Count = 1 Then
@@ -546,6 +560,7 @@ Partial Public Class FG04A
             B8AAA(6) = (FloatCn(6) / FloatCn(4)).ToString(fne1)
             ' Same once-a-day insert, this time with the B8AAA values.
             AdapterBuildById = New OleDbDataAdapter(sgvBuildById, cnAccess)
+            gi = AdapterBuildById
             gBuildById.Clear()
             AdapterBuildById.Fill(gBuildById, BuildById)
 
@@ -611,6 +626,7 @@ Partial Public Class FG04A
             B9AAA(6) = (FloatCn(6) / FloatCn(5)).ToString(fne1)
             ' Same once-a-day insert, this time with the B9AAA values.
             AdapterBuildByPs = New OleDbDataAdapter(sgvBuildByPs, cnAccess)
+            gj = AdapterBuildByPs
             gBuildByPs.Clear()
             AdapterBuildByPs.Fill(gBuildByPs, BuildByPs)
 
@@ -680,6 +696,7 @@ Partial Public Class FG04A
             B10AAA(6) = 1
             ' Same once-a-day insert, this time with the B10AAA values.
             AdapterBuildByPd = New OleDbDataAdapter(sgvBuildByPd, cnAccess)
+            gk = AdapterBuildByPd
             gBuildByPd.Clear()
             AdapterBuildByPd.Fill(gBuildByPd, BuildByPd)
             If gBuildByPd.Tables(BuildByPd).Rows.Count = 1 Then
@@ -813,7 +830,7 @@ Partial Public Class FG04A
             ' Raising chSaveNeeded makes the next call through the chNewDB check prompt for a save
             ' again.
             chSaveNeeded = True
-            ShowRd()
+            FillCombo()
             ' The LightYellow grid and the exception text in gvBindRate mark the failure until the
             ' next successful run resets the colour to White.
             Me.gvBindRate.BackColor = Color.LightYellow
@@ -824,5 +841,52 @@ Partial Public Class FG04A
         End Try
 
     End Sub
+
+    ' Form1's members that the lines above name with Me.
+    Private ReadOnly Property gvBindRate As TextBox
+        Get
+            Return frv
+        End Get
+    End Property
+
+    Private ReadOnly Property lbRateDate As ToolStripStatusLabel
+        Get
+            Return fws
+        End Get
+    End Property
+
+    ' The flag ImportCurrency calls ratesFlag.
+    Private Property chSaveNeeded As Boolean
+        Get
+            Return ratesFlag
+        End Get
+        Set(ByVal value As Boolean)
+            ratesFlag = value
+        End Set
+    End Property
+
+    ' The hidden texts DBGTables names (connection text parts, SQL, table, column and currency
+    ' names, the number format, messages). Like FG04A's, they are declared without text, so this
+    ' routine stops where it first needs one.
+    Private strProvider, strJetOLEDB, sgvBindRate, sgvBdRtN, sgvDesignById, sgvDesignByPs, sgvDesignByPd, sgvBuildById, sgvBuildByPs, sgvBuildByPd As String
+    Private strADgvRate, strADgvRdSQL, strADgvRate17, strADvgB, strADvgU, strADgBzRate, strADBvU As String
+    Private stblDesignRate, stblDesignById, stblDesignByPs, stblDesignByPd, stblBuildById, stblBuildByPs, stblBuildByPd As String
+    Private DesignRateTable, DesignRate, DesignById, DesignByPs, DesignByPd, BuildById, BuildByPs, BuildByPd As String
+    Private tbsDesignRate, tbsDesignById, tbsDesignByPs, tbsDesignByPd, tbsBuildById, tbsBuildByPs, tbsBuildByPd As String
+    Private sfldOhRate, sCN_Rate, sDE_Rate, sPS_Rate, sPE_Rate, sPD_Rate, sCM_Rate, sUS_Rate As String
+    Private sfldBzRate, sB_Rate, sC_Rate, sD_Rate, sE_Rate, sF_Rate, sG_Rate, sH_Rate As String
+    Private sfldD4, sfldB5, sfldC5, sfldD5, sfldE5, sfldF5, sfldG5, sfldH5 As String
+    Private sfldD5_, sfldB6, sfldC6, sfldD6, sfldE6, sfldF6, sfldG6, sfldH6 As String
+    Private sfldBzRate17, sB_Rate17, sC_Rate17, sD_Rate17, sE_Rate17, sF_Rate17, sG_Rate17, sH_Rate17 As String
+    Private sfldD10, sfldB11, sfldC11, sfldD11, sfldE11, sfldF11, sfldG11, sfldH11 As String
+    Private sfldD11_, sfldB12, sfldC12, sfldD12, sfldE12, sfldF12, sfldG12, sfldH12 As String
+    Private sRate_Date, sRateA, sRateB, sRateC, sRateD, sRateE, sRateF, sRateG As String
+    Private sRate_Dated, sRateAd, sRateBd, sRateCd, sRateDd, sRateEd, sRateFd, sRateGd As String
+    Private sRate_Date17, sRateA17, sRateB17, sRateC17, sRateD17, sRateE17, sRateF17, sRateG17 As String
+    Private sRate_Date4, sRateB5, sRateC5, sRateD5, sRateE5, sRateF5, sRateG5, sRateH5 As String
+    Private sRate_Date6, sRateD5j, sRateE5j, sRateF5j, sRateG5j, sRateH5j, sRateI5j, sRateJ5j As String
+    Private sRate_Date11, sRateB11, sRateC11, sRateD11, sRateE11, sRateF11, sRateG11, sRateH11 As String
+    Private sRateD11j, sRateE11j, sRateF11j, sRateG11j, sRateH11j, sRateI11j, sRateJ11j As String
+    Private fcAcurText, fbBz0, fbBz1, fbBz2, fbBz3, fbBz4, fbBz5, fne1, fne2, fne4, msgSaveChange, msgErrAddRecTime As String
 
 End Class

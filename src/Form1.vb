@@ -16,14 +16,16 @@ Partial Public Class Form1
     Sub ImportCurrency()
         ' Form1's own members under the names this routine uses.
         Dim Cnt As OleDb.OleDbConnection = gl
-        Dim CachedPath As String = FG04A.BE0AA + fm
-        Dim CachedPw As String = FG04A.CE0AA + gm
+        ' Form1's connection text (Load builds it from hidden parts) in its two parts: up to the
+        ' database path fm, and the rest, with the password gm.
+        Dim CachedPath As String = gl.ConnectionString.Substring(0, gl.ConnectionString.IndexOf(fm) + fm.Length)
+        Dim CachedPw As String = gl.ConnectionString.Substring(CachedPath.Length)
         Dim MainForm As TextBox = frv
         Dim AddForeignExchange As ToolStripStatusLabel = fws
         Dim dt As DataSet = fq, dt2 As DataSet = fr, dt3 As DataSet = C70AA, dt4 As DataSet = fs, dt5 As DataSet = ft, dt6 As DataSet = fu, dt7 As DataSet = fv
         Dim Rates() As Double = gs, Rates2() As Double = gt, Rates3() As Double = B2AAA, Rates4() As Double = gu, Rates5() As Double = gv, Rates6() As Double = gw, Rates7() As Double = gr
+        ' Each adapter, once made, is kept as Form1's gf, gg, B70AA, gh, gi, gj, gk (USDExchData uses them).
         Dim da, da2, da3, da4, da5, da6, da7 As OleDb.OleDbDataAdapter
-        Dim ratesFlag As Boolean
 
         ' A:EUR,B:GBP,C:CAD,D:AUD,E:JPY,F:MXN,G:USD
         ' 7 foreign currency: GBP,CAD,AUD,JPY,MXN,USD + EUR
@@ -68,7 +70,7 @@ Partial Public Class Form1
                 cat.ActiveConnection = con
 
                 ' Define "EURGBP" (raw)
-                tbl.Name = "EUR.GBP"
+                tbl.Name = "ExchangeRates"
                 ' The table is tied to the catalog before its columns are added, so
                 ' provider-specific column properties can be used.
                 tbl.ParentCatalog = cat
@@ -77,92 +79,92 @@ Partial Public Class Form1
                 tbl.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
                 tbl.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
-                tbl.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
+                tbl.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
+                tbl.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
+                tbl.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
+                tbl.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 ' Append creates the table in the database at once. It fails if a table of that
                 ' name already exists, and that failure lands in the general handler below.
                 cat.Tables.Append(tbl)
 
 
                 ' Define "GBPEUR" (inverted)
-                tbl2.Name = "GBP.EUR"
+                tbl2.Name = "GBPExchanges"
                 tbl2.ParentCatalog = cat
                 tbl2.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
                 tbl2.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl2.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
+                tbl2.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl2)
 
                 ' Define "EURCAD" (raw)
-                tbl3.Name = "EUR.CAD"
+                tbl3.Name = "CADExchanges"
                 tbl3.ParentCatalog = cat
                 tbl3.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl3.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
+                tbl3.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
                 tbl3.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
-                tbl3.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl3.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl3.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl3.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl3.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl3.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
+                tbl3.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
+                tbl3.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
+                tbl3.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl3)
 
                 ' Define "EURAUD" (raw)
-                tbl4.Name = "EUR.AUD"
+                tbl4.Name = "AUDExchanges"
                 tbl4.ParentCatalog = cat
                 tbl4.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl4.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
+                tbl4.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
+                tbl4.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
                 tbl4.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
-                tbl4.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl4.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl4.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl4.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl4.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl4.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
+                tbl4.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
+                tbl4.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl4)
 
                 ' Define "EURJPY" (raw)
-                tbl5.Name = "EUR.JPY"
+                tbl5.Name = "JPYExchanges"
                 tbl5.ParentCatalog = cat
                 tbl5.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl5.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
+                tbl5.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
+                tbl5.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
+                tbl5.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
                 tbl5.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
-                tbl5.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl5.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl5.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl5.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl5.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl5.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
+                tbl5.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl5)
 
                 ' "EURMXN" (raw)
-                tbl6.Name = "EUR.MXN"
+                tbl6.Name = "MXNExchanges"
                 tbl6.ParentCatalog = cat
                 tbl6.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl6.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
+                tbl6.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
+                tbl6.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
+                tbl6.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
+                tbl6.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
                 tbl6.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
-                tbl6.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl6.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl6.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl6.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl6.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
+                tbl6.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl6)
 
                 ' Define "EURUSD" (raw)
-                tbl7.Name = "EUR.USD"
+                tbl7.Name = "USDExchanges"
                 tbl7.ParentCatalog = cat
                 tbl7.Columns.Append("Date", ADOX.DataTypeEnum.adVarWChar)
                 tbl7.Columns.Append("EUR", ADOX.DataTypeEnum.adVarWChar)
+                tbl7.Columns.Append("GBP", ADOX.DataTypeEnum.adVarWChar)
+                tbl7.Columns.Append("CAD", ADOX.DataTypeEnum.adVarWChar)
+                tbl7.Columns.Append("AUD", ADOX.DataTypeEnum.adVarWChar)
+                tbl7.Columns.Append("JPY", ADOX.DataTypeEnum.adVarWChar)
+                tbl7.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
                 tbl7.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
-                tbl7.Columns.Append("Inv", ADOX.DataTypeEnum.adVarWChar)
-                tbl7.Columns.Append("Adj", ADOX.DataTypeEnum.adVarWChar)
-                tbl7.Columns.Append("Ded", ADOX.DataTypeEnum.adVarWChar)
-                tbl7.Columns.Append("Sal", ADOX.DataTypeEnum.adVarWChar)
-                tbl7.Columns.Append("Use", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl7)
 
                 ' Cnt is reopened here so the OLE DB adapters below can read the new tables.
@@ -177,21 +179,22 @@ Partial Public Class Form1
 
                 '== store rates into array
                 ' 1 Create a OLEdb interface with the table "Currency"
-                da = New OleDb.OleDbDataAdapter("", Cnt)
+                da = New OleDb.OleDbDataAdapter("SELECT * FROM ExchangeRates", Cnt)
+                gf = da
 
                 ' 2 Fill the EXISTING table with the data
                 dt.Clear()
                 ' Fill appends to whatever the data set already holds. It must therefore follow
                 ' the Clear above, or rows from an earlier run would be counted again in the row
                 ' checks below.
-                da.Fill(dt, "USD.GBP")
+                da.Fill(dt, "ExchangeRates")
                 '- create command reference
                 Dim update As New OleDbCommand
 
                 ' Get all rates, fill the rows and add it still flag to false
                 hd = True
 
-                Dim dr As DataRow = dt.Tables("EUR.GBP").NewRow
+                Dim dr As DataRow = dt.Tables("ExchangeRates").NewRow
                 ' EUR is the base currency, so its rate against itself is 1.
                 Rates(0) = 1
                 ' get EUR.GBP rate
@@ -219,7 +222,7 @@ Partial Public Class Form1
                 Rates(6) = CurrencyService.ConversionRate(Currency.EUR, Currency.USD).ToString("0.0000")
                 Form6.ProgressBar1.PerformStep()
 
-                dr.Item("Date1") = Date.Today.ToShortDateString
+                dr.Item("Date") = Date.Today.ToShortDateString
                 dr.Item("EUR") = Rates(0).ToString
                 dr.Item("GBP") = Rates(1).ToString
                 dr.Item("CAD") = Rates(2).ToString
@@ -231,10 +234,10 @@ Partial Public Class Form1
                 ' This shows which date the current rates belong to.
                 AddForeignExchange.Text = Date.Today.ToShortDateString
 
-                dt.Tables("USD.GBP").Rows.Add(dr)
+                dt.Tables("ExchangeRates").Rows.Add(dr)
 
                 ' create the Sql string if any data is different
-                update.CommandText = "INSERT INTO [USD.GBP] VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                update.CommandText = "INSERT INTO ExchangeRates VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                 ' The eight values fill the eight "?" marks in order: the date first, then the
                 ' seven rates.
                 SetInsertParameters(update, Rates)
@@ -246,51 +249,52 @@ Partial Public Class Form1
                 da.InsertCommand = update
 
                 '- Update data (only differences)
-                da.Update(dt, "USD.GBP")
+                da.Update(dt, "ExchangeRates")
 
             Else
                 'table already created
 
                 ' 1 Create a OLEdb interface with the table "Currency"
-                da = New OleDb.OleDbDataAdapter("", Cnt)
+                da = New OleDb.OleDbDataAdapter("SELECT * FROM ExchangeRates", Cnt)
+                gf = da
 
                 ' 2 Fill the EXISTING table with the data
                 dt.Clear()
-                da.Fill(dt, "USD.EUR")
+                da.Fill(dt, "ExchangeRates")
 
                 ' An empty lastdate means that no stored row carries today's date. It decides
                 ' below whether the service is called.
                 Dim lastdate = ""
 
-                If dt.Tables("EUR.GBP").Rows.Count = 1 Then
+                If dt.Tables("ExchangeRates").Rows.Count = 1 Then
                     ' The stored date is text, so this is a string match against today's short
                     ' date in the current culture. A row saved under another date format never
                     ' matches, and a second row for the same day is added.
-                    If dt.Tables("USD.GBP").Rows(0).Item(0) = Date.Today.ToShortDateString Then
-                        lastdate = dt.Tables("GBP.EUR").Rows(0).Item(0)
+                    If dt.Tables("ExchangeRates").Rows(0).Item(0) = Date.Today.ToShortDateString Then
+                        lastdate = dt.Tables("ExchangeRates").Rows(0).Item(0)
                         ' Stored text is read back into the rate array. It must convert to numbers
                         ' in the current culture, or the cross-rate divisions below fail.
-                        Rates(0) = dt.Tables("EUR.GBP").Rows(0).Item(1).ToString
-                        Rates(1) = dt.Tables("EUR.GBP").Rows(0).Item(2).ToString
-                        Rates(2) = dt.Tables("EUR.CAD").Rows(0).Item(3).ToString
-                        Rates(3) = dt.Tables("EUR.CAD").Rows(0).Item(4).ToString
-                        Rates(4) = dt.Tables("EUR.JPY").Rows(0).Item(5).ToString
-                        Rates(5) = dt.Tables("EUR.MXN").Rows(0).Item(6).ToString
-                        Rates(6) = dt.Tables("EUR.USD").Rows(0).Item(7).ToString
+                        Rates(0) = dt.Tables("ExchangeRates").Rows(0).Item(1).ToString
+                        Rates(1) = dt.Tables("ExchangeRates").Rows(0).Item(2).ToString
+                        Rates(2) = dt.Tables("ExchangeRates").Rows(0).Item(3).ToString
+                        Rates(3) = dt.Tables("ExchangeRates").Rows(0).Item(4).ToString
+                        Rates(4) = dt.Tables("ExchangeRates").Rows(0).Item(5).ToString
+                        Rates(5) = dt.Tables("ExchangeRates").Rows(0).Item(6).ToString
+                        Rates(6) = dt.Tables("ExchangeRates").Rows(0).Item(7).ToString
                         AddForeignExchange.Text = lastdate
                     End If
                 Else
                     ' Each match overwrites the rates, so the last row dated today wins.
-                    For i = 0 To dt.Tables("EUR.GBP").Rows.Count - 1
-                        If dt.Tables("EUR.GBP").Rows(i).Item(0) = Date.Today.ToShortDateString Then
-                            lastdate = dt.Tables("EUR.GBP").Rows(i).Item(0)
-                            Rates(0) = dt.Tables("EUR.GBP").Rows(i).Item(1).ToString
-                            Rates(1) = dt.Tables("EUR.GBP").Rows(i).Item(2).ToString
-                            Rates(2) = dt.Tables("EUR.CAD").Rows(i).Item(3).ToString
-                            Rates(3) = dt.Tables("EUR.CAD").Rows(i).Item(4).ToString
-                            Rates(4) = dt.Tables("EUR.JPY").Rows(i).Item(5).ToString
-                            Rates(5) = dt.Tables("EUR.MXN").Rows(i).Item(6).ToString
-                            Rates(6) = dt.Tables("EUR.USD").Rows(i).Item(7).ToString
+                    For i = 0 To dt.Tables("ExchangeRates").Rows.Count - 1
+                        If dt.Tables("ExchangeRates").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                            lastdate = dt.Tables("ExchangeRates").Rows(i).Item(0)
+                            Rates(0) = dt.Tables("ExchangeRates").Rows(i).Item(1).ToString
+                            Rates(1) = dt.Tables("ExchangeRates").Rows(i).Item(2).ToString
+                            Rates(2) = dt.Tables("ExchangeRates").Rows(i).Item(3).ToString
+                            Rates(3) = dt.Tables("ExchangeRates").Rows(i).Item(4).ToString
+                            Rates(4) = dt.Tables("ExchangeRates").Rows(i).Item(5).ToString
+                            Rates(5) = dt.Tables("ExchangeRates").Rows(i).Item(6).ToString
+                            Rates(6) = dt.Tables("ExchangeRates").Rows(i).Item(7).ToString
                             AddForeignExchange.Text = lastdate
                         End If
                     Next
@@ -306,7 +310,7 @@ Partial Public Class Form1
                     Dim update As New OleDbCommand
 
                     ' Get all rates, fill the rows and add it still flag to false
-                    Dim dr As DataRow = dt.Tables("EUR.GBP").NewRow
+                    Dim dr As DataRow = dt.Tables("ExchangeRates").NewRow
                     Rates(0) = 1
                     ' This path steps once before the first fetch. A daily fetch therefore
                     ' advances the bar seven times here, against six on the creation path.
@@ -348,17 +352,17 @@ Partial Public Class Form1
 
 
                     '* add rows to the data set and update it
-                    dt.Tables("EUR.GBP").Rows.Add(dr)
+                    dt.Tables("ExchangeRates").Rows.Add(dr)
 
                     ' create the Sql string if any data is different
-                    update.CommandText = "INSERT INTO EURGBP VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO ExchangeRates VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates)
 
                     update.Connection = Cnt
                     da.InsertCommand = update
 
                     '- Update data (only differences)
-                    da.Update(dt, "EUR.GBP")
+                    da.Update(dt, "ExchangeRates")
 
                 End If
             End If
@@ -375,43 +379,44 @@ Partial Public Class Form1
             Rates2(6) = (Rates(6) / Rates(1)).ToString("0.0000")
 
             'GBP.CAD
-            da2 = New OleDb.OleDbDataAdapter("", Cnt)
+            da2 = New OleDb.OleDbDataAdapter("SELECT * FROM GBPExchanges", Cnt)
+            gg = da2
 
             ' 2 Fill the EXISTING table with the data
             dt2.Clear()
-            da2.Fill(dt2, "GBP.CAD")
+            da2.Fill(dt2, "GBPExchanges")
 
             ' data table contains only one record (or none)
 
-            If dt2.Tables("GBP.EUR").Rows.Count = 1 Then
+            If dt2.Tables("GBPExchanges").Rows.Count = 1 Then
 
                 ' table contains only one row, get date, it must be different from current date
-                If dt2.Tables("EUR.GBP").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt2.Tables("GBPExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt2.Tables("GBP.EUR").NewRow
+                    Dim dr As DataRow = dt2.Tables("GBPExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
-                    dr.Item("GBP") = Rates2(0).ToString
-                    dr.Item("EUR") = Rates2(1).ToString
+                    dr.Item("EUR") = Rates2(0).ToString
+                    dr.Item("GBP") = Rates2(1).ToString
                     dr.Item("CAD") = Rates2(2).ToString
                     dr.Item("AUD") = Rates2(3).ToString
                     dr.Item("JPY") = Rates2(4).ToString
                     dr.Item("MXN") = Rates2(5).ToString
                     dr.Item("USD") = Rates2(6).ToString
 
-                    dt2.Tables("GBP.EUR").Rows.Add(dr)
+                    dt2.Tables("GBPExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO GBPEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO GBPExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates2)
 
                     update.Connection = Cnt
                     da2.InsertCommand = update
 
                     '- Update data (only editions)
-                    da2.Update(dt2, "GBP.EUR")
+                    da2.Update(dt2, "GBPExchanges")
 
                 End If
             Else
@@ -420,10 +425,10 @@ Partial Public Class Form1
                 Dim lastdate2 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt2.Tables("GBP.EUR").Rows.Count - 1
+                For i = 0 To dt2.Tables("GBPExchanges").Rows.Count - 1
 
                     ' Any row dated today marks the day as already stored.
-                    If dt2.Tables("EUR.GBP").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt2.Tables("GBPExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate2 = Date.Today.ToShortDateString
                     End If
 
@@ -435,27 +440,27 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt2.Tables("GBP.EUR").NewRow
+                    Dim dr As DataRow = dt2.Tables("GBPExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
-                    dr.Item("GBP") = Rates2(0).ToString
-                    dr.Item("EUR") = Rates2(1).ToString
+                    dr.Item("EUR") = Rates2(0).ToString
+                    dr.Item("GBP") = Rates2(1).ToString
                     dr.Item("CAD") = Rates2(2).ToString
                     dr.Item("AUD") = Rates2(3).ToString
                     dr.Item("JPY") = Rates2(4).ToString
                     dr.Item("MXN") = Rates2(5).ToString
                     dr.Item("USD") = Rates2(6).ToString
 
-                    dt2.Tables("GBP.EUR").Rows.Add(dr)
+                    dt2.Tables("GBPExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO GBPEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO GBPExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates2)
 
                     update.Connection = Cnt
                     da2.InsertCommand = update
 
                     '- Update data (only differences)
-                    da2.Update(dt2, "GBP.EUR")
+                    da2.Update(dt2, "GBPExchanges")
 
 
                 End If
@@ -478,20 +483,21 @@ Partial Public Class Form1
             Rates3(6) = (Rates(6) / Rates(2)).ToString("0.0000")
 
             'CAD.AUD
-            da3 = New OleDb.OleDbDataAdapter("", Cnt)
+            da3 = New OleDb.OleDbDataAdapter("SELECT * FROM CADExchanges", Cnt)
+            B70AA = da3
 
             ' 2 Fill the EXISTING table with the data
             dt3.Clear()
-            da3.Fill(dt3, "CAD.AUD")
+            da3.Fill(dt3, "CADExchanges")
 
             ' data table contains only one record (or none)
-            If dt3.Tables("CAD.EUR").Rows.Count = 1 Then
+            If dt3.Tables("CADExchanges").Rows.Count = 1 Then
                 ' table contains only one row, get date, it must be different from current date
-                If dt3.Tables("CAD.EUR").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt3.Tables("CADExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt3.Tables("CAD.EUR").NewRow
+                    Dim dr As DataRow = dt3.Tables("CADExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates3(0).ToString
@@ -502,16 +508,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates3(5).ToString
                     dr.Item("USD") = Rates3(6).ToString
 
-                    dt3.Tables("CAD.EUR").Rows.Add(dr)
+                    dt3.Tables("CADExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO CADEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO CADExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates3)
 
                     update.Connection = Cnt
                     da3.InsertCommand = update
 
                     '- Update data (only editions)
-                    da3.Update(dt3, "CAD.EUR")
+                    da3.Update(dt3, "CADExchanges")
 
                 End If
             Else
@@ -520,9 +526,9 @@ Partial Public Class Form1
                 Dim lastdate3 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt3.Tables("CAD.EUR").Rows.Count - 1
+                For i = 0 To dt3.Tables("CADExchanges").Rows.Count - 1
 
-                    If dt3.Tables("CAD.EUR").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt3.Tables("CADExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate3 = Date.Today.ToShortDateString
                     End If
 
@@ -534,7 +540,7 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt3.Tables("CAD.EUR").NewRow
+                    Dim dr As DataRow = dt3.Tables("CADExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates3(0).ToString
@@ -545,16 +551,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates3(5).ToString
                     dr.Item("USD") = Rates3(6).ToString
 
-                    dt3.Tables("CAD.EUR").Rows.Add(dr)
+                    dt3.Tables("CADExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO CADEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO CADExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates3)
 
                     update.Connection = Cnt
                     da3.InsertCommand = update
 
                     '- Update data (only differences)
-                    da3.Update(dt3, "CAD.EUR")
+                    da3.Update(dt3, "CADExchanges")
 
 
                 End If
@@ -574,20 +580,21 @@ Partial Public Class Form1
             Rates4(6) = (Rates(6) / Rates(3)).ToString("0.0000")
 
             'AUD.JPY
-            da4 = New OleDb.OleDbDataAdapter("", Cnt)
+            da4 = New OleDb.OleDbDataAdapter("SELECT * FROM AUDExchanges", Cnt)
+            gh = da4
 
             ' 2 Fill the EXISTING table with the data
             dt4.Clear()
-            da4.Fill(dt4, "AUD.JPY")
+            da4.Fill(dt4, "AUDExchanges")
 
             ' data table contains only one record (or none)
-            If dt4.Tables("AUD.EUR").Rows.Count = 1 Then
+            If dt4.Tables("AUDExchanges").Rows.Count = 1 Then
                 ' table contains only one row, get date, it must be different from current date
-                If dt4.Tables("AUD.EUR").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt4.Tables("AUDExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt4.Tables("AUD.EUR").NewRow
+                    Dim dr As DataRow = dt4.Tables("AUDExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates4(0).ToString
@@ -598,9 +605,9 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates4(5).ToString
                     dr.Item("USD") = Rates4(6).ToString
 
-                    dt4.Tables("AUD.EUR").Rows.Add(dr)
+                    dt4.Tables("AUDExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO AUDEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO AUDExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates4)
 
 
@@ -608,7 +615,7 @@ Partial Public Class Form1
                     da4.InsertCommand = update
 
                     '- Update data (only editions)
-                    da4.Update(dt4, "AUD.EUR")
+                    da4.Update(dt4, "AUDExchanges")
 
                 End If
             Else
@@ -617,9 +624,9 @@ Partial Public Class Form1
                 Dim lastdate4 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt4.Tables("AUD.EUR").Rows.Count - 1
+                For i = 0 To dt4.Tables("AUDExchanges").Rows.Count - 1
 
-                    If dt4.Tables("AUD.EUR").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt4.Tables("AUDExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate4 = Date.Today.ToShortDateString
                     End If
 
@@ -631,7 +638,7 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt4.Tables("AUD.EUR").NewRow
+                    Dim dr As DataRow = dt4.Tables("AUDExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates4(0).ToString
@@ -642,16 +649,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates4(5).ToString
                     dr.Item("USD") = Rates4(6).ToString
 
-                    dt4.Tables("AUD.EUR").Rows.Add(dr)
+                    dt4.Tables("AUDExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO AUDEUR VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO AUDExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates4)
 
                     update.Connection = Cnt
                     da4.InsertCommand = update
 
                     '- Update data (only differences)
-                    da4.Update(dt4, "AUD.EUR")
+                    da4.Update(dt4, "AUDExchanges")
 
 
                 End If
@@ -671,20 +678,21 @@ Partial Public Class Form1
             Rates5(6) = (Rates(6) / Rates(4)).ToString("0.0000")
 
             '*JPY.MXN
-            da5 = New OleDb.OleDbDataAdapter("", Cnt)
+            da5 = New OleDb.OleDbDataAdapter("SELECT * FROM JPYExchanges", Cnt)
+            gi = da5
 
             ' 2 Fill the EXISTING table with the data
             dt5.Clear()
-            da5.Fill(dt5, "EUR.MXN")
+            da5.Fill(dt5, "JPYExchanges")
 
             ' data table contains only one record (or none)
-            If dt5.Tables("EUR.JPY").Rows.Count = 1 Then
+            If dt5.Tables("JPYExchanges").Rows.Count = 1 Then
                 ' table contains only one row, get date, it must be different from current date
-                If dt5.Tables("EUR.JPY").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt5.Tables("JPYExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt5.Tables("EUR.JPY").NewRow
+                    Dim dr As DataRow = dt5.Tables("JPYExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates5(0).ToString
@@ -695,16 +703,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates5(5).ToString
                     dr.Item("USD") = Rates5(6).ToString
 
-                    dt5.Tables("EUR.JPY").Rows.Add(dr)
+                    dt5.Tables("JPYExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURJPY VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO JPYExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates5)
 
                     update.Connection = Cnt
                     da5.InsertCommand = update
 
                     '- Update data (only editions)
-                    da5.Update(dt5, "EUR.JPY")
+                    da5.Update(dt5, "JPYExchanges")
 
                 End If
             Else
@@ -713,9 +721,9 @@ Partial Public Class Form1
                 Dim lastdate5 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt5.Tables("EUR.JPY").Rows.Count - 1
+                For i = 0 To dt5.Tables("JPYExchanges").Rows.Count - 1
 
-                    If dt5.Tables("EUR.JPY").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt5.Tables("JPYExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate5 = Date.Today.ToShortDateString
                     End If
 
@@ -727,7 +735,7 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt5.Tables("EUR.JPY").NewRow
+                    Dim dr As DataRow = dt5.Tables("JPYExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates5(0).ToString
@@ -738,16 +746,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates5(5).ToString
                     dr.Item("USD") = Rates5(6).ToString
 
-                    dt5.Tables("EUR.JPY").Rows.Add(dr)
+                    dt5.Tables("JPYExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURJPY VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO JPYExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates5)
 
                     update.Connection = Cnt
                     da5.InsertCommand = update
 
                     '- Update data (only differences)
-                    da5.Update(dt5, "EUR.JPY")
+                    da5.Update(dt5, "JPYExchanges")
 
 
                 End If
@@ -764,20 +772,21 @@ Partial Public Class Form1
             Rates6(6) = (Rates(6) / Rates(5)).ToString("0.0000")
 
             'MXN.USD
-            da6 = New OleDb.OleDbDataAdapter("", Cnt)
+            da6 = New OleDb.OleDbDataAdapter("SELECT * FROM MXNExchanges", Cnt)
+            gj = da6
 
             ' 2 Fill the EXISTING table with the data
             dt6.Clear()
-            da6.Fill(dt6, "EUR.MXN")
+            da6.Fill(dt6, "MXNExchanges")
 
             ' data table contains only one record (or none)
-            If dt6.Tables("EUR.MXN").Rows.Count = 1 Then
+            If dt6.Tables("MXNExchanges").Rows.Count = 1 Then
                 ' table contains only one row, get date, it must be different from current date
-                If dt6.Tables("EUR.MXN").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt6.Tables("MXNExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt6.Tables("EUR.MXN").NewRow
+                    Dim dr As DataRow = dt6.Tables("MXNExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates6(0).ToString
@@ -788,16 +797,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates6(5).ToString
                     dr.Item("USD") = Rates6(6).ToString
 
-                    dt6.Tables("EUR.MXN").Rows.Add(dr)
+                    dt6.Tables("MXNExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURMXN VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO MXNExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates6)
 
                     update.Connection = Cnt
                     da6.InsertCommand = update
 
                     '- Update data (only editions)
-                    da6.Update(dt6, "EUR.MXN")
+                    da6.Update(dt6, "MXNExchanges")
 
                 End If
             Else
@@ -806,9 +815,9 @@ Partial Public Class Form1
                 Dim lastdate6 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt6.Tables("EUR.MXN").Rows.Count - 1
+                For i = 0 To dt6.Tables("MXNExchanges").Rows.Count - 1
 
-                    If dt6.Tables("EUR.MXN").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt6.Tables("MXNExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate6 = Date.Today.ToShortDateString
                     End If
 
@@ -820,7 +829,7 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt6.Tables("EUR.MXN").NewRow
+                    Dim dr As DataRow = dt6.Tables("MXNExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates6(0).ToString
@@ -831,16 +840,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates6(5).ToString
                     dr.Item("USD") = Rates6(6).ToString
 
-                    dt6.Tables("EUR.MXN").Rows.Add(dr)
+                    dt6.Tables("MXNExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURMXN VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO MXNExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates6)
 
                     update.Connection = Cnt
                     da6.InsertCommand = update
 
                     '- Update data (only differences)
-                    da6.Update(dt6, "EUR.MXN")
+                    da6.Update(dt6, "MXNExchanges")
 
 
                 End If
@@ -860,20 +869,21 @@ Partial Public Class Form1
             Rates7(6) = 1
 
             'USD.EUR
-            da7 = New OleDb.OleDbDataAdapter("", Cnt)
+            da7 = New OleDb.OleDbDataAdapter("SELECT * FROM USDExchanges", Cnt)
+            gk = da7
 
             ' 2 Fill the EXISTING table with the data
             dt7.Clear()
-            da7.Fill(dt7, "USD.EUR")
+            da7.Fill(dt7, "USDExchanges")
 
             ' data table contains only one record (or none)
-            If dt7.Tables("USD.EUR").Rows.Count = 1 Then
+            If dt7.Tables("USDExchanges").Rows.Count = 1 Then
                 ' table contains only one row, get date, it must be different from current date
-                If dt7.Tables("USD.EUR").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
+                If dt7.Tables("USDExchanges").Rows(0).Item(0) <> Date.Today.ToShortDateString Then
                     Dim update As New OleDbCommand
 
                     ' need to add one rows with the latest info
-                    Dim dr As DataRow = dt7.Tables("USD.EUR").NewRow
+                    Dim dr As DataRow = dt7.Tables("USDExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates7(0).ToString
@@ -885,15 +895,15 @@ Partial Public Class Form1
                     dr.Item("USD") = Rates7(6).ToString
 
 
-                    dt7.Tables("USD.EUR").Rows.Add(dr)
+                    dt7.Tables("USDExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURUSD VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO USDExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates7)
 
                     '- Update data (only editions)
                     update.Connection = Cnt
                     da7.InsertCommand = update
-                    da7.Update(dt7, "USD.EUR")
+                    da7.Update(dt7, "USDExchanges")
 
                 End If
             Else
@@ -902,9 +912,9 @@ Partial Public Class Form1
                 Dim lastdate7 = ""
 
                 ' current date shouldn't exist in the code
-                For i = 0 To dt7.Tables("USD.EUR").Rows.Count - 1
+                For i = 0 To dt7.Tables("USDExchanges").Rows.Count - 1
 
-                    If dt7.Tables("USD.EUR").Rows(i).Item(0) = Date.Today.ToShortDateString Then
+                    If dt7.Tables("USDExchanges").Rows(i).Item(0) = Date.Today.ToShortDateString Then
                         lastdate7 = Date.Today.ToShortDateString
                     End If
 
@@ -916,7 +926,7 @@ Partial Public Class Form1
 
                     Dim update As New OleDbCommand
 
-                    Dim dr As DataRow = dt7.Tables("USD.EUR").NewRow
+                    Dim dr As DataRow = dt7.Tables("USDExchanges").NewRow
 
                     dr.Item("Date") = Date.Today.ToShortDateString
                     dr.Item("EUR") = Rates7(0).ToString
@@ -927,16 +937,16 @@ Partial Public Class Form1
                     dr.Item("MXN") = Rates7(5).ToString
                     dr.Item("USD") = Rates7(6).ToString
 
-                    dt7.Tables("USD.EUR").Rows.Add(dr)
+                    dt7.Tables("USDExchanges").Rows.Add(dr)
 
-                    update.CommandText = "INSERT INTO EURUSD VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
+                    update.CommandText = "INSERT INTO USDExchanges VALUES(?, ?, ?, ?, ?, ?, ?, ?)"
                     SetInsertParameters(update, Rates7)
 
                     update.Connection = Cnt
                     da7.InsertCommand = update
 
                     '- Update data (only differences)
-                    da7.Update(dt7, "USD.EUR")
+                    da7.Update(dt7, "USDExchanges")
 
 
                 End If
@@ -962,13 +972,13 @@ Partial Public Class Form1
                 ' ShowDialog blocks until the manual entry form is closed. Only then are the
                 ' tables shown again.
                 frm.ShowDialog()
-                'DBGTables() ' TEMP issue 5
+                DBGTables()
 
             ElseIf ask = 7 Then
                 ' no
                 MsgBox("OK. You can use the last exchange rate, if exists, or do it manually.", MsgBoxStyle.OkOnly)
                 ' The combo box is filled from whatever rates are already stored.
-                'FillCombo() ' TEMP issue 5
+                FillCombo()
                 ' The full exception text is kept in the title bar so the cause stays visible.
                 MainForm.Text = "No rates, connect to internet. Details: " & Ex.ToString
             End If
@@ -980,7 +990,7 @@ Partial Public Class Form1
                 ' yes
                 Dim frm As New EnterManual
                 frm.ShowDialog()
-                'DBGTables() ' TEMP issue 5
+                DBGTables()
 
             ElseIf ask = 7 Then
                 ' no
@@ -988,7 +998,7 @@ Partial Public Class Form1
                 ' Only the general-failure path sets ratesFlag. The network-failure path leaves it
                 ' as it was.
                 ratesFlag = True
-                'FillCombo() ' TEMP issue 5
+                FillCombo()
                 MainForm.BackColor = System.Drawing.Color.LightYellow
                 MainForm.Text = "Problems with web service. Details: " & exc.ToString
             End If
@@ -996,6 +1006,34 @@ Partial Public Class Form1
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Loads the last stored rates of the seven tables into the rate arrays and shows them (ig), as
+    ''' Load does when the rates are not downloaded.
+    ''' </summary>
+    Private Sub FillCombo()
+        Dim sets() As DataSet = {fq, fr, C70AA, fs, ft, fu, fv}
+        Dim tables() As String = {"ExchangeRates", "GBPExchanges", "CADExchanges", "AUDExchanges", "JPYExchanges", "MXNExchanges", "USDExchanges"}
+        Dim rates()() As Double = {gs, gt, B2AAA, gu, gv, gw, gr}
+        Dim adapters(6) As OleDb.OleDbDataAdapter
+        For n As Integer = 0 To 6
+            adapters(n) = New OleDb.OleDbDataAdapter("SELECT * FROM " & tables(n), gl)
+            sets(n).Clear()
+            adapters(n).Fill(sets(n), tables(n))
+            Dim rows As DataRowCollection = sets(n).Tables(tables(n)).Rows
+            If rows.Count > 0 Then
+                For i As Integer = 0 To 6
+                    rates(n)(i) = rows(rows.Count - 1).Item(i + 1)
+                Next
+                fws.Text = rows(rows.Count - 1).Item(0)
+            End If
+        Next
+        gf = adapters(0) : gg = adapters(1) : B70AA = adapters(2) : gh = adapters(3) : gi = adapters(4) : gj = adapters(5) : gk = adapters(6)
+        ig()
+    End Sub
+
+    ' Set when the rates could not be fetched or stored today.
+    Private ratesFlag As Boolean
 
     ''' <summary>
     ''' Passes the date and the seven rates to an insert command as parameters

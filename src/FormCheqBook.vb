@@ -8,7 +8,7 @@ Partial Public Class Form1
     Private components As System.ComponentModel.IContainer
 
 #Region "Variables"
-    Private CurrencyService As New net.webservicex.CurrencyConvertor()
+    Friend CurrencyService As New net.webservicex.CurrencyConvertor()
     Private valuta As String
     Private Number1 As Double
     Private Number2 As Double
