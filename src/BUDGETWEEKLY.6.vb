@@ -14,14 +14,32 @@ Partial Public Class BudgetWeekly
     ''' BillRE must define the named groups value, one, two and three. Every handler rebuilds a bill
     ''' entry from exactly those four captures.
     ''' </summary>
-    Dim BillRE As String ' The regular expression string...
+    Private ReadOnly Property BillRE As String ' The regular expression string...
+        Get
+            Return pattern
+        End Get
+    End Property
     ''' <summary>
     ''' This is the DataSet table key and is also spliced into each Update string. OleDb cannot take
     ''' a table name as a parameter, so it must name an existing table.
     ''' </summary>
-    Dim selTable As String ' the weekly table name...
-    Private dsBillapp As DataSet
-    Private daBillapp As OleDb.OleDbDataAdapter
+    Private ReadOnly Property selTable As String ' the weekly table name...
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property dsBillapp As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property daBillapp As OleDb.OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' w32BQ0 saves the sheet, as Calculate does.
+    Private ReadOnly w32BQ0 As EventHandler = AddressOf btnCalculate_Click
 
     ''' <summary>
     ''' Toggles bill 3 between paid and unpaid. Which branch runs depends only on whether the label

@@ -3,6 +3,9 @@ Imports System.Data.OleDb
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
+    ' Opens the budget chosen in ListBox1, as the Open button does.
+    Private ReadOnly ags As EventHandler = AddressOf Button1_Click
+
     ''' <summary>
     ''' Returns the whole sheet to its blank state: four incomes at zero, totals empty, all
     ''' twenty-eight bills unpaid and dated today, and every bill's name, amount and note emptied.

@@ -3,6 +3,26 @@ Imports System.IO
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
+    ' The open budget's table name, DataSet and adapter under this file's names (fname, spr and
+    ' odaddapter in BudgetWeekly.9.vb).
+    Private ReadOnly Property xTableName As String
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property dsMaster As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property DA As OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' Reloads the sheet from the table just saved.
+    Private ReadOnly UpdateData As Action = AddressOf NextWeek
+
 
     ''' <summary>
     ''' Saves the screen as the table's single budget record: incomes, then all 28 bills, each

@@ -3,6 +3,29 @@ Imports System.Text.RegularExpressions
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
+    ' The open budget's DataSet, table name, adapter and bill pattern under this file's names
+    ' (spr, fname and odaddapter in BudgetWeekly.9.vb, pattern in BudgetWeekly.vb).
+    Private ReadOnly Property ds As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property TableName As String
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property daset As OleDb.OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    Private ReadOnly Property bmp As String
+        Get
+            Return pattern
+        End Get
+    End Property
+
     ''' <summary>
     ''' Reloads the saved table and fills the four income boxes and the 28 bill rows from its first
     ''' row. Columns 1 to 4 hold income and columns 5 to 32 hold one bill each. Any exception stops

@@ -4,6 +4,44 @@ Imports System.Text.RegularExpressions
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
+    ' The open budget's table name, DataSet, adapter and bill pattern under this file's names
+    ' (fname, spr and odaddapter in BudgetWeekly.9.vb, pattern in BudgetWeekly.vb).
+    Private Property FileText As String
+        Get
+            Return fname
+        End Get
+        Set(ByVal value As String)
+            fname = value
+        End Set
+    End Property
+    Private ReadOnly Property ProcessDTBW As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private Property monthlyTAV As OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+        Set(ByVal value As OleDbDataAdapter)
+            odaddapter = value
+        End Set
+    End Property
+    Private ReadOnly Property txtMatchWeek As String
+        Get
+            Return pattern
+        End Get
+    End Property
+    Dim BFT As String
+    ' Anytask saves the sheet, as Calculate does.
+    Private ReadOnly Anytask As EventHandler = AddressOf btnCalculate_Click
+    ' Blanks the sheet before a budget is opened or made and after one is deleted.
+    Private ReadOnly RecordRetrieval As Action = AddressOf ClearBudget
+    ' Fills the sheet from the open budget's table.
+    Private ReadOnly FillCashflowGrid As Action = AddressOf NextWeek
+    ' The picture of the form that PrintPage draws.
+    Private memoryImage As Bitmap
+
     ''' <summary>
     ''' Copies the form's screen area into memoryImage, which the PrintPage handler draws.
     ''' </summary>

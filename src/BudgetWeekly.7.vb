@@ -6,17 +6,35 @@ Partial Public Class BudgetWeekly
     ''' <summary>
     ''' Pattern applied to every bill's stored text; the handlers depend on its named groups.
     ''' </summary>
-    Dim agf As String
+    Private ReadOnly Property agf As String
+        Get
+            Return pattern
+        End Get
+    End Property
     ''' <summary>
     ''' Names both the DataSet table read from and the database table updated, so the two must refer
     ''' to the same table.
     ''' </summary>
-    Dim agj As String
+    Private ReadOnly Property agj As String
+        Get
+            Return fname
+        End Get
+    End Property
     ''' <summary>
     ''' Cleared and refilled through CF1A0 before each update in every handler.
     ''' </summary>
-    Dim agk As System.Data.DataSet
-    Dim CF1A0 As System.Data.OleDb.OleDbDataAdapter
+    Private ReadOnly Property agk As System.Data.DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property CF1A0 As System.Data.OleDb.OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' CAAA0 saves the sheet, as Calculate does.
+    Private ReadOnly CAAA0 As EventHandler = AddressOf btnCalculate_Click
 
     ''' <summary>
     ''' Switches Bill10 between paid and unpaid by rewriting its stored text with or without the

@@ -9,14 +9,32 @@ Partial Public Class BudgetWeekly
     ''' Regex pattern run over each bill cell. It must define the groups value, one, two and three,
     ''' because a missing group name gives an unsuccessful group whose Value is empty.
     ''' </summary>
-    Dim listFill As String
+    Private ReadOnly Property listFill As String
+        Get
+            Return pattern
+        End Get
+    End Property
     ''' <summary>
     ''' Name of the budget table. It is the DataSet table key and is also spliced as text into every
     ''' UPDATE, because OleDb placeholders bind only values, not table names.
     ''' </summary>
-    Dim advancedListFill As String
-    Dim datasetBudget As DataSet
-    Dim dataaddaptBudget As OleDbDataAdapter
+    Private ReadOnly Property advancedListFill As String
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property datasetBudget As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property dataaddaptBudget As OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' SaveWeek saves the sheet, as Calculate does.
+    Private ReadOnly SaveWeek As EventHandler = AddressOf btnCalculate_Click
 
     ''' <summary>
     ''' Toggles bill 17 between paid and unpaid. The button text is the only state. Exactly "UnPaid"

@@ -7,13 +7,23 @@ Partial Public Class BudgetWeekly
     ''' Used as the regex pattern for the bill text; the handlers read its groups named value, one,
     ''' two and three, and a name the pattern lacks gives an empty value.
     ''' </summary>
-    Dim dof As String
+    Private ReadOnly Property dof As String
+        Get
+            Return pattern
+        End Get
+    End Property
     Dim fname As String
     ''' <summary>
     ''' Holds the open budget in a table named by fname; the handlers always read row 0.
     ''' </summary>
-    Dim spr As DataSet
+    Dim spr As New DataSet
     Dim odaddapter As OleDbDataAdapter
+    ' ProcessFile saves the sheet, as Calculate does.
+    Private ReadOnly ProcessFile As EventHandler = AddressOf btnCalculate_Click
+    ' The copy blanks the sheet, then fills it from the source budget that fname and odaddapter
+    ' name at that moment.
+    Private ReadOnly readfname As Action = AddressOf ClearBudget
+    Private ReadOnly readmtype As Action = AddressOf NextWeek
 
 #Region "Bill Payment ToolStrips"
 
