@@ -78,7 +78,7 @@ Partial Public Class BudgetWeekly
                     ' The WHERE compares against the whole old cell text read above. Every row
                     ' holding that exact text is rewritten, and a cell that changed since the read
                     ' is left alone.
-                    sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     ' OleDb binds "?" by position, not by name. The new text must be added first
                     ' for SET, and the old text second for WHERE.
@@ -105,7 +105,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -141,7 +141,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -161,7 +161,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -196,7 +196,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -216,7 +216,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -251,7 +251,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -271,7 +271,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -306,7 +306,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -326,7 +326,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -361,7 +361,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -381,7 +381,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -416,7 +416,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -436,7 +436,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)

@@ -253,7 +253,7 @@ Partial Public Class BudgetWeekly
 
                 ' The delete must reach the database before the insert, because the new record
                 ' reuses ID 1.
-                SqlCmd.CommandText = "DELETE FROM " & xTableName & " WHERE( ID = " & oldrowid & ")"
+                SqlCmd.CommandText = "DELETE FROM [" & xTableName & "] WHERE( ID = " & oldrowid & ")"
                 SqlCmd.Connection = Form1.gl
                 DA.DeleteCommand = SqlCmd
                 ' This update sends only the pending delete. The later update then finds only the
@@ -307,7 +307,7 @@ Partial Public Class BudgetWeekly
             ' The 33 placeholders are the ID, the four incomes and the 28 bills. OleDb binds "?"
             ' by position, so the order of the parameters added below must match the table's
             ' column order.
-            SqlCmd.CommandText = "INSERT INTO " & xTableName & " VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            SqlCmd.CommandText = "INSERT INTO [" & xTableName & "] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
             ' The same command object held the delete text. Clearing it ensures only the 33 insert
             ' values are bound.
             SqlCmd.Parameters.Clear()

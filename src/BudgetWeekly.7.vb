@@ -71,7 +71,7 @@ Partial Public Class BudgetWeekly
                     CF1A0.Fill(agk, agj)
                     ' A table name cannot be a parameter, so agj is joined into the SQL text. The
                     ' WHERE clause changes every row whose Bill10 equals g2, not only row 0.
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     ' OLE DB binds ? placeholders by position and ignores these names, so the new
                     ' value must be added before the old one.
@@ -97,7 +97,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -130,7 +130,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -147,7 +147,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -178,7 +178,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -195,7 +195,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -226,7 +226,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -243,7 +243,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -274,7 +274,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -291,7 +291,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -322,7 +322,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -339,7 +339,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -370,7 +370,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -387,7 +387,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()

@@ -74,7 +74,7 @@ Partial Public Class BudgetWeekly
                     ' OleDb binds ? placeholders by position, so the names @newValue and @oldValue
                     ' are ignored. The new value must be added first, for SET, and the old value
                     ' second, for WHERE.
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill17=? where Bill17=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux17)
                     ' The WHERE compares the whole original cell text. Every row whose Bill17
                     ' equals it is rewritten, and no row is rewritten if the stored text no longer
@@ -101,7 +101,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
                     ' Same positional binding: new value first, old value second.
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill17=? where Bill17=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux17)
                     updatecmd.Parameters.AddWithValue("@oldValue", string17)
                     updatecmd.ExecuteNonQuery()
@@ -141,7 +141,7 @@ Partial Public Class BudgetWeekly
                     billaux18 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill18=? where Bill18=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux18)
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
@@ -160,7 +160,7 @@ Partial Public Class BudgetWeekly
                     billaux18 = description.Value.ToString.Remove(description.Value.ToString.LastIndexOf("_"), 10) & " " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill18=? where Bill18=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux18)
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
@@ -194,7 +194,7 @@ Partial Public Class BudgetWeekly
                     billaux19 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill19=? where Bill19=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux19)
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
@@ -213,7 +213,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill19=? where Bill19=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux19)
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
@@ -247,7 +247,7 @@ Partial Public Class BudgetWeekly
                     billaux20 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill20=? where Bill20=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux20)
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
@@ -266,7 +266,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill20=? where Bill20=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux20)
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
@@ -299,7 +299,7 @@ Partial Public Class BudgetWeekly
                     billaux21 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill21=? where Bill21=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux21)
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
@@ -318,7 +318,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill21=? where Bill21=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux21)
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
@@ -351,7 +351,7 @@ Partial Public Class BudgetWeekly
                     billaux22 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill22=? where Bill22=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux22)
                     updatecmd.Parameters.AddWithValue("@oldValue", string22)
                     updatecmd.ExecuteNonQuery()
@@ -371,7 +371,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill22=? where Bill22=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux22)
                     updatecmd.Parameters.AddWithValue("@oldValue", string22)
                     updatecmd.ExecuteNonQuery()
@@ -404,7 +404,7 @@ Partial Public Class BudgetWeekly
                     billaux23 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill23=? where Bill23=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux23)
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()
@@ -423,7 +423,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update " & advancedListFill & " Set Bill23=? where Bill23=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.gl)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux23)
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()
