@@ -33,6 +33,8 @@ Partial Public Class BudgetWeekly
         End Get
     End Property
     Dim BFT As String
+    ' The end of this form's budget table names (BudgetBi keeps its own).
+    Protected TableEnd As String = "_BW"
     ' Anytask saves the sheet, as Calculate does.
     Private ReadOnly Anytask As EventHandler = AddressOf btnCalculate_Click
     ' Blanks the sheet before a budget is opened or made and after one is deleted.
@@ -100,7 +102,7 @@ Partial Public Class BudgetWeekly
             For i = 0 To oDataTechTable.Rows.Count - 1
                 ' Column 2 of the schema row is the table name. Only tables whose names contain
                 ' "_BW" count as weekly budgets.
-                If oDataTechTable.Rows(i)(2).ToString.Contains("_BW") Then
+                If oDataTechTable.Rows(i)(2).ToString.Contains(TableEnd) Then
                     ' Both lists always hold the same names.
                     ListBox1.Items.Add(oDataTechTable.Rows(i)(2).ToString)
                     ListBox2.Items.Add(oDataTechTable.Rows(i)(2).ToString)
@@ -221,7 +223,7 @@ Partial Public Class BudgetWeekly
             RecordRetrieval()
 
             'set empty new file name to add _BW to end
-            Dim tableName2 As String = TextBox1.Text & "_BW"
+            Dim tableName2 As String = TextBox1.Text & TableEnd
 
             ' The shared connection is closed while the table is created through a separate ADODB
             ' connection. It is reopened below.
@@ -340,7 +342,7 @@ Partial Public Class BudgetWeekly
                     ListBox1.Items.Clear()
                     ListBox2.Items.Clear()
                     For iii = 0 To Form1.fn.Rows.Count - 1
-                        If Form1.fn.Rows(iii)(2).ToString.Contains("_BW") Then
+                        If Form1.fn.Rows(iii)(2).ToString.Contains(TableEnd) Then
                             ListBox1.Items.Add(Form1.fn.Rows(iii)(2).ToString)
                             ListBox2.Items.Add(Form1.fn.Rows(iii)(2).ToString)
                         End If
