@@ -162,7 +162,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ShowBudget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ftw.Click, C60AA.Click
-        Dim budgetForm As New Budget
+        Dim budgetForm As Budget = My.Forms.Budget
         budgetForm.Show()
     End Sub
 
