@@ -14,14 +14,32 @@ Partial Public Class BudgetWeekly
     ''' BillRE must define the named groups value, one, two and three. Every handler rebuilds a bill
     ''' entry from exactly those four captures.
     ''' </summary>
-    Dim BillRE As String ' The regular expression string...
+    Private ReadOnly Property BillRE As String ' The regular expression string...
+        Get
+            Return pattern
+        End Get
+    End Property
     ''' <summary>
     ''' This is the DataSet table key and is also spliced into each Update string. OleDb cannot take
     ''' a table name as a parameter, so it must name an existing table.
     ''' </summary>
-    Dim selTable As String ' the weekly table name...
-    Private dsBillapp As DataSet
-    Private daBillapp As OleDb.OleDbDataAdapter
+    Private ReadOnly Property selTable As String ' the weekly table name...
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property dsBillapp As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property daBillapp As OleDb.OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' w32BQ0 saves the sheet, as Calculate does.
+    Private ReadOnly w32BQ0 As EventHandler = AddressOf btnCalculate_Click
 
     ''' <summary>
     ''' Toggles bill 3 between paid and unpaid. Which branch runs depends only on whether the label
@@ -60,7 +78,7 @@ Partial Public Class BudgetWeekly
                     ' The WHERE compares against the whole old cell text read above. Every row
                     ' holding that exact text is rewritten, and a cell that changed since the read
                     ' is left alone.
-                    sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     ' OleDb binds "?" by position, not by name. The new text must be added first
                     ' for SET, and the old text second for WHERE.
@@ -87,7 +105,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill3=? where Bill3=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -123,7 +141,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -143,7 +161,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill4=? where Bill4=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -178,7 +196,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -198,7 +216,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill5=? where Bill5=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -233,7 +251,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -253,7 +271,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill6=? where Bill6=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -288,7 +306,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -308,7 +326,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill7=? where Bill7=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -343,7 +361,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -363,7 +381,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill8=? where Bill8=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -398,7 +416,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value & "_?!Cleared $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
@@ -418,7 +436,7 @@ Partial Public Class BudgetWeekly
                     newrecord = DaGroup1.Value.ToString.Remove(DaGroup1.Value.ToString.LastIndexOf("_"), 10) & " $" & DaGroupV.Value & " " & DaGroup2.Value & " " & DaGroup3.Value
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
-                    sqlWeekBill = "Update " & selTable & " Set Bill9=? where Bill9=?"
+                    sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
                     Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)

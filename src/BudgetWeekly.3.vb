@@ -3,6 +3,26 @@ Imports System.IO
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
+    ' The open budget's table name, DataSet and adapter under this file's names (fname, spr and
+    ' odaddapter in BudgetWeekly.9.vb).
+    Private ReadOnly Property xTableName As String
+        Get
+            Return fname
+        End Get
+    End Property
+    Private ReadOnly Property dsMaster As DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property DA As OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' Reloads the sheet from the table just saved.
+    Private ReadOnly UpdateData As Action = AddressOf NextWeek
+
 
     ''' <summary>
     ''' Saves the screen as the table's single budget record: incomes, then all 28 bills, each
@@ -233,7 +253,7 @@ Partial Public Class BudgetWeekly
 
                 ' The delete must reach the database before the insert, because the new record
                 ' reuses ID 1.
-                SqlCmd.CommandText = "DELETE FROM " & xTableName & " WHERE( ID = " & oldrowid & ")"
+                SqlCmd.CommandText = "DELETE FROM [" & xTableName & "] WHERE( ID = " & oldrowid & ")"
                 SqlCmd.Connection = Form1.gl
                 DA.DeleteCommand = SqlCmd
                 ' This update sends only the pending delete. The later update then finds only the
@@ -287,7 +307,7 @@ Partial Public Class BudgetWeekly
             ' The 33 placeholders are the ID, the four incomes and the 28 bills. OleDb binds "?"
             ' by position, so the order of the parameters added below must match the table's
             ' column order.
-            SqlCmd.CommandText = "INSERT INTO " & xTableName & " VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            SqlCmd.CommandText = "INSERT INTO [" & xTableName & "] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
             ' The same command object held the delete text. Clearing it ensures only the 33 insert
             ' values are bound.
             SqlCmd.Parameters.Clear()

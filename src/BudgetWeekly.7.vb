@@ -6,17 +6,35 @@ Partial Public Class BudgetWeekly
     ''' <summary>
     ''' Pattern applied to every bill's stored text; the handlers depend on its named groups.
     ''' </summary>
-    Dim agf As String
+    Private ReadOnly Property agf As String
+        Get
+            Return pattern
+        End Get
+    End Property
     ''' <summary>
     ''' Names both the DataSet table read from and the database table updated, so the two must refer
     ''' to the same table.
     ''' </summary>
-    Dim agj As String
+    Private ReadOnly Property agj As String
+        Get
+            Return fname
+        End Get
+    End Property
     ''' <summary>
     ''' Cleared and refilled through CF1A0 before each update in every handler.
     ''' </summary>
-    Dim agk As System.Data.DataSet
-    Dim CF1A0 As System.Data.OleDb.OleDbDataAdapter
+    Private ReadOnly Property agk As System.Data.DataSet
+        Get
+            Return spr
+        End Get
+    End Property
+    Private ReadOnly Property CF1A0 As System.Data.OleDb.OleDbDataAdapter
+        Get
+            Return odaddapter
+        End Get
+    End Property
+    ' CAAA0 saves the sheet, as Calculate does.
+    Private ReadOnly CAAA0 As EventHandler = AddressOf btnCalculate_Click
 
     ''' <summary>
     ''' Switches Bill10 between paid and unpaid by rewriting its stored text with or without the
@@ -53,7 +71,7 @@ Partial Public Class BudgetWeekly
                     CF1A0.Fill(agk, agj)
                     ' A table name cannot be a parameter, so agj is joined into the SQL text. The
                     ' WHERE clause changes every row whose Bill10 equals g2, not only row 0.
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     ' OLE DB binds ? placeholders by position and ignores these names, so the new
                     ' value must be added before the old one.
@@ -79,7 +97,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -112,7 +130,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -129,7 +147,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -160,7 +178,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -177,7 +195,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -208,7 +226,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -225,7 +243,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -256,7 +274,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -273,7 +291,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -304,7 +322,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -321,7 +339,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -352,7 +370,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -369,7 +387,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update " + agj + " Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()

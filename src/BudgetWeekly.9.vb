@@ -7,13 +7,23 @@ Partial Public Class BudgetWeekly
     ''' Used as the regex pattern for the bill text; the handlers read its groups named value, one,
     ''' two and three, and a name the pattern lacks gives an empty value.
     ''' </summary>
-    Dim dof As String
+    Private ReadOnly Property dof As String
+        Get
+            Return pattern
+        End Get
+    End Property
     Dim fname As String
     ''' <summary>
     ''' Holds the open budget in a table named by fname; the handlers always read row 0.
     ''' </summary>
-    Dim spr As DataSet
+    Dim spr As New DataSet
     Dim odaddapter As OleDbDataAdapter
+    ' ProcessFile saves the sheet, as Calculate does.
+    Private ReadOnly ProcessFile As EventHandler = AddressOf btnCalculate_Click
+    ' The copy blanks the sheet, then fills it from the source budget that fname and odaddapter
+    ' name at that moment.
+    Private ReadOnly readfname As Action = AddressOf ClearBudget
+    Private ReadOnly readmtype As Action = AddressOf NextWeek
 
 #Region "Bill Payment ToolStrips"
 
@@ -51,7 +61,7 @@ Partial Public Class BudgetWeekly
                     ' A table name cannot be a parameter, so fname is joined into the SQL. The
                     ' WHERE matches on the text read before the loop, so once one pass has updated
                     ' the column, later passes find no row still holding that text.
-                    addition = New OleDbCommand("Update " + fname + " Set Bill24=? where Bill24=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     ' OleDb placeholders are positional and the parameter names are ignored, so
                     ' new text must be added before old text to match SET then WHERE.
@@ -75,7 +85,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill24=? where Bill24=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -111,7 +121,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill25=? where Bill25=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -129,7 +139,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill25=? where Bill25=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -163,7 +173,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill26=? where Bill26=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -181,7 +191,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill26=? where Bill26=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -215,7 +225,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill27=? where Bill27=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -233,7 +243,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill27=? where Bill27=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -267,7 +277,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill28=? where Bill28=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -285,7 +295,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update " + fname + " Set Bill28=? where Bill28=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.gl)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -309,7 +319,7 @@ Partial Public Class BudgetWeekly
                     ' at it after reading the source.
                     Dim pname As String = fname
                     fname = ListBox2.SelectedItem.ToString
-                    odaddapter = New OleDbDataAdapter("SELECT * FROM " + fname + "", Form1.gl)
+                    odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
                     ' readfname and readmtype run while fname and odaddapter both point at the
                     ' selected budget, so they must stay between the two adapter assignments.
                     readfname()
@@ -317,7 +327,7 @@ Partial Public Class BudgetWeekly
                     fname = pname
                     ' The adapter must be pointed back at the open budget before spr is refilled;
                     ' otherwise spr would be filled from the source table under the source name.
-                    odaddapter = New OleDbDataAdapter("SELECT * FROM " + fname + "", Form1.gl)
+                    odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
                     ProcessFile(e, o)
