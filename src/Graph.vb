@@ -322,6 +322,8 @@ Public Class Graph
             myPictureGraph = PicGraph.CreateGraphics
             myPictureGraph.Clear(Color.White)
             FindExpenses()
+            ' The label takes the sum before the guard below writes 1 into it.
+            lblMoneySpent.Text = Marksum
             'Chart remove 0 divide
             If Marksum = 0 Then
                 ' 0/0 gives NaN, which CInt cannot convert. With no expenses every category total
@@ -358,7 +360,6 @@ Public Class Graph
 
             myPictureGraph.FillRectangle(BlueBrush, 0, 180, CInt((EURMrk / Marksum) * 100), 10)
             myPictureGraph.DrawString("Other - User Defined" & CInt((EURMrk / Marksum) * 100) & "%", Font, BlackBrush, CInt((EURMrk / Marksum) * 100), 180)
-            lblMoneySpent.Text = Marksum
 
             'Expense chart////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
             myPictureGraph = PicGraph3.CreateGraphics
@@ -445,6 +446,7 @@ Public Class Graph
             ' that the expense charts use. Both expense charts must therefore be drawn before this
             ' call. It leaves Marksum alone.
             Call FindIncome()
+            lblMoneyEarned.Text = TotalMoneyEarned
             If TotalMoneyEarned = 0 Then
                 ' This guard matches the one for Marksum: with no positive amounts every income
                 ' total is 0 as well.
@@ -467,9 +469,8 @@ Public Class Graph
             myPictureGraph.FillRectangle(BlueBrush, 0, 75, CInt((EURMrk / TotalMoneyEarned) * 100), 10)
             myPictureGraph.DrawString("Other - User Defined" & CInt((EURMrk / TotalMoneyEarned) * 100) & "%", Font, BlackBrush, CInt((EURMrk / TotalMoneyEarned) * 100), 75)
             'Re-Fill textbox////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-            lblMoneyEarned.Text = TotalMoneyEarned
-            ' Marksum is read back from the label text written above, after its zero guard, so
-            ' with no expenses it holds 1 here. The same culture that wrote the label parses it.
+            ' Marksum is read back from the label text written above, before its zero guard, so
+            ' with no expenses it holds 0 here. The same culture that wrote the label parses it.
             Marksum = lblMoneySpent.Text
             ' Marksum is negative and TotalMoneyEarned positive, so Abs gives the share spent.
             ' Example: spent -450 and earned 1500 gives -0.3, shown as 30.
