@@ -26,9 +26,10 @@ Public Class OptionsForm
 
     ''' <summary>
     ''' Load sets this text too, so exchange rates are also refreshed when the dialog opens. Any
-    ''' exception is reported as a connection failure, with the full exception text.
+    ''' exception is reported as a connection failure, with the full exception text. Mono raises
+    ''' no TextChanged when a DropDownList's pick changes its text, so a pick calls it too.
     ''' </summary>
-    Private Sub cboExchange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboExchange.TextChanged
+    Private Sub cboExchange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboExchange.TextChanged, cboExchange.SelectedIndexChanged
         txtMessages.BackColor = Color.White
         Try
             Form1.ig()
