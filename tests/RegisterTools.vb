@@ -188,7 +188,7 @@ Public Class RegisterTools
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
         OpenRegister("home_chkbk", "Euro")
-        Main.gd.Fill(Main.fo, "home_chkbk")
+        Main.gd.Fill(Main.fo, "home_chkbk") ' as ic does after OpenTable
         Dim shown As DataTable = Nothing
         Dim said = WithDialogs(Sub() Main.ftg.PerformClick(),
                                Sub(d)
