@@ -58,23 +58,22 @@ Friend Module Harness
     ''' </summary>
     Friend Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
         Dim handled As New HashSet(Of Form)
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
-                                           handled.Add(f)
-                                           seen.Add(f.Text & ": " & DialogText(f))
-                                           If answer IsNot Nothing Then answer(f) Else f.Close()
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
+        ' A dialog is answered once its modal loop is idle, i.e. after it has loaded and shown.
+        Dim onIdle As EventHandler = Sub()
+                                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                             If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                                                 handled.Add(f)
+                                                 seen.Add(f.Text & ": " & DialogText(f))
+                                                 If answer IsNot Nothing Then answer(f) Else f.Close()
+                                             End If
+                                         Next
+                                     End Sub
+        AddHandler Application.Idle, onIdle
         Try
             action()
         Finally
-            timer.Stop()
-            timer.Dispose()
+            RemoveHandler Application.Idle, onIdle
         End Try
         Return seen
     End Function

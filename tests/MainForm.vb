@@ -3,25 +3,22 @@ Imports WindowsApplication1
 
 ''' <summary>
 ''' The start, as My.Application runs it: Form1's default instance is shown and its Load checks the
-''' registration, shows the reg popup and the login, and stops at the hidden connection text. Each
-''' test runs on a thread of its own (default instances are per thread, and Load's
-''' Application.ExitThread ends only that thread's forms).
+''' registration, shows the reg popup and the login, and stops at the hidden connection text.
 ''' </summary>
 Public Class MainFormTests
 
-    Private Shared Sub OnOwnThread(ByVal action As Action)
-        Dim err As Exception = Nothing
-        Dim t As New Threading.Thread(Sub()
-                                          Try
-                                              action()
-                                          Catch ex As Exception
-                                              err = ex
-                                          End Try
-                                      End Sub)
-        t.SetApartmentState(Threading.ApartmentState.STA)
-        t.Start()
-        t.Join()
-        If err IsNot Nothing Then Throw New Exception("failed on the test's thread", err)
+    ' Runs a start from scratch: a new default Form1; afterwards its windows are closed and a quit
+    ' that Load's Application.ExitThread left for the message loop is taken off the queue.
+    Private Shared Sub FromScratch(ByVal action As Action)
+        WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
+        Try
+            action()
+        Finally
+            For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                f.Dispose()
+            Next
+            Application.DoEvents()
+        End Try
     End Sub
 
     ' Shows Form1 and answers the start's dialogs: the reg popup (waiting for its OK when asked),
@@ -60,7 +57,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub StartChecksTheRegistrationLogsInAndStopsAtTheHiddenConnectionText()
-        OnOwnThread(Sub()
+        FromScratch(Sub()
                         GiveSettings()
                         Dim seen = Start(True, waitForPopup:=True)
                         Assert.StartsWith("Please Register", seen(0))
@@ -82,7 +79,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub CancellingTheLoginEndsTheProgram()
-        OnOwnThread(Sub()
+        FromScratch(Sub()
                         Dim seen = Start(False, user:="quitter")
                         Assert.StartsWith("Login", seen(1))
                         ' Load leaves before the user's folder and database (under My.Application its
@@ -95,7 +92,7 @@ Public Class MainFormTests
     <Fact>
     Public Sub TheExitItemsCloseTheWindowThroughFormClosing()
         For Each exitItem As Func(Of ToolStripMenuItem) In {Function() Main.fth, Function() Main.B8AAA}
-            OnOwnThread(Sub()
+            FromScratch(Sub()
                             GiveSettings()
                             Start(True)
                             Dim file = OpenTestDatabase()
