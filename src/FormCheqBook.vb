@@ -92,7 +92,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Field initializers run before this body. That means the connection, the WebClient, the proxy
-    ''' and the ModuleData copies already exist here, but the controls do not exist until
+    ''' and the DataSets already exist here, but the controls do not exist until
     ''' InitializeComponent returns.
     ''' </summary>
     Public Sub New()
