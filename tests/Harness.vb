@@ -59,15 +59,15 @@ Friend Module Harness
     Friend Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim handled As New HashSet(Of Form)
-        ' A dialog is answered once its modal loop is idle, i.e. after it has loaded and shown.
+        ' A dialog is answered once its modal loop is idle, i.e. after it has loaded and shown; only
+        ' the innermost one runs its loop (one that a failing Load left open waits for its turn).
         Dim onIdle As EventHandler = Sub()
-                                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                             If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
-                                                 handled.Add(f)
-                                                 seen.Add(f.Text & ": " & DialogText(f))
-                                                 If answer IsNot Nothing Then answer(f) Else f.Close()
-                                             End If
-                                         Next
+                                         Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(d) d.Modal AndAlso d.Visible)
+                                         If f IsNot Nothing AndAlso Not handled.Contains(f) Then
+                                             handled.Add(f)
+                                             seen.Add(f.Text & ": " & DialogText(f))
+                                             If answer IsNot Nothing Then answer(f) Else f.Close()
+                                         End If
                                      End Sub
         AddHandler Application.Idle, onIdle
         Try

@@ -36,6 +36,8 @@ Public Class MainFormTests
                                               If popup.Button1.Enabled Then poll.Stop() : popup.Button1.PerformClick()
                                           End Sub
                     poll.Start()
+                ElseIf TypeOf f Is ThreadExceptionDialog Then
+                    f.DialogResult = DialogResult.Ignore
                 ElseIf TypeOf f Is LoginForm1 Then
                     Dim lg = DirectCast(f, LoginForm1)
                     lg.UsernameTextBox.Text = user
@@ -56,12 +58,18 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub StartChecksTheRegistrationLogsInAndStopsAtTheHiddenConnectionText()
+    Public Sub StartChecksTheRegistrationLogsInStopsAtTheHiddenConnectionTextAndRunsOn()
         FromScratch(Sub()
-                        GiveSettings()
+                        ' My.Application's handler shows the exceptions that handlers leave.
+                        Assert.NotNull(WindowsApplication1.My.MyProject.Application)
                         Dim seen = Start(True, waitForPopup:=True)
                         Assert.StartsWith("Please Register", seen(0))
                         Assert.StartsWith("Login", seen(1))
+                        ' Without the settings the database would hold, the options' Load throws:
+                        ' Ignore goes on to the options and the main window stays.
+                        Dim shown = seen.FindIndex(Function(s) s.Contains("OptionsForm_Load"))
+                        Assert.True(shown > 1, String.Join(vbLf, seen))
+                        Assert.StartsWith("Option", seen(shown + 1))
                         ' No registration: the licensed items are off and registering is on.
                         For Each item In {Main.fvl, Main.fuz, Main.fvn, Main.fva, Main.fvm, Main.fta, Main.ftu, Main.BD0AA, Main.fvq, Main.fvu, Main.fwo}
                             Assert.False(item.Enabled, item.Name)
