@@ -146,13 +146,13 @@ Public Class Budgets
     End Sub
 
     <Fact>
-    Public Sub PrintTakesThePictureAndReportsThatNoPrinterIsThereAndExitCloses()
+    Public Sub PrintPrintsThePictureOnOneLandscapePageAndExitCloses()
         OpenTestDatabase()
         Dim f = NewBudget("A")
         ' small enough for the test display, so the picture of the form can be taken
         f.Location = New Drawing.Point(0, 0) : f.Size = New Drawing.Size(400, 300)
-        f.PrintMenu.PerformClick()
-        Assert.StartsWith("Printer ErrorSystem.Drawing.Printing.InvalidPrinterException", f.txtMessages.Text)
+        AssertPages(Printed(AddressOf f.PrintMenu.PerformClick), 1, landscape:=True)
+        Assert.Equal(Drawing.Color.White, f.txtMessages.BackColor)
         f.ExitMenuItem.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub

@@ -44,6 +44,21 @@ Public Class Calculators
     End Sub
 
     <Fact>
+    Public Sub SaveItPrintsTheListOnAsManyPagesAsItTakes()
+        Using form As New WindowsApplication1.SaveIt
+            form.Show()
+            form.NumericUpDown1.Value = 10000
+            form.NumericUpDown4.Value = 0
+            form.NumericUpDown2.Value = 100
+            form.NumericUpDown3.Value = 0
+            form.Button1.PerformClick()
+            ' 101 months (the goal is passed, not met) and four more lines: more than a page, less than two
+            Assert.Equal(105, form.ListBox1.Items.Count)
+            AssertPages(Printed(AddressOf form.Printbtn.PerformClick), 2, landscape:=False)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DebtReducePaysTheDebtOffMonthByMonth()
         Using form As New WindowsApplication1.DebtReduce
             form.Show()
@@ -57,6 +72,19 @@ Public Class Calculators
             Assert.StartsWith("2      ---      216.10      ---      6.10      ---      400.00", l(3))
             Assert.StartsWith("3      ---      0.00      ---      2.16      ---      218.26", l(4))
             Assert.Equal("Debt paid on Month 3 or Year 0.25 - Total interest paid: 18.26 Total Payed: 1,018.26", l(6))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DebtReducePrintsTheListOnAsManyPagesAsItTakes()
+        Using form As New WindowsApplication1.DebtReduce
+            form.Show()
+            form.NumericUpDown1.Value = 10000
+            form.NumericUpDown2.Value = 200 ' twice the first month's interest
+            form.NumericUpDown3.Value = 12
+            form.Button1.PerformClick()
+            Assert.Equal(74, form.ListBox1.Items.Count) ' 70 months and four more lines
+            AssertPages(Printed(AddressOf form.Printbtn.PerformClick), 2, landscape:=False)
         End Using
     End Sub
 

@@ -53,6 +53,24 @@ Friend Module Harness
     End Function
 
     ''' <summary>
+    ''' Runs a print job and returns what the stand-in printer (the default CUPS queue, see README)
+    ''' received: the job's PostScript, which CUPS keeps in its spool folder.
+    ''' </summary>
+    Friend Function Printed(ByVal print As Action) As String
+        Const spool = "/var/spool/cups"
+        Dim before = Directory.GetFiles(spool, "d*-001")
+        print()
+        Return File.ReadAllText(Directory.GetFiles(spool, "d*-001").Except(before).Single())
+    End Function
+
+    ''' <summary>Checks a printed job's page count and orientation, from its PostScript header.</summary>
+    Friend Sub AssertPages(ByVal postScript As String, ByVal pages As Integer, ByVal landscape As Boolean)
+        Assert.Matches("(?m)^%%Pages: " & pages & "$", postScript)
+        Dim media = Text.RegularExpressions.Regex.Match(postScript, "%%DocumentMedia: \S+ (\d+) (\d+)").Groups
+        Assert.Equal(landscape, CInt(media(1).Value) > CInt(media(2).Value))
+    End Sub
+
+    ''' <summary>
     ''' Runs an action while answering each modal dialog it opens (message boxes, input forms):
     ''' answer gets the dialog and closes it. Returns the texts of the dialogs in order.
     ''' </summary>

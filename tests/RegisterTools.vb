@@ -43,7 +43,7 @@ Public Class RegisterTools
     End Function
 
     <Fact>
-    Public Sub GraphShowsSpentEarnedAndPercentOfTheOpenRegister()
+    Public Sub GraphShowsSpentEarnedAndPercentOfTheOpenRegisterAndPrintsIt()
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -100, "Rent_?!Cleared", -350, "Payday", 1000, "Refund", 0)
         OpenRegister("home_chkbk", "Japanese Yen") ' column 7: five times each amount
@@ -55,6 +55,7 @@ Public Class RegisterTools
             Assert.Equal("-2250", g.lblMoneySpent.Text)
             Assert.Equal("5000", g.lblMoneyEarned.Text)
             Assert.Equal("45", g.lblPercentSpent.Text)
+            AssertPages(Printed(AddressOf g.PrintMenuItem.PerformClick), 1, landscape:=True)
             g.ExitToolStripMenuItem.PerformClick()
             Assert.True(g.IsDisposed)
         End Using
