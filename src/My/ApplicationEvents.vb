@@ -5,8 +5,8 @@ Namespace My
     Partial Friend Class MyApplication
 
         ''' <summary>
-        ''' An exception that a handler leaves shows the unhandled-exception dialog (Continue / Quit),
-        ''' as on Windows; only Quit ends the program.
+        ''' An exception that a handler leaves shows the unhandled-exception dialog (Ignore / Abort),
+        ''' as on Windows; only Abort ends the program.
         ''' </summary>
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             Using dialog As New ThreadExceptionDialog(e.Exception)
