@@ -41,8 +41,8 @@ Partial Public Class Form1
                 Dim MyIndex As ADOX.Key
 
                 ' cnAccess stays closed while the ADOX catalog changes the file through its own
-                ' ADODB connection. It is opened again once all seven tables are appended. If any
-                ' step fails before that, the Catch runs with cnAccess still closed.
+                ' ADODB connection. It is opened again once all seven tables are appended, or once
+                ' an append has failed, which closes that connection before the Catch runs.
                 cnAccess.Close()
                 MyDB = New ADODB.Connection
 
@@ -62,6 +62,7 @@ Partial Public Class Form1
 
                 MyIndex = New ADOX.Key ' key
 
+                Try
                 MyAccessFile.ActiveConnection = MyDB
 
                 '============================================
@@ -199,6 +200,11 @@ Partial Public Class Form1
                 MytblBuildByPd.Columns.Append(sfldH12, ADOX.DataTypeEnum.adVarWChar, 0)
                 ' append to Files
                 MyAccessFile.Tables.Append(MytblBuildByPd)
+                Catch
+                    MyDB.Close()
+                    cnAccess.Open()
+                    Throw
+                End Try
 
                 '=============================================================================================
                 cnAccess.Open()
@@ -713,7 +719,7 @@ Partial Public Class Form1
                     rowdrK41(sRateJ11j) = B10AAA(6).ToString
                     gBuildByPd.Tables(tbsBuildByPd).Rows.Add(rowdrK41)
                     '  add new record
-                    commvgKB.CommandText = strADBvU & Date.Today.ToShortDateString & "','" & B10AAA(0).ToString & "','" & B10AAA(1).ToString & "','" & _
+                    commvgKB.CommandText = strADBvPd & Date.Today.ToShortDateString & "','" & B10AAA(0).ToString & "','" & B10AAA(1).ToString & "','" & _
                     B10AAA(2).ToString & "','" & B10AAA(3).ToString & "','" & B10AAA(4).ToString & "','" & _
                     B10AAA(5).ToString & "','" & B10AAA(6).ToString & "')"
                     commvgKB.Connection = cnAccess
@@ -741,7 +747,7 @@ Partial Public Class Form1
                     rowdrK41(sRateJ11j) = B10AAA(6).ToString
                     gBuildByPd.Tables(tbsBuildByPd).Rows.Add(rowdrK41)
                     '  add new record
-                    commvgKB.CommandText = strADBvU & Date.Today.ToShortDateString & "','" & B10AAA(0).ToString & "','" & B10AAA(1).ToString & "','" & _
+                    commvgKB.CommandText = strADBvPd & Date.Today.ToShortDateString & "','" & B10AAA(0).ToString & "','" & B10AAA(1).ToString & "','" & _
                     B10AAA(2).ToString & "','" & B10AAA(3).ToString & "','" & B10AAA(4).ToString & "','" & _
                     B10AAA(5).ToString & "','" & B10AAA(6).ToString & "')"
                     commvgKB.Connection = cnAccess
@@ -869,7 +875,7 @@ Partial Public Class Form1
     ' names, the number format, messages). Like FG04A's, they are declared without text, so this
     ' routine stops where it first needs one.
     Private strProvider, strJetOLEDB, sgvBindRate, sgvBdRtN, sgvDesignById, sgvDesignByPs, sgvDesignByPd, sgvBuildById, sgvBuildByPs, sgvBuildByPd As String
-    Private strADgvRate, strADgvRdSQL, strADgvRate17, strADvgB, strADvgU, strADgBzRate, strADBvU As String
+    Private strADgvRate, strADgvRdSQL, strADgvRate17, strADvgB, strADvgU, strADgBzRate, strADBvU, strADBvPd As String
     Private stblDesignRate, stblDesignById, stblDesignByPs, stblDesignByPd, stblBuildById, stblBuildByPs, stblBuildByPd As String
     Private DesignRateTable, DesignRate, DesignById, DesignByPs, DesignByPd, BuildById, BuildByPs, BuildByPd As String
     Private tbsDesignRate, tbsDesignById, tbsDesignByPs, tbsDesignByPd, tbsBuildById, tbsBuildByPs, tbsBuildByPd As String

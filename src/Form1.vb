@@ -44,7 +44,7 @@ Partial Public Class Form1
                 '1 Create an access DB with Tables for all these countries
                 Cnt.Close()
                 ' The schema is changed through a separate ADODB connection. Cnt is closed
-                ' meanwhile and reopened once the tables exist.
+                ' meanwhile and reopened once the tables exist, or once an append has failed.
                 Dim con As New ADODB.Connection
                 ' The cached path and password are joined with semicolons, so each must already
                 ' hold complete keyword=value parts.
@@ -67,6 +67,7 @@ Partial Public Class Form1
 
                 ' The catalog must have its connection before any table is appended, because it
                 ' writes the schema through it.
+                Try
                 cat.ActiveConnection = con
 
                 ' Define "EURGBP" (raw)
@@ -85,7 +86,8 @@ Partial Public Class Form1
                 tbl.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
                 tbl.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 ' Append creates the table in the database at once. It fails if a table of that
-                ' name already exists, and that failure lands in the general handler below.
+                ' name already exists; con is then closed and Cnt reopened before that failure
+                ' lands in the general handler below.
                 cat.Tables.Append(tbl)
 
 
@@ -166,6 +168,11 @@ Partial Public Class Form1
                 tbl7.Columns.Append("MXN", ADOX.DataTypeEnum.adVarWChar)
                 tbl7.Columns.Append("USD", ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl7)
+                Catch
+                    con.Close()
+                    Cnt.Open()
+                    Throw
+                End Try
 
                 ' Cnt is reopened here so the OLE DB adapters below can read the new tables.
                 Cnt.Open()

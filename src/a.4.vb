@@ -205,7 +205,7 @@ Partial Public Class Form1
                 tableName = fvd.Text & FG04A.eak
                 fvd.Clear()
                 ' The OleDb connection stays closed while a separate ADODB connection builds the
-                ' table, and is reopened further down.
+                ' table, and is reopened further down (or as soon as the table append fails).
                 gl.Close() 'Database Connections
                 Dim connection As ADODB.Connection
                 connection = New ADODB.Connection
@@ -220,6 +220,7 @@ Partial Public Class Form1
                 k = New ADOX.Key
 
                 'Sets the Catalog to this catalog
+                Try
                 cat.ActiveConnection = connection
 
                 'Creates a new table for the catalog
@@ -239,6 +240,13 @@ Partial Public Class Form1
                 tbl.Columns.Append(FG04A.ebg, ADOX.DataTypeEnum.adVarWChar)
                 tbl.Columns.Append(FG04A.ebi, ADOX.DataTypeEnum.adVarWChar)
                 cat.Tables.Append(tbl)
+                Catch
+                    ' A failed append (a table of that name exists) closes the ADODB connection
+                    ' and reopens gl before the message below.
+                    connection.Close()
+                    gl.Open()
+                    Throw
+                End Try
 
                 ' The new table becomes the current one, just as if it had been opened from the
                 ' list.

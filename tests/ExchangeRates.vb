@@ -58,6 +58,17 @@ Public Class ExchangeRates
     End Sub
 
     <Fact>
+    Public Sub AFailedTableCreationReopensFormOnesConnection()
+        ' A rate table left from an earlier run (not the first one), so its append fails.
+        Execute("CREATE TABLE USDExchanges ([Date] TEXT, EUR TEXT, GBP TEXT, CAD TEXT, AUD TEXT, JPY TEXT, MXN TEXT, USD TEXT)")
+        Dim dialogs = WithDialogs(AddressOf Main.ImportCurrency,
+                                  Sub(f) If f.Text = "General Exception" Then f.DialogResult = DialogResult.No Else f.Close())
+        Assert.StartsWith("General Exception", dialogs(0))
+        Assert.Equal(ConnectionState.Open, Main.gl.State)
+        Assert.StartsWith("Problems with web service", Main.frv.Text)
+    End Sub
+
+    <Fact>
     Public Sub ASecondRunTheSameDayFetchesAndStoresNothing()
         Main.ImportCurrency()
         Main.CurrencyService.Url = deadUrl ' a fetch now would fail and ask
