@@ -321,7 +321,10 @@ Partial Public Class Form1
                         deleteCommand.Connection = Me.gl
                         Me.gd.DeleteCommand = deleteCommand
                         ' Update sends every pending change in this table, not only this row.
+                        ' It also removes the row from the table, so the loop ends here: the
+                        ' ids are unique, and the fixed bound would now pass the last row.
                         Me.gd.Update(Me.fo, Me.fo.Tables(gc).TableName)
+                        Exit For
 
                     End If
 
@@ -341,6 +344,8 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
+            ' A delete that failed, even after its row was found, is reported as not done.
+            deleted = False
             Me.frv.BackColor = Color.LightYellow
             Me.frv.Text = FG04A.dxs & ex.ToString
         Finally

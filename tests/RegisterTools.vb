@@ -185,6 +185,20 @@ Public Class RegisterTools
     End Sub
 
     <Fact>
+    Public Sub ADeleteThatFailsIsReportedAsNotDone()
+        OpenTestDatabase()
+        CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
+        OpenRegister("home_chkbk", "Euro")
+        Main.gd.Fill(Main.fo, "home_chkbk")
+        Main.fue.Items.Add("1")
+        Main.fue.SelectedIndex = 0
+        ' The row is found; its DELETE (hidden text) fails, and the status says so.
+        WithDialogs(AddressOf Main.fwn.PerformClick, Sub(d) d.DialogResult = DialogResult.Yes)
+        Assert.Equal(Drawing.Color.LightYellow, Main.frv.BackColor)
+        Assert.Equal({"Food", "Payday"}, Descriptions("home_chkbk"))
+    End Sub
+
+    <Fact>
     Public Sub PrintShowsTheOpenRegisterInTheViewer()
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
