@@ -24,6 +24,8 @@ Partial Public Class Form1
       Dim rateAdapter As OleDb.OleDbDataAdapter = gk
       Dim rateTable As String = FG04A.cdc
       Dim firstKey As String = ""
+      ' Kept outside the Try, so that a failure can put the column selector back (see the Catches).
+      Dim savedColumn As String
 
     Try
       'počáteční nastavení textboxů
@@ -38,7 +40,6 @@ Partial Public Class Form1
       Dim quantityText As String
       Dim category As String
       Dim newRow As DataRow
-      Dim savedColumn As String
 
 
       itemName = C2AAA.Text
@@ -266,13 +267,16 @@ Partial Public Class Form1
     frt.Value = 0
 
     Catch nullEx As ArgumentNullException
+      If ha = True Then gp = savedColumn : Call ig() : ha = False
       frv.BackColor = Color.LightYellow
       fsu.SetError(fsm, FG04A.cha)
       frv.Text = FG04A.chc & nullEx.ToString
     Catch fileEx As FileNotFoundException
+      If ha = True Then gp = savedColumn : Call ig() : ha = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.che & fileEx.ToString
     Catch ex As Exception
+      If ha = True Then gp = savedColumn : Call ig() : ha = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.chg & ex.ToString
     End Try

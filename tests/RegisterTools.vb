@@ -185,6 +185,25 @@ Public Class RegisterTools
     End Sub
 
     <Fact>
+    Public Sub AnEntryThatFailsPutsTheColumnSelectorBack()
+        OpenTestDatabase()
+        CreateRegister("home_chkbk", "Food", -10)
+        OpenRegister("home_chkbk", "Euro")
+        Main.gd.Fill(Main.fo, "home_chkbk")
+        ' An entry in another currency (the selector's names are hidden texts) while the rate
+        ' boxes hold no number: the conversion fails.
+        Main.fru.SelectedIndex = 4
+        Main.C2AAA.Text = "Bread"
+        Main.frt.Value = 5
+        Main.fuj.Text = ""
+        ' a click on the Add button (the main form is not shown here, so PerformClick would not click)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.B0AAA, {EventArgs.Empty})
+        Assert.StartsWith("System.InvalidCastException", Main.frv.Text)
+        Assert.Equal("Euro", Main.gp)
+        Assert.False(CBool(Main.GetType().GetField("ha", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)))
+    End Sub
+
+    <Fact>
     Public Sub ADeleteThatFailsIsReportedAsNotDone()
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
