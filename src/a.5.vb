@@ -46,7 +46,7 @@ Partial Public Class Form1
 
                 If fileName <> "" Then
 
-                    Dim reader As New System.IO.StreamReader(fileName)
+                    Using reader As New System.IO.StreamReader(fileName)
                     While reader.Peek() <> -1
                         textLine = reader.ReadLine()
                         If ((textLine <> Nothing) Or (textLine <> "")) Then
@@ -84,6 +84,7 @@ Partial Public Class Form1
                         End If
                     End While
                     reader.Close()
+                    End Using
                     ' C81A0 and hm are reported and then set back to zero, so the next import's
                     ' totals start from nothing.
                     MsgBox(FG04A.ffe & C81A0 & FG04A.ffg & hm & FG04A.ffi)
@@ -121,7 +122,7 @@ Partial Public Class Form1
                 fileName = fvr.FileName()
                 fileName.Trim(CType(" ", Char))
                 If fileName <> "" Then
-                    Dim writer As New System.IO.StreamWriter(fileName)
+                    Using writer As New System.IO.StreamWriter(fileName)
                     ' gp picks the amount column, from 3 to 9. For example, gp equal to FG04A.ffy
                     ' exports column 5. Any value not listed falls back to column 9.
                     Select Case gp
@@ -157,6 +158,7 @@ Partial Public Class Form1
                         writer.WriteLine("^")
                     Next
                     writer.Close()
+                    End Using
                     MsgBox(FG04A.fgk)
                 Else
 
@@ -172,8 +174,15 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
-    ''' column 2, then the amount column chosen by gp.
+    ''' column 2, then the amount column chosen by gp, each field as CsvField writes it.
     ''' </summary>
+    ' A field holding a comma, a quote or a line break is put in quotes, its quotes doubled.
+    Private Shared Function CsvField(ByVal value As Object) As String
+        Dim text As String = value.ToString
+        If text.IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return text
+        Return """" & text.Replace("""", """""") & """"
+    End Function
+
     Private Sub jh(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
@@ -189,7 +198,7 @@ Partial Public Class Form1
                 fileName = fvr.FileName()
                 fileName.Trim(CType(" ", Char))
                 If fileName <> "" Then
-                    Dim writer As New System.IO.StreamWriter(fileName)
+                    Using writer As New System.IO.StreamWriter(fileName)
                     Select Case gp
                         Case FG04A.fgw
                             column = 3
@@ -212,9 +221,10 @@ Partial Public Class Form1
                     gd.Fill(fo, gc)
                     writer.WriteLine(FG04A.fhk)
                     For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
-                        writer.WriteLine(fo.Tables(gc).Rows(C61A0).Item(1) & "," & fo.Tables(gc).Rows(C61A0).Item(2) & "," & fo.Tables(gc).Rows(C61A0).Item(column))
+                        writer.WriteLine(CsvField(fo.Tables(gc).Rows(C61A0).Item(1)) & "," & CsvField(fo.Tables(gc).Rows(C61A0).Item(2)) & "," & CsvField(fo.Tables(gc).Rows(C61A0).Item(column)))
                     Next
                     writer.Close()
+                    End Using
                     MsgBox(FG04A.B37AA)
                 Else
 

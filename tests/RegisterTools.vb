@@ -203,6 +203,25 @@ Public Class RegisterTools
         Assert.False(CBool(Main.GetType().GetField("ha", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)))
     End Sub
 
+    ' Answers the program's file dialog with a file name, as a user types it and presses the button.
+    Private Sub ChooseFile(ByVal d As Form, ByVal file As String)
+        For Each box In d.Controls.OfType(Of ComboBox)().Where(Function(c) c.Text = Main.fvr.FileName)
+            box.Text = file
+        Next
+        d.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Open").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub TheCommaSeparatedExportQuotesAFieldThatHoldsAComma()
+        OpenTestDatabase()
+        CreateRegister("home_chkbk", "Rent, May", -350, "Payday", 1000)
+        OpenRegister("home_chkbk", "Euro") ' the export's currency names are hidden: column 9, seven times each amount
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        WithDialogs(AddressOf Main.fvw.PerformClick, Sub(d) If d.GetType().Name = "DialogForm" Then ChooseFile(d, file) Else d.Close())
+        ' its first line is a hidden header
+        Assert.Equal({"", "3/1/2009,""Rent, May"",-2450", "3/1/2009,Payday,7000"}, IO.File.ReadAllLines(file))
+    End Sub
+
     <Fact>
     Public Sub ADeleteThatFailsIsReportedAsNotDone()
         OpenTestDatabase()
