@@ -318,7 +318,10 @@ Public Class USDExchData
             eDate = gds.Tables(tbl).Rows(0).Item(0)
             sDate = gds.Tables(tbl).Rows(gds.Tables(tbl).Rows.Count - 1).Item(0)
             ' Narrowing the range can move a picker's Value into it, which raises ValueChanged and
-            ' runs this routine again.
+            ' runs this routine again. The old range is opened first, so that a new MinDate later
+            ' than the old MaxDate can be set.
+            DateTimePicker1.MaxDate = DateTimePicker.MaximumDateTime
+            DateTimePicker2.MaxDate = DateTimePicker.MaximumDateTime
             DateTimePicker1.MinDate = eDate
             DateTimePicker1.MaxDate = sDate
             DateTimePicker2.MinDate = eDate
@@ -338,18 +341,20 @@ Public Class USDExchData
                 ads.Fill(gds, tbl)
 
 
-                ' startTop and endTop are class fields and are never reset. When no row equals a
-                ' picker's Value exactly, the index from the last call stays in use. When both
-                ' pickers hold the same date, the ElseIf never sets endTop, so the branch below
-                ' uses startTop alone.
+                ' The rows listed run from the first one dated on or after the first picker's day
+                ' (startTop) to the last one dated on or before the second picker's day (endTop);
+                ' the rows are in date order, and a picker's time of day does not count.
+                startTop = 0
+                endTop = -1
                 For aux = 0 To gds.Tables(tbl).Rows.Count - 1
-                    If gds.Tables(tbl).Rows(aux).Item(0) = .DateTimePicker1.Value Then
-                        startTop = aux
-                    ElseIf gds.Tables(tbl).Rows(aux).Item(0) = .DateTimePicker2.Value Then
+                    If CDate(gds.Tables(tbl).Rows(aux).Item(0)) < .DateTimePicker1.Value.Date Then
+                        startTop = aux + 1
+                    End If
+                    If CDate(gds.Tables(tbl).Rows(aux).Item(0)) <= .DateTimePicker2.Value.Date Then
                         endTop = aux
                     End If
                 Next
-                If .DateTimePicker1.Value = .DateTimePicker2.Value Then
+                If startTop = endTop Then
                     .lstDate.Items.Add(gds.Tables(tbl).Rows(startTop).Item(0))
                     .lstEUR.Items.Add(gds.Tables(tbl).Rows(startTop).Item(1))
                     .lstGBP.Items.Add(gds.Tables(tbl).Rows(startTop).Item(2))

@@ -147,4 +147,20 @@ Public Class ExchangeRates
             Assert.Equal(2, printed.Rows.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub HistoryListsTheRowsFromTheFirstPickersDayToTheSecondsWhateverTheTimeOfDay()
+        Main.ImportCurrency()
+        Execute("UPDATE ExchangeRates SET [Date] = ?", Date.Today.AddDays(-3).ToShortDateString)
+        Main.ImportCurrency() ' today's rates join those of three days ago
+        Using view As New WindowsApplication1.USDExchData
+            view.Show()
+            view.CurrencySelect.SelectedItem = "EUR"
+            view.DateTimePicker1.Value = Date.Today.AddDays(-3)
+            Assert.Equal({Date.Today.AddDays(-3).ToShortDateString, today}, view.lstDate.Items.Cast(Of String))
+            ' a day with no row, at noon: the rows from then on
+            view.DateTimePicker1.Value = Date.Today.AddDays(-1).AddHours(12)
+            Assert.Equal({today}, view.lstDate.Items.Cast(Of String))
+            Assert.Equal({"1"}, view.lstEUR.Items.Cast(Of String))
+        End Using
+    End Sub
 End Class
