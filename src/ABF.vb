@@ -207,7 +207,7 @@ Partial Public Class Form1
         Try
             If gc <> "" Or gc <> Nothing Then
 
-                If fue.SelectedIndex.ToString <> "" Or fue.SelectedIndex.ToString <> Nothing Then
+                If fue.SelectedIndex <> -1 Then
                     'fill the dataset again so the user sees the current values
                     fo.Clear()
                     gd.Fill(fo, gc)
@@ -262,7 +262,7 @@ Partial Public Class Form1
         Try
             If gc <> "" Or gc <> Nothing Then
 
-                If fue.SelectedIndex.ToString <> "" Or fue.SelectedIndex.ToString <> Nothing Then
+                If fue.SelectedIndex <> -1 Then
                     'fill the dataset again so the user sees the current values
                     fo.Clear()
                     gd.Fill(fo, gc)
@@ -292,8 +292,9 @@ Partial Public Class Form1
 
 
     Private Sub OpenAutoBalance(ByVal e As Object, ByVal o As System.EventArgs) Handles BAAAA.Click, fwz.Click
-        Dim R As AutoBalance = New AutoBalance
+        Using R As AutoBalance = New AutoBalance
         R.ShowDialog()
+        End Using
         Me.ic()
     End Sub
 

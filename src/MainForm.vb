@@ -366,8 +366,11 @@ Partial Public Class Form1
 
       fsp.Text = total.ToString("N")
 
+      ' Added once only: each refresh takes off the one the last refresh added.
+      RemoveHandler fwi.DrawItem, AddressOf DueList_DrawItem
       AddHandler fwi.DrawItem, AddressOf DueList_DrawItem
 
+      RemoveHandler fwc.DrawItem, AddressOf jn
       AddHandler fwc.DrawItem, AddressOf jn
 
       fwk.Text = fsp.Text * fuj.Text

@@ -253,6 +253,8 @@ Partial Public Class Form1
             If gc <> Nothing Then
 
                 Dim cho As String = fsq.SelectedItem
+                ' With nothing chosen there is nothing to search for, and the lists stay as they are.
+                If cho Is Nothing Then Return
 
                 ' These six lists are filled in step, one item each per matching row, so the same
                 ' index refers to the same row in all of them.
@@ -298,8 +300,7 @@ Partial Public Class Form1
                     ' a term can match any of them.
                     columnText2 = fo.Tables(gc).Rows(C61A0)(0) & FG04A.drc & fo.Tables(gc).Rows(C61A0)(1) & FG04A.B24AA & fo.Tables(gc).Rows(C61A0)(2) & FG04A.C24AA & columnText & fo.Tables(gc).Rows(C61A0)(col)
 
-                    ' The match is a case-insensitive substring test. With nothing selected, cho
-                    ' is Nothing and ToLower throws, which ends up as the status message.
+                    ' The match is a case-insensitive substring test.
                     If columnText2.ToLower.Contains(cho.ToLower) Then
                         fue.Items.Add(fo.Tables(gc).Rows(C61A0)(0))
                         fwh.Items.Add(fo.Tables(gc).Rows(C61A0)(1))
@@ -359,9 +360,17 @@ Partial Public Class Form1
         Dim str5, str3 As String
         Dim beforetext As String = ""
 
-        ' col is never changed in this handler, so amounts always come from column 9, whatever
-        ' currency is chosen.
+        ' gp picks the amount column, 3 to 9, as in UpdateInvoice, so that the amount is in the
+        ' currency whose symbol (B5AAA) it is shown with.
         col = 9
+        Select Case gp
+            Case FG04A.C14AA : col = 3
+            Case FG04A.dqm : col = 4
+            Case FG04A.dqq : col = 5
+            Case FG04A.dqs : col = 6
+            Case FG04A.dqu : col = 7
+            Case FG04A.dqy : col = 8
+        End Select
 
         frv.BackColor = Color.White
 

@@ -25,6 +25,8 @@ Partial Public Class Form1
             If gc = Nothing Then Return
 
             Dim searchText As String = CStr(Me.C40AA.SelectedItem)
+            ' With nothing chosen there is nothing to search for, and the lists stay as they are.
+            If searchText Is Nothing Then Return
 
             ' The six list boxes are parallel: each match adds one item to every list, so
             ' index i means the same row in all of them. Clearing them all first keeps that
@@ -54,8 +56,7 @@ Partial Public Class Form1
                 rowText = Me.fo.Tables(gc).Rows(C61A0).Item(0) & FG04A.duc & Me.fo.Tables(gc).Rows(C61A0).Item(1) & FG04A.due _
                 & Me.fo.Tables(gc).Rows(C61A0).Item(2) & FG04A.B64AA & currencySymbol & Me.fo.Tables(gc).Rows(C61A0).Item(amountColumn)
 
-                ' Lowering both sides makes the match case-insensitive. An empty search text
-                ' matches every row.
+                ' Lowering both sides makes the match case-insensitive.
                 If rowText.ToLower.Contains(searchText.ToLower) Then
 
                     Me.fue.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(0))
@@ -381,8 +382,9 @@ Partial Public Class Form1
                 ' ShowDialog blocks until the print form closes, so he stays True for exactly
                 ' that time.
                 he = True
-                Dim printForm As New PrintCheckbook
+                Using printForm As New PrintCheckbook
                 printForm.ShowDialog()
+                End Using
                 he = False
 
             Catch ex As Exception
