@@ -332,7 +332,8 @@ Partial Class Form1
         'FG04A_Bt_qt_nosave
         '
         Me.FG04A_Bt_qt_nosave.Name = "FG04A_Bt_qt_nosave"
-        Me.FG04A_Bt_qt_nosave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        ' Ctrl+Shift, so that Ctrl+V stays the text boxes' own paste key.
+        Me.FG04A_Bt_qt_nosave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
         Me.FG04A_Bt_qt_nosave.Size = New System.Drawing.Size(178, 22)
         Me.FG04A_Bt_qt_nosave.Text = "Don't Save and Quit"
         '
@@ -346,7 +347,8 @@ Partial Class Form1
         'FG04A_Bt_File_X
         '
         Me.FG04A_Bt_File_X.Name = "FG04A_Bt_File_X"
-        Me.FG04A_Bt_File_X.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        ' Ctrl+Shift, so that Ctrl+X stays the text boxes' own cut key.
+        Me.FG04A_Bt_File_X.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
         Me.FG04A_Bt_File_X.Size = New System.Drawing.Size(179, 22)
         Me.FG04A_Bt_File_X.Text = FG04A.TC_74
         '

@@ -98,6 +98,23 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub CtrlVAndCtrlXInATextBoxAreItsOwnPasteAndCutKeys()
+        FromScratch(Sub()
+                        ' A key as the focused box hands it on, up to the form and the menus' shortcuts.
+                        Dim box = Main.fvd
+                        Dim processCmdKey = GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        Dim taken = Function(key As Keys)
+                                        Dim result As Boolean
+                                        WithDialogs(Sub() result = processCmdKey.Invoke(box, {Message.Create(box.Handle, &H100, IntPtr.Zero, IntPtr.Zero), key}))
+                                        Return result
+                                    End Function
+                        Assert.True(taken(Keys.Control Or Keys.P)) ' print the register
+                        Assert.False(taken(Keys.Control Or Keys.V))
+                        Assert.False(taken(Keys.Control Or Keys.X))
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheExitItemsCloseTheWindowThroughFormClosing()
         For Each exitItem As Func(Of ToolStripMenuItem) In {Function() Main.fth, Function() Main.B8AAA}
             FromScratch(Sub()
