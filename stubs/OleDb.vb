@@ -193,12 +193,49 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As DbTransaction
-            Throw New NotSupportedException()
+            If Inner Is Nothing Then Throw New InvalidOperationException("Invalid operation. The connection is closed.")
+            Return New OleDbTransaction(Me, Inner.BeginTransaction())
         End Function
 
         Protected Overrides Function CreateDbCommand() As DbCommand
             Return New OleDbCommand("", Me)
         End Function
+    End Class
+
+    ''' <summary>
+    ''' A transaction of the connection's SQLite connection. SQLite's transactions belong to the
+    ''' connection, so every command on it takes part until Commit or Rollback.
+    ''' </summary>
+    Public Class OleDbTransaction
+        Inherits DbTransaction
+
+        Private ReadOnly con As OleDbConnection
+        Private ReadOnly inner As SqliteTransaction
+
+        Friend Sub New(ByVal con As OleDbConnection, ByVal inner As SqliteTransaction)
+            Me.con = con
+            Me.inner = inner
+        End Sub
+
+        Public Overrides ReadOnly Property IsolationLevel As IsolationLevel
+            Get
+                Return inner.IsolationLevel
+            End Get
+        End Property
+
+        Protected Overrides ReadOnly Property DbConnection As DbConnection
+            Get
+                Return con
+            End Get
+        End Property
+
+        Public Overrides Sub Commit()
+            inner.Commit()
+        End Sub
+
+        Public Overrides Sub Rollback()
+            inner.Rollback()
+        End Sub
     End Class
 
     Public Class OleDbCommand

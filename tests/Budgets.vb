@@ -90,6 +90,28 @@ Public Class Budgets
     End Sub
 
     <Fact>
+    Public Sub AFailedSaveKeepsTheSavedBudgetAndARetryMarksOnce()
+        OpenTestDatabase()
+        Using f = NewBudget("Week 1")
+            FillAndSave(f)
+            f.BillOnebtn.PerformClick()
+            Dim saved = Row("Week 1_BW").ItemArray
+            ' Jet keeps a text field to 255 characters; the SQLite stand-in is told the same
+            Execute("CREATE TRIGGER Jet255 BEFORE INSERT ON [Week 1_BW] WHEN length(NEW.Bill2) > 255 " &
+                    "BEGIN SELECT RAISE(ABORT, 'The field is too small to accept the amount of data you attempted to add.'); END")
+            f.twoC.Text = New String("x"c, 300)
+            f.btnCalculate.PerformClick()
+            Assert.StartsWith("Error Detected.", f.txtMessages.Text)
+            Assert.Equal(saved, Row("Week 1_BW").ItemArray)
+            f.twoC.Text = "back in May"
+            f.btnCalculate.PerformClick()
+            Assert.Equal("File Updated", f.txtMessages.Text)
+            Assert.StartsWith("Rent_?!Cleared $1234.56 ", Row("Week 1_BW")("Bill1").ToString)
+            Assert.Equal({"Rent", "Paid"}, {f.one.Text, f.BillOnebtn.Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EveryFilesBillButtonsReachTheOpenBudget()
         OpenTestDatabase()
         Using f = NewBudget("Week 1")
