@@ -40,6 +40,9 @@ Public Class Budgets
             Dim columns = Query("SELECT * FROM [Week 1_BW]").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)
             Assert.Equal({"ID"}.Concat(Enumerable.Range(1, 4).Select(Function(i) "MonthlyPay" & i)).Concat(Enumerable.Range(1, 28).Select(Function(i) "Bill" & i)), columns)
             Assert.Equal("UnPaid", f.Billtwentyeightbtn.Text)
+            ' a name already taken is refused, and the open budget still saves
+            Assert.StartsWith("Error - DBAccess Module: Failed to connect to database.", WithDialogs(AddressOf f.Button2.PerformClick).Single())
+            FillAndSave(f)
         End Using
     End Sub
 
