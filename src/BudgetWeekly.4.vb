@@ -85,9 +85,11 @@ Partial Public Class BudgetWeekly
             ' twenty-eight.
             For j = 5 To ds.Tables(TableName).Columns.Count - 1
                 bills = ds.Tables(TableName).Rows.Item(0).Item(j).ToString
+                ' A cell with no match (empty or malformed) is skipped: its row keeps what it
+                ' shows, and nothing is added to the totals.
+                If Not Regex.IsMatch(bills, bmp) Then Continue For
                 ' The loop body is empty. Its only effect is to leave MValue holding the last
-                ' match of bmp in the cell text. When the cell has no match, MValue keeps whatever
-                ' it held before this column.
+                ' match of bmp in the cell text.
                 For Each MValue In Regex.Matches(bills, bmp)
                 Next 'MValue
                 ' The groups "value", "one", "two" and "three" come from the pattern bmp. They
@@ -625,9 +627,9 @@ Partial Public Class BudgetWeekly
             TotalPaid.Text = (pmttot)
 
         Catch ex As Exception
-            ' Any failure ends up here: a missing row or column, an amount CDbl cannot convert, a
-            ' Remove out of range, or no match in the first bill column. The message names only
-            ' the update or new-file case, while the full exception text follows it.
+            ' Any failure ends up here: a missing row or column, an amount CDbl cannot convert or
+            ' a Remove out of range. The message names only the update or new-file case, while
+            ' the full exception text follows it.
             txtMessages.BackColor = Color.LightYellow
             txtMessages.Text = "File Not Updated or New File." & vbCrLf & ex.ToString
         End Try

@@ -57,6 +57,8 @@ Public Class Budgets
             Assert.EndsWith(" first of month", saved("Bill1").ToString)
             Assert.StartsWith(" $0 ", saved("Bill28").ToString)
         End Using
+        ' an empty bill cell opens as an empty row
+        Execute("UPDATE [Week 1_BW] SET Bill3 = NULL")
         Using f As New BudgetWeekly
             f.Show()
             f.ListBox1.SelectedItem = "Week 1_BW"
@@ -70,6 +72,7 @@ Public Class Budgets
             Assert.Equal(#3/1/2024#, f.oneB.Value)
             Assert.Equal("first of month", f.oneC.Text)
             Assert.Equal(-20D, f.twoA.Value)
+            Assert.Equal({"", "0"}, {f.three.Text, f.threeA.Value.ToString})
             Assert.Equal({"1214.56", "0", "2500.5"}, {f.Total.Text, f.TotalPaid.Text, f.TotalLeft.Text})
         End Using
     End Sub
