@@ -54,12 +54,11 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billthreebtn.Text = "UnPaid" Then
-                Billthreebtn.Text = "Paid"
                 ' Bill3 sits in column 7, and each later bill is one column further on, so bill N
                 ' is at column N + 4 and Bill9 is at column 13. Only row 0 is read. A null cell
                 ' becomes "", so nothing matches and nothing is written.
                 records = dsBillapp.Tables(selTable).Rows(0)(7).ToString ' Holds the current record in the table
-                ' If there is no match, no Update runs, but the label has already changed.
+                ' If there is no match, no Update runs, but the label still changes after the loop.
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim sqlWeekBill As String
                     Dim DaGroupV As Group = m.Groups("value")
@@ -86,8 +85,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billthreebtn.Text = "Paid"
             Else
-                Billthreebtn.Text = "UnPaid"
                 ' The column here must stay the same as in the Paid branch and must match Bill3 in
                 ' the Update below.
                 records = dsBillapp.Tables(selTable).Rows(0)(7).ToString ' Holds the current record in the table
@@ -111,6 +110,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billthreebtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -128,7 +128,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billfourbtn.Text = "UnPaid" Then
-                Billfourbtn.Text = "Paid"
                 ' Column 8 must stay paired with Bill4 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(8).ToString ' Holds the current record in the table
@@ -147,8 +146,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billfourbtn.Text = "Paid"
             Else
-                Billfourbtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(8).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -167,6 +166,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billfourbtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -183,7 +183,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billfivebtn.Text = "UnPaid" Then
-                Billfivebtn.Text = "Paid"
                 ' Column 9 must stay paired with Bill5 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(9).ToString ' Holds the current record in the table
@@ -202,8 +201,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billfivebtn.Text = "Paid"
             Else
-                Billfivebtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(9).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -222,6 +221,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billfivebtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -238,7 +238,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billsixbtn.Text = "UnPaid" Then
-                Billsixbtn.Text = "Paid"
                 ' Column 10 must stay paired with Bill6 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(10).ToString ' Holds the current record in the table
@@ -257,8 +256,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billsixbtn.Text = "Paid"
             Else
-                Billsixbtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(10).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -277,6 +276,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billsixbtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -293,7 +293,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billsevenbtn.Text = "UnPaid" Then
-                Billsevenbtn.Text = "Paid"
                 ' Column 11 must stay paired with Bill7 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(11).ToString ' Holds the current record in the table
@@ -312,8 +311,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billsevenbtn.Text = "Paid"
             Else
-                Billsevenbtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(11).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -332,6 +331,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billsevenbtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -348,7 +348,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billeightbtn.Text = "UnPaid" Then
-                Billeightbtn.Text = "Paid"
                 ' Column 12 must stay paired with Bill8 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(12).ToString ' Holds the current record in the table
@@ -367,8 +366,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billeightbtn.Text = "Paid"
             Else
-                Billeightbtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(12).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -387,6 +386,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billeightbtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception
@@ -403,7 +403,6 @@ Partial Public Class BudgetWeekly
             Dim records As String = "" ' Holds the Cell records...
             Dim newrecord As String = "" ' Holds the new Cell records...
             If Billninebtn.Text = "UnPaid" Then
-                Billninebtn.Text = "Paid"
                 ' Column 13 must stay paired with Bill9 in both branches and in both Update
                 ' strings.
                 records = dsBillapp.Tables(selTable).Rows(0)(13).ToString ' Holds the current record in the table
@@ -422,8 +421,8 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billninebtn.Text = "Paid"
             Else
-                Billninebtn.Text = "UnPaid"
                 records = dsBillapp.Tables(selTable).Rows(0)(13).ToString ' Holds the current record in the table
                 For Each m As Match In Regex.Matches(records, BillRE)
                     Dim DaGroupV As Group = m.Groups("value")
@@ -442,6 +441,7 @@ Partial Public Class BudgetWeekly
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
                 Next
+                Billninebtn.Text = "UnPaid"
             End If
             w32BQ0(e, o)
         Catch ex As Exception

@@ -410,7 +410,6 @@ Partial Public Class BudgetWeekly
             If BillOnebtn.Text = "UnPaid" Then
 
                 'bill is now uncheckedd
-                BillOnebtn.Text = "Paid"
                 'Bill is going to be paid
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(5).ToString
                 'put cleared into recordname 
@@ -440,12 +439,12 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill1", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                BillOnebtn.Text = "Paid"
 
 
             Else
 
                 'bill is now checked 
-                BillOnebtn.Text = "UnPaid"
                 'bill is now unchecked 'put unpaid into recordname 
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(5).ToString
 
@@ -470,6 +469,7 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill1", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                BillOnebtn.Text = "UnPaid"
 
             End If
             Anytask(sender, e)
@@ -489,7 +489,6 @@ Partial Public Class BudgetWeekly
             If Billtwobtn.Text = "UnPaid" Then
 
                 'bill is now uncheckedd
-                Billtwobtn.Text = "Paid"
                 'Bill is going to be paid
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(6).ToString
                 'put cleared into recordname 
@@ -508,12 +507,12 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                Billtwobtn.Text = "Paid"
 
 
             Else
 
                 'bill is now checked 
-                Billtwobtn.Text = "UnPaid"
                 'bill is now unchecked 'put unpaid into recordname 
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(6).ToString
 
@@ -533,6 +532,7 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                Billtwobtn.Text = "UnPaid"
 
             End If
 

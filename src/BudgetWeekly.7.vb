@@ -47,7 +47,6 @@ Partial Public Class BudgetWeekly
             Dim g5 As String = ""
             ' Any caption other than "UnPaid" counts as paid and is switched back to "UnPaid".
             If Billtenbtn.Text = "UnPaid" Then
-                Billtenbtn.Text = "Paid"
                 ' Column 14 is read as Bill10, the column the update below writes. Each handler
                 ' uses the bill number plus 4, so Bill16 is column 20. If index and column
                 ' disagree, the WHERE finds no row and nothing is saved. An empty table makes
@@ -55,7 +54,7 @@ Partial Public Class BudgetWeekly
                 g2 = agk.Tables(agj).Rows(0).Item(14).ToString
                 ' agf must define the groups value, one, two and three, and a group it lacks
                 ' yields an empty string. With no match the loop is skipped and nothing is
-                ' written, though the caption has already switched.
+                ' written, though the caption still switches after the loop.
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
@@ -80,8 +79,8 @@ Partial Public Class BudgetWeekly
                     ' rewritten the column, updates for later matches find no row.
                     abn.ExecuteNonQuery()
                 Next
+                Billtenbtn.Text = "Paid"
             Else
-                Billtenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(14).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -102,6 +101,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billtenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -120,7 +120,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billelevenbtn.Text = "UnPaid" Then
-                Billelevenbtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(15).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -135,8 +134,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billelevenbtn.Text = "Paid"
             Else
-                Billelevenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(15).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -152,6 +151,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billelevenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -168,7 +168,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billtwelvebtn.Text = "UnPaid" Then
-                Billtwelvebtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(16).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -183,8 +182,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billtwelvebtn.Text = "Paid"
             Else
-                Billtwelvebtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(16).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -200,6 +199,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billtwelvebtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -216,7 +216,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billthirteenbtn.Text = "UnPaid" Then
-                Billthirteenbtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(17).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -231,8 +230,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billthirteenbtn.Text = "Paid"
             Else
-                Billthirteenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(17).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -248,6 +247,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billthirteenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -264,7 +264,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billfourteenbtn.Text = "UnPaid" Then
-                Billfourteenbtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(18).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -279,8 +278,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billfourteenbtn.Text = "Paid"
             Else
-                Billfourteenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(18).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -296,6 +295,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billfourteenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -312,7 +312,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billfifteenbtn.Text = "UnPaid" Then
-                Billfifteenbtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(19).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -327,8 +326,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billfifteenbtn.Text = "Paid"
             Else
-                Billfifteenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(19).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -344,6 +343,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billfifteenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception
@@ -360,7 +360,6 @@ Partial Public Class BudgetWeekly
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billsixteenbtn.Text = "UnPaid" Then
-                Billsixteenbtn.Text = "Paid"
                 g2 = agk.Tables(agj).Rows(0).Item(20).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -375,8 +374,8 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billsixteenbtn.Text = "Paid"
             Else
-                Billsixteenbtn.Text = "UnPaid"
                 g2 = agk.Tables(agj).Rows(0).Item(20).ToString
                 For Each m As Match In Regex.Matches(g2, agf)
                     Dim pre As Group = m.Groups("value")
@@ -392,6 +391,7 @@ Partial Public Class BudgetWeekly
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
+                Billsixteenbtn.Text = "UnPaid"
             End If
             CAAA0(e, o)
         Catch ex As Exception

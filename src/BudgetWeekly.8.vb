@@ -48,10 +48,9 @@ Partial Public Class BudgetWeekly
             SaveWeek(e, o)
             Dim string17 As String = ""
             Dim billaux17 As String = ""
-            ' The label flips before any read or write, so an exception later in this block leaves
-            ' the new label showing.
+            ' The label flips only after the read and the update, so an exception on the way
+            ' leaves the label as it was.
             If Billseventeenbtn.Text = "UnPaid" Then
-                Billseventeenbtn.Text = "Paid"
                 ' The value is read by position from column 21 but written through the Bill17
                 ' column. In every handler the index is the bill number plus 4 (17 to 21 up
                 ' through 23 to 27), so these indexes must follow the table's column order.
@@ -83,8 +82,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.ExecuteNonQuery()
 
                 Next m
+                Billseventeenbtn.Text = "Paid"
             Else
-                Billseventeenbtn.Text = "UnPaid"
                 string17 = datasetBudget.Tables(advancedListFill).Rows(0)(21).ToString
                 For Each m As Match In Regex.Matches(string17, listFill)
                     Dim total As Group = m.Groups("value")
@@ -107,6 +106,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.ExecuteNonQuery()
 
                 Next m
+                Billseventeenbtn.Text = "UnPaid"
             End If
             ' Runs only if every match above succeeded, since an exception skips straight to the
             ' Catch.
@@ -129,7 +129,6 @@ Partial Public Class BudgetWeekly
             Dim string18 As String = ""
             Dim billaux18 As String = ""
             If Billeightteenbtn.Text = "UnPaid" Then
-                Billeightteenbtn.Text = "Paid"
 
                 ' Column 22 pairs with Bill18.
                 string18 = datasetBudget.Tables(advancedListFill).Rows(0)(22).ToString
@@ -146,9 +145,9 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billeightteenbtn.Text = "Paid"
 
             Else
-                Billeightteenbtn.Text = "UnPaid"
                 string18 = datasetBudget.Tables(advancedListFill).Rows(0)(22).ToString
                 For Each m As Match In Regex.Matches(string18, listFill)
                     Dim total As Group = m.Groups("value")
@@ -165,6 +164,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billeightteenbtn.Text = "UnPaid"
 
             End If
             SaveWeek(e, o)
@@ -183,7 +183,6 @@ Partial Public Class BudgetWeekly
             Dim string19 As String = ""
             Dim billaux19 As String = ""
             If Billnineteenbtn.Text = "UnPaid" Then
-                Billnineteenbtn.Text = "Paid"
                 ' Column 23 pairs with Bill19.
                 string19 = datasetBudget.Tables(advancedListFill).Rows(0)(23).ToString
                 For Each m As Match In Regex.Matches(string19, listFill)
@@ -199,8 +198,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billnineteenbtn.Text = "Paid"
             Else
-                Billnineteenbtn.Text = "UnPaid"
                 string19 = datasetBudget.Tables(advancedListFill).Rows(0)(23).ToString
                 For Each m As Match In Regex.Matches(string19, listFill)
                     Dim total As Group = m.Groups("value")
@@ -218,6 +217,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billnineteenbtn.Text = "UnPaid"
             End If
             SaveWeek(e, o)
 
@@ -235,7 +235,6 @@ Partial Public Class BudgetWeekly
             Dim string20 As String = ""
             Dim billaux20 As String = ""
             If Billtwentybtn.Text = "UnPaid" Then
-                Billtwentybtn.Text = "Paid"
 
                 ' Column 24 pairs with Bill20.
                 string20 = datasetBudget.Tables(advancedListFill).Rows(0)(24).ToString
@@ -252,8 +251,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billtwentybtn.Text = "Paid"
             Else
-                Billtwentybtn.Text = "UnPaid"
                 string20 = datasetBudget.Tables(advancedListFill).Rows(0)(24).ToString
                 For Each m As Match In Regex.Matches(string20, listFill)
                     Dim total As Group = m.Groups("value")
@@ -271,6 +270,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billtwentybtn.Text = "UnPaid"
             End If
             SaveWeek(e, o)
 
@@ -288,7 +288,6 @@ Partial Public Class BudgetWeekly
             Dim string21 As String = ""
             Dim billaux21 As String = ""
             If BilltwentyOnebtn.Text = "UnPaid" Then
-                BilltwentyOnebtn.Text = "Paid"
                 ' Column 25 pairs with Bill21.
                 string21 = datasetBudget.Tables(advancedListFill).Rows(0)(25).ToString
                 For Each m As Match In Regex.Matches(string21, listFill)
@@ -304,8 +303,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                BilltwentyOnebtn.Text = "Paid"
             Else
-                BilltwentyOnebtn.Text = "UnPaid"
                 string21 = datasetBudget.Tables(advancedListFill).Rows(0)(25).ToString
                 For Each m As Match In Regex.Matches(string21, listFill)
                     Dim total As Group = m.Groups("value")
@@ -323,6 +322,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                BilltwentyOnebtn.Text = "UnPaid"
             End If
             SaveWeek(e, o)
 
@@ -340,7 +340,6 @@ Partial Public Class BudgetWeekly
             Dim string22 As String = ""
             Dim billaux22 As String = ""
             If Billtwentytwobtn.Text = "UnPaid" Then
-                Billtwentytwobtn.Text = "Paid"
                 ' Column 26 pairs with Bill22.
                 string22 = datasetBudget.Tables(advancedListFill).Rows(0)(26).ToString
                 For Each m As Match In Regex.Matches(string22, listFill)
@@ -357,8 +356,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.ExecuteNonQuery()
 
                 Next m
+                Billtwentytwobtn.Text = "Paid"
             Else
-                Billtwentytwobtn.Text = "UnPaid"
                 string22 = datasetBudget.Tables(advancedListFill).Rows(0)(26).ToString
                 For Each m As Match In Regex.Matches(string22, listFill)
                     Dim total As Group = m.Groups("value")
@@ -376,6 +375,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string22)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billtwentytwobtn.Text = "UnPaid"
             End If
             SaveWeek(e, o)
 
@@ -393,7 +393,6 @@ Partial Public Class BudgetWeekly
             Dim string23 As String = ""
             Dim billaux23 As String = ""
             If Billtwentythreebtn.Text = "UnPaid" Then
-                Billtwentythreebtn.Text = "Paid"
                 ' Column 27 pairs with Bill23.
                 string23 = datasetBudget.Tables(advancedListFill).Rows(0)(27).ToString
                 For Each m As Match In Regex.Matches(string23, listFill)
@@ -409,8 +408,8 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billtwentythreebtn.Text = "Paid"
             Else
-                Billtwentythreebtn.Text = "UnPaid"
                 string23 = datasetBudget.Tables(advancedListFill).Rows(0)(27).ToString
                 For Each m As Match In Regex.Matches(string23, listFill)
                     Dim total As Group = m.Groups("value")
@@ -428,6 +427,7 @@ Partial Public Class BudgetWeekly
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()
                 Next m
+                Billtwentythreebtn.Text = "UnPaid"
             End If
             SaveWeek(e, o)
 

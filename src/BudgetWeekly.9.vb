@@ -38,11 +38,10 @@ Partial Public Class BudgetWeekly
             Dim findthis As String = ""
             Dim newtext As String = ""
             Dim m As Text.RegularExpressions.Match
-            ' The button text is changed before the database is touched, so if a later step
-            ' throws, the button shows the new state while the column keeps the old text.
+            ' The button text is changed only after the column is updated, so if a step throws,
+            ' the button keeps the state the column holds.
             If Billtwentyfourbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
-                Billtwentyfourbtn.Text = "Paid"
                 findthis = spr.Tables(fname).Rows(0).Item(28).ToString
                 ' If nothing matches, or the column is DBNull (read as ""), the loop never runs
                 ' and only the button text changes.
@@ -68,8 +67,8 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyfourbtn.Text = "Paid"
             Else
-                Billtwentyfourbtn.Text = "UnPaid"
                 findthis = spr.Tables(fname).Rows(0).Item(28).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -90,6 +89,7 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyfourbtn.Text = "UnPaid"
             End If
             ' Runs again after the update, with the same sender and arguments as the first call.
             ProcessFile(e, o)
@@ -109,7 +109,6 @@ Partial Public Class BudgetWeekly
             Dim m As Text.RegularExpressions.Match
             If Billtwentyfivebtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
-                Billtwentyfivebtn.Text = "Paid"
                 findthis = spr.Tables(fname).Rows(0).Item(29).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -126,8 +125,8 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyfivebtn.Text = "Paid"
             Else
-                Billtwentyfivebtn.Text = "UnPaid"
                 findthis = spr.Tables(fname).Rows(0).Item(29).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -144,6 +143,7 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyfivebtn.Text = "UnPaid"
             End If
             ProcessFile(e, o)
         Catch obj As Exception
@@ -161,7 +161,6 @@ Partial Public Class BudgetWeekly
             Dim m As Text.RegularExpressions.Match
             If Billtwentysixbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
-                Billtwentysixbtn.Text = "Paid"
                 findthis = spr.Tables(fname).Rows(0).Item(30).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -178,8 +177,8 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentysixbtn.Text = "Paid"
             Else
-                Billtwentysixbtn.Text = "UnPaid"
                 findthis = spr.Tables(fname).Rows(0).Item(30).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -196,6 +195,7 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentysixbtn.Text = "UnPaid"
             End If
             ProcessFile(e, o)
         Catch obj As Exception
@@ -213,7 +213,6 @@ Partial Public Class BudgetWeekly
             Dim m As Text.RegularExpressions.Match
             If Billtwentysevenbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
-                Billtwentysevenbtn.Text = "Paid"
                 findthis = spr.Tables(fname).Rows(0).Item(31).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -230,8 +229,8 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentysevenbtn.Text = "Paid"
             Else
-                Billtwentysevenbtn.Text = "UnPaid"
                 findthis = spr.Tables(fname).Rows(0).Item(31).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -248,6 +247,7 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentysevenbtn.Text = "UnPaid"
             End If
             ProcessFile(e, o)
         Catch obj As Exception
@@ -265,7 +265,6 @@ Partial Public Class BudgetWeekly
             Dim m As Text.RegularExpressions.Match
             If Billtwentyeightbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
-                Billtwentyeightbtn.Text = "Paid"
                 findthis = spr.Tables(fname).Rows(0).Item(32).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -282,8 +281,8 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyeightbtn.Text = "Paid"
             Else
-                Billtwentyeightbtn.Text = "UnPaid"
                 findthis = spr.Tables(fname).Rows(0).Item(32).ToString
                 regexResults = Regex.Matches(findthis, dof)
                 For Each m In regexResults
@@ -300,6 +299,7 @@ Partial Public Class BudgetWeekly
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
                 Next
+                Billtwentyeightbtn.Text = "UnPaid"
             End If
             ProcessFile(e, o)
         Catch obj As Exception

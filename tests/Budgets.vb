@@ -120,9 +120,16 @@ Public Class Budgets
     <Fact>
     Public Sub EveryFilesBillButtonsReachTheOpenBudget()
         OpenTestDatabase()
-        Using f = NewBudget("Week 1")
-            FillAndSave(f)
+        Using f As New BudgetWeekly
+            f.Show()
             Dim bills = {f.Billthreebtn, f.Billtenbtn, f.Billseventeenbtn, f.Billtwentyfourbtn, f.Billtwentyeightbtn}
+            ' with no budget open a click fails and the button keeps its state
+            For Each b In bills
+                b.PerformClick()
+                Assert.Equal("UnPaid", b.Text)
+            Next
+            NewBudget("Week 1", f)
+            FillAndSave(f)
             Dim numbers = {3, 10, 17, 24, 28}
             For i = 0 To 4
                 bills(i).PerformClick()
