@@ -50,7 +50,7 @@ Partial Public Class BudgetWeekly
         Dim row1b As String
         Dim row2a As String
         Dim row2b As String
-        Dim rowtotalA As String
+        Dim rowtotalA As Double
         Dim valueL As Double
         Dim pmttot As Double
         Dim SplitBill() As String
@@ -75,11 +75,10 @@ Partial Public Class BudgetWeekly
             txtIncome3.Value = row2a
             row2b = ds.Tables(TableName).Rows.Item(0).Item(4).ToString
             txtIncome4.Value = row2b
-            ' Val reads only up to the first character that is not part of a number and gives 0
-            ' for an empty string, so "1,200" counts as 1. For example, "500", "250.50", "" and
-            ' "100" sum to 850.5. The Double is stored in the String rowtotalA and read back with
-            ' Val further down.
-            rowtotalA = Val(row1a) + Val(row1b) + Val(row2a) + Val(row2b)
+            ' The save stores each income in the current culture's format, so CDbl reads it
+            ' back the same way (Val would stop at a decimal comma). For example, "500",
+            ' "250.50", "0" and "100" sum to 850.5.
+            rowtotalA = CDbl(row1a) + CDbl(row1b) + CDbl(row2a) + CDbl(row2b)
 
             ' Column j maps to bill number j - 4, so column 5 is bill one and column 32 is bill
             ' twenty-eight.

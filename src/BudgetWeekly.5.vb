@@ -53,7 +53,8 @@ Partial Public Class BudgetWeekly
         ' Size includes the title bar and borders. Location is in screen coordinates for a
         ' top-level form, so the copy covers the whole window as shown on screen.
         Dim s As Size = Me.Size
-        ' create a bitmap object 
+        ' create a bitmap object (the one of the last print is let go)
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
 
         ' get a Graphics object from the image 
@@ -61,7 +62,8 @@ Partial Public Class BudgetWeekly
 
         ' copy from the screen to the image 
         memoryGraphics.CopyFromScreen(Location.X, Location.Y, 0, 0, s)
-
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
     End Sub
     Private Sub printdocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printdocument1.PrintPage
@@ -180,7 +182,9 @@ Partial Public Class BudgetWeekly
 
 
         Catch ex As Exception
-
+            ' The lists stay empty when the tables can't be read; the message says why.
+            txtMessages.BackColor = System.Drawing.Color.LightYellow
+            txtMessages.Text = "Error Detected." & vbNewLine & ex.ToString
         End Try
 
     End Sub

@@ -322,14 +322,19 @@ Partial Public Class BudgetWeekly
                     odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
                     ' readfname and readmtype run while fname and odaddapter both point at the
                     ' selected budget, so they must stay between the two adapter assignments.
-                    readfname()
-                    readmtype()
-                    fname = pname
-                    ' The adapter must be pointed back at the open budget before spr is refilled;
-                    ' otherwise spr would be filled from the source table under the source name.
-                    odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
-                    spr.Clear()
-                    odaddapter.Fill(spr, fname)
+                    ' Both are pointed back at the open budget even when reading the source fails.
+                    Try
+                        readfname()
+                        readmtype()
+                    Finally
+                        fname = pname
+                        ' The adapter must be pointed back at the open budget before spr is
+                        ' refilled; otherwise spr would be filled from the source table under the
+                        ' source name.
+                        odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
+                        spr.Clear()
+                        odaddapter.Fill(spr, fname)
+                    End Try
                     ProcessFile(e, o)
                     MsgBox("Copy Successful")
                 Else
@@ -340,8 +345,8 @@ Partial Public Class BudgetWeekly
                 MsgBox("Select a file to copy from first.")
             End If
         Catch obj As Exception
-            ' If readfname or readmtype throws, fname and odaddapter still point at the selected
-            ' budget, because the restore lines are skipped.
+            ' If readfname or readmtype throws, fname and odaddapter already point back at the
+            ' open budget.
             MsgBox("Error with Copying Budget. Please try again later.")
             MsgBox(obj.ToString)
             ListBox2.SelectedIndex = -1
