@@ -249,88 +249,88 @@ Partial Public Class BudgetWeekly
             SqlCmd.Transaction = Form1.gl.BeginTransaction()
             Try
 
-                ' Only the first row is removed, so the table is expected to hold at most one record.
-                ' On an empty table the delete is skipped and only the insert runs.
-                If dsMaster.Tables(xTableName).Rows.Count > 0 Then
+            ' Only the first row is removed, so the table is expected to hold at most one record.
+            ' On an empty table the delete is skipped and only the insert runs.
+            If dsMaster.Tables(xTableName).Rows.Count > 0 Then
 
-                    Dim oldrowid As String
-                    oldrowid = dsMaster.Tables(xTableName).Rows(0).Item(0).ToString
-                    dsMaster.Tables(xTableName).Rows(0).Delete()
+                Dim oldrowid As String
+                oldrowid = dsMaster.Tables(xTableName).Rows(0).Item(0).ToString
+                dsMaster.Tables(xTableName).Rows(0).Delete()
 
-                    ' The delete must reach the database before the insert, because the new record
-                    ' reuses ID 1.
-                    SqlCmd.CommandText = "DELETE FROM [" & xTableName & "] WHERE( ID = " & oldrowid & ")"
-                    SqlCmd.Connection = Form1.gl
-                    DA.DeleteCommand = SqlCmd
-                    ' This update sends only the pending delete. The later update then finds only the
-                    ' added row pending.
-                    DA.Update(dsMaster, xTableName)
-
-                End If
-
-
-                Dim rowNew As DataRow = dsMaster.Tables(xTableName).NewRow()
-
-                ' The ID is always "1", which keeps the single record at a fixed key.
-                rowNew("ID") = "1"
-                rowNew("MonthlyPay1") = income1
-                rowNew("MonthlyPay2") = income2
-                rowNew("MonthlyPay3") = income3
-                rowNew("MonthlyPay4") = income4
-                rowNew("Bill1") = xRows(0)
-                rowNew("Bill2") = xRows(1)
-                rowNew("Bill3") = xRows(2)
-                rowNew("Bill4") = xRows(3)
-                rowNew("Bill5") = xRows(4)
-                rowNew("Bill6") = xRows(5)
-                rowNew("Bill7") = xRows(6)
-                rowNew("Bill8") = xRows(7)
-                rowNew("Bill9") = xRows(8)
-                rowNew("Bill10") = xRows(9)
-                rowNew("Bill11") = xRows(10)
-                rowNew("Bill12") = xRows(11)
-                rowNew("Bill13") = xRows(12)
-                rowNew("Bill14") = xRows(13)
-                rowNew("Bill15") = xRows(14)
-                rowNew("Bill16") = xRows(15)
-                rowNew("Bill17") = xRows(16)
-                rowNew("Bill18") = xRows(17)
-                rowNew("Bill19") = xRows(18)
-                rowNew("Bill20") = xRows(19)
-                rowNew("Bill21") = xRows(20)
-                rowNew("Bill22") = xRows(21)
-                rowNew("Bill23") = xRows(22)
-                rowNew("Bill24") = xRows(23)
-                rowNew("Bill25") = xRows(24)
-                rowNew("Bill26") = xRows(25)
-                rowNew("Bill27") = xRows(26)
-                rowNew("Bill28") = xRows(27)
-
-
-                ' The new row is also added to the in-memory table, so the dataset matches what is
-                ' written.
-                dsMaster.Tables(xTableName).Rows.Add(rowNew)
-                ' The 33 placeholders are the ID, the four incomes and the 28 bills. OleDb binds "?"
-                ' by position, so the order of the parameters added below must match the table's
-                ' column order.
-                SqlCmd.CommandText = "INSERT INTO [" & xTableName & "] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
-                ' The same command object held the delete text. Clearing it ensures only the 33 insert
-                ' values are bound.
-                SqlCmd.Parameters.Clear()
-                SqlCmd.Parameters.AddWithValue("?", "1")
-                SqlCmd.Parameters.AddWithValue("?", income1)
-                SqlCmd.Parameters.AddWithValue("?", income2)
-                SqlCmd.Parameters.AddWithValue("?", income3)
-                SqlCmd.Parameters.AddWithValue("?", income4)
-                For i As Integer = 0 To 27
-                    SqlCmd.Parameters.AddWithValue("?", xRows(i))
-                Next
-
+                ' The delete must reach the database before the insert, because the new record
+                ' reuses ID 1.
+                SqlCmd.CommandText = "DELETE FROM [" & xTableName & "] WHERE( ID = " & oldrowid & ")"
                 SqlCmd.Connection = Form1.gl
-
-                DA.InsertCommand = SqlCmd
+                DA.DeleteCommand = SqlCmd
+                ' This update sends only the pending delete. The later update then finds only the
+                ' added row pending.
                 DA.Update(dsMaster, xTableName)
-                SqlCmd.Transaction.Commit()
+
+            End If
+
+
+            Dim rowNew As DataRow = dsMaster.Tables(xTableName).NewRow()
+
+            ' The ID is always "1", which keeps the single record at a fixed key.
+            rowNew("ID") = "1"
+            rowNew("MonthlyPay1") = income1
+            rowNew("MonthlyPay2") = income2
+            rowNew("MonthlyPay3") = income3
+            rowNew("MonthlyPay4") = income4
+            rowNew("Bill1") = xRows(0)
+            rowNew("Bill2") = xRows(1)
+            rowNew("Bill3") = xRows(2)
+            rowNew("Bill4") = xRows(3)
+            rowNew("Bill5") = xRows(4)
+            rowNew("Bill6") = xRows(5)
+            rowNew("Bill7") = xRows(6)
+            rowNew("Bill8") = xRows(7)
+            rowNew("Bill9") = xRows(8)
+            rowNew("Bill10") = xRows(9)
+            rowNew("Bill11") = xRows(10)
+            rowNew("Bill12") = xRows(11)
+            rowNew("Bill13") = xRows(12)
+            rowNew("Bill14") = xRows(13)
+            rowNew("Bill15") = xRows(14)
+            rowNew("Bill16") = xRows(15)
+            rowNew("Bill17") = xRows(16)
+            rowNew("Bill18") = xRows(17)
+            rowNew("Bill19") = xRows(18)
+            rowNew("Bill20") = xRows(19)
+            rowNew("Bill21") = xRows(20)
+            rowNew("Bill22") = xRows(21)
+            rowNew("Bill23") = xRows(22)
+            rowNew("Bill24") = xRows(23)
+            rowNew("Bill25") = xRows(24)
+            rowNew("Bill26") = xRows(25)
+            rowNew("Bill27") = xRows(26)
+            rowNew("Bill28") = xRows(27)
+
+
+            ' The new row is also added to the in-memory table, so the dataset matches what is
+            ' written.
+            dsMaster.Tables(xTableName).Rows.Add(rowNew)
+            ' The 33 placeholders are the ID, the four incomes and the 28 bills. OleDb binds "?"
+            ' by position, so the order of the parameters added below must match the table's
+            ' column order.
+            SqlCmd.CommandText = "INSERT INTO [" & xTableName & "] VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            ' The same command object held the delete text. Clearing it ensures only the 33 insert
+            ' values are bound.
+            SqlCmd.Parameters.Clear()
+            SqlCmd.Parameters.AddWithValue("?", "1")
+            SqlCmd.Parameters.AddWithValue("?", income1)
+            SqlCmd.Parameters.AddWithValue("?", income2)
+            SqlCmd.Parameters.AddWithValue("?", income3)
+            SqlCmd.Parameters.AddWithValue("?", income4)
+            For i As Integer = 0 To 27
+                SqlCmd.Parameters.AddWithValue("?", xRows(i))
+            Next
+
+            SqlCmd.Connection = Form1.gl
+
+            DA.InsertCommand = SqlCmd
+            DA.Update(dsMaster, xTableName)
+            SqlCmd.Transaction.Commit()
             Catch
                 SqlCmd.Transaction.Rollback()
                 ' The DataSet is filled again with the record that was kept.

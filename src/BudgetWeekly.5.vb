@@ -230,8 +230,7 @@ Partial Public Class BudgetWeekly
             Dim tableName2 As String = TextBox1.Text & TableEnd
 
             ' The shared connection is closed while the table is created through a separate ADODB
-            ' connection. It is reopened once the table is made, before the new adapter and
-            ' FillCashflowGrid use it.
+            ' connection. It is reopened below, or as soon as the table can't be made.
             Form1.gl.Close()
 
             Dim MyConnection2 As ADODB.Connection = New ADODB.Connection
@@ -245,62 +244,63 @@ Partial Public Class BudgetWeekly
             Dim MyTable As New ADOX.Table
             Dim MyKey As New ADOX.Key()
             Try
-                MyCatalog.ActiveConnection = MyConnection2
+            MyCatalog.ActiveConnection = MyConnection2
 
-                ' The stored name ends in "_BW" so the list filters pick it up. For example, "Week3"
-                ' in TextBox1 becomes "Week3_BW".
-                MyTable.Name = tableName2
-                ' ParentCatalog is set before the column properties are touched because AutoIncrement
-                ' is a provider property. It is only available once the table is tied to a catalog.
-                MyTable.ParentCatalog = MyCatalog
-                ' Column order is relied on by index elsewhere: ID=0, MonthlyPay1-4=1..4,
-                ' Bill1-28=5..32. Insert new columns only after Bill28.
-                MyTable.Columns.Append("ID", ADOX.DataTypeEnum.adInteger)
-                MyTable.Columns("ID").Properties("AutoIncrement").Value = True
-                ' Define the database columns, types and length.
+            ' The stored name ends in "_BW" so the list filters pick it up. For example, "Week3"
+            ' in TextBox1 becomes "Week3_BW".
+            MyTable.Name = tableName2
+            ' ParentCatalog is set before the column properties are touched because AutoIncrement
+            ' is a provider property. It is only available once the table is tied to a catalog.
+            MyTable.ParentCatalog = MyCatalog
+            ' Column order is relied on by index elsewhere: ID=0, MonthlyPay1-4=1..4,
+            ' Bill1-28=5..32. Insert new columns only after Bill28.
+            MyTable.Columns.Append("ID", ADOX.DataTypeEnum.adInteger)
+            MyTable.Columns("ID").Properties("AutoIncrement").Value = True
+            ' Define the database columns, types and length.
 
-                MyTable.Columns.Append("MonthlyPay1", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("MonthlyPay2", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("MonthlyPay3", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("MonthlyPay4", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill1", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill2", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill3", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill4", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill5", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill6", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill7", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill8", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill9", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill10", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill11", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill12", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill13", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill14", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill15", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill16", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill17", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill18", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill19", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill20", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("MonthlyPay1", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("MonthlyPay2", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("MonthlyPay3", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("MonthlyPay4", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill1", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill2", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill3", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill4", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill5", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill6", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill7", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill8", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill9", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill10", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill11", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill12", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill13", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill14", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill15", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill16", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill17", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill18", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill19", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill20", ADOX.DataTypeEnum.adVarWChar)
 
-                MyTable.Columns.Append("Bill21", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill22", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill23", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill24", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill25", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill26", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill27", ADOX.DataTypeEnum.adVarWChar)
-                MyTable.Columns.Append("Bill28", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill21", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill22", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill23", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill24", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill25", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill26", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill27", ADOX.DataTypeEnum.adVarWChar)
+            MyTable.Columns.Append("Bill28", ADOX.DataTypeEnum.adVarWChar)
 
-                ' Add the table to the database.
+            ' Add the table to the database.
 
-                MyCatalog.Tables.Append(MyTable)
-            Finally
-                ' The ADODB connection is closed and the shared one opened again even when the
-                ' table can't be made (a name already taken), so later queries still work.
+            MyCatalog.Tables.Append(MyTable)
+            Catch
+                ' The ADODB connection is closed and the shared one opened again when the table
+                ' can't be made (a name already taken), so later queries still work.
                 MyConnection2.Close()
                 Form1.gl.Open()
+                Throw
             End Try
             ' The new name is added to both lists directly instead of rereading the schema.
             ListBox1.Items.Add(tableName2)
@@ -308,6 +308,8 @@ Partial Public Class BudgetWeekly
 
 
             FileText = tableName2
+            ' Must be open again before the new adapter and FillCashflowGrid use it.
+            Form1.gl.Open()
 
             'set adapter to requery data grid
             monthlyTAV = New OleDb.OleDbDataAdapter("SELECT * FROM [" & FileText & "]", Form1.gl)
@@ -316,6 +318,7 @@ Partial Public Class BudgetWeekly
             MyKey = Nothing
             MyTable = Nothing
             MyCatalog = Nothing
+            MyConnection2.Close()
             MyConnection2 = Nothing
             FillCashflowGrid()
         Catch ex As Exception
