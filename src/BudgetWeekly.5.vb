@@ -53,7 +53,8 @@ Partial Public Class BudgetWeekly
         ' Size includes the title bar and borders. Location is in screen coordinates for a
         ' top-level form, so the copy covers the whole window as shown on screen.
         Dim s As Size = Me.Size
-        ' create a bitmap object 
+        ' create a bitmap object (the one of the last print is let go)
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
 
         ' get a Graphics object from the image 
@@ -61,7 +62,8 @@ Partial Public Class BudgetWeekly
 
         ' copy from the screen to the image 
         memoryGraphics.CopyFromScreen(Location.X, Location.Y, 0, 0, s)
-
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
     End Sub
     Private Sub printdocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printdocument1.PrintPage
@@ -180,7 +182,9 @@ Partial Public Class BudgetWeekly
 
 
         Catch ex As Exception
-
+            ' The lists stay empty when the tables can't be read; the message says why.
+            txtMessages.BackColor = System.Drawing.Color.LightYellow
+            txtMessages.Text = "Error Detected." & vbNewLine & ex.ToString
         End Try
 
     End Sub
@@ -226,7 +230,7 @@ Partial Public Class BudgetWeekly
             Dim tableName2 As String = TextBox1.Text & TableEnd
 
             ' The shared connection is closed while the table is created through a separate ADODB
-            ' connection. It is reopened below.
+            ' connection. It is reopened below, or as soon as the table can't be made.
             Form1.gl.Close()
 
             Dim MyConnection2 As ADODB.Connection = New ADODB.Connection
@@ -239,6 +243,7 @@ Partial Public Class BudgetWeekly
             Dim MyCatalog As New ADOX.Catalog
             Dim MyTable As New ADOX.Table
             Dim MyKey As New ADOX.Key()
+            Try
             MyCatalog.ActiveConnection = MyConnection2
 
             ' The stored name ends in "_BW" so the list filters pick it up. For example, "Week3"
@@ -290,6 +295,13 @@ Partial Public Class BudgetWeekly
             ' Add the table to the database.
 
             MyCatalog.Tables.Append(MyTable)
+            Catch
+                ' The ADODB connection is closed and the shared one opened again when the table
+                ' can't be made (a name already taken), so later queries still work.
+                MyConnection2.Close()
+                Form1.gl.Open()
+                Throw
+            End Try
             ' The new name is added to both lists directly instead of rereading the schema.
             ListBox1.Items.Add(tableName2)
             ListBox2.Items.Add(tableName2)
@@ -405,7 +417,6 @@ Partial Public Class BudgetWeekly
             If BillOnebtn.Text = "UnPaid" Then
 
                 'bill is now uncheckedd
-                BillOnebtn.Text = "Paid"
                 'Bill is going to be paid
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(5).ToString
                 'put cleared into recordname 
@@ -435,12 +446,12 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill1", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                BillOnebtn.Text = "Paid"
 
 
             Else
 
                 'bill is now checked 
-                BillOnebtn.Text = "UnPaid"
                 'bill is now unchecked 'put unpaid into recordname 
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(5).ToString
 
@@ -465,6 +476,7 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill1", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                BillOnebtn.Text = "UnPaid"
 
             End If
             Anytask(sender, e)
@@ -484,7 +496,6 @@ Partial Public Class BudgetWeekly
             If Billtwobtn.Text = "UnPaid" Then
 
                 'bill is now uncheckedd
-                Billtwobtn.Text = "Paid"
                 'Bill is going to be paid
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(6).ToString
                 'put cleared into recordname 
@@ -503,12 +514,12 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                Billtwobtn.Text = "Paid"
 
 
             Else
 
                 'bill is now checked 
-                Billtwobtn.Text = "UnPaid"
                 'bill is now unchecked 'put unpaid into recordname 
                 Value = ProcessDTBW.Tables(FileText).Rows(0)(6).ToString
 
@@ -528,6 +539,7 @@ Partial Public Class BudgetWeekly
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
                 Next
+                Billtwobtn.Text = "UnPaid"
 
             End If
 

@@ -40,6 +40,9 @@ Public Class Budgets
             Dim columns = Query("SELECT * FROM [Week 1_BW]").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)
             Assert.Equal({"ID"}.Concat(Enumerable.Range(1, 4).Select(Function(i) "MonthlyPay" & i)).Concat(Enumerable.Range(1, 28).Select(Function(i) "Bill" & i)), columns)
             Assert.Equal("UnPaid", f.Billtwentyeightbtn.Text)
+            ' a name already taken is refused, and the open budget still saves
+            Assert.StartsWith("Error - DBAccess Module: Failed to connect to database.", WithDialogs(AddressOf f.Button2.PerformClick).Single())
+            FillAndSave(f)
         End Using
     End Sub
 
@@ -54,6 +57,8 @@ Public Class Budgets
             Assert.EndsWith(" first of month", saved("Bill1").ToString)
             Assert.StartsWith(" $0 ", saved("Bill28").ToString)
         End Using
+        ' an empty bill cell opens as an empty row
+        Execute("UPDATE [Week 1_BW] SET Bill3 = NULL")
         Using f As New BudgetWeekly
             f.Show()
             f.ListBox1.SelectedItem = "Week 1_BW"
@@ -67,6 +72,7 @@ Public Class Budgets
             Assert.Equal(#3/1/2024#, f.oneB.Value)
             Assert.Equal("first of month", f.oneC.Text)
             Assert.Equal(-20D, f.twoA.Value)
+            Assert.Equal({"", "0"}, {f.three.Text, f.threeA.Value.ToString})
             Assert.Equal({"1214.56", "0", "2500.5"}, {f.Total.Text, f.TotalPaid.Text, f.TotalLeft.Text})
         End Using
     End Sub
@@ -90,11 +96,40 @@ Public Class Budgets
     End Sub
 
     <Fact>
-    Public Sub EveryFilesBillButtonsReachTheOpenBudget()
+    Public Sub AFailedSaveKeepsTheSavedBudgetAndARetryMarksOnce()
         OpenTestDatabase()
         Using f = NewBudget("Week 1")
             FillAndSave(f)
+            f.BillOnebtn.PerformClick()
+            Dim saved = Row("Week 1_BW").ItemArray
+            ' Jet keeps a text field to 255 characters; the SQLite stand-in is told the same
+            Execute("CREATE TRIGGER Jet255 BEFORE INSERT ON [Week 1_BW] WHEN length(NEW.Bill2) > 255 " &
+                    "BEGIN SELECT RAISE(ABORT, 'The field is too small to accept the amount of data you attempted to add.'); END")
+            f.twoC.Text = New String("x"c, 300)
+            f.btnCalculate.PerformClick()
+            Assert.StartsWith("Error Detected.", f.txtMessages.Text)
+            Assert.Equal(saved, Row("Week 1_BW").ItemArray)
+            f.twoC.Text = "back in May"
+            f.btnCalculate.PerformClick()
+            Assert.Equal("File Updated", f.txtMessages.Text)
+            Assert.StartsWith("Rent_?!Cleared $1234.56 ", Row("Week 1_BW")("Bill1").ToString)
+            Assert.Equal({"Rent", "Paid"}, {f.one.Text, f.BillOnebtn.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EveryFilesBillButtonsReachTheOpenBudget()
+        OpenTestDatabase()
+        Using f As New BudgetWeekly
+            f.Show()
             Dim bills = {f.Billthreebtn, f.Billtenbtn, f.Billseventeenbtn, f.Billtwentyfourbtn, f.Billtwentyeightbtn}
+            ' with no budget open a click fails and the button keeps its state
+            For Each b In bills
+                b.PerformClick()
+                Assert.Equal("UnPaid", b.Text)
+            Next
+            NewBudget("Week 1", f)
+            FillAndSave(f)
             Dim numbers = {3, 10, 17, 24, 28}
             For i = 0 To 4
                 bills(i).PerformClick()
