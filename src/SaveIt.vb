@@ -111,7 +111,7 @@ Public Class SaveIt
             RemoveHandler PrintDocument1.PrintPage, AddressOf Me.PrintPage
             AddHandler PrintDocument1.PrintPage, AddressOf Me.PrintPage
             PrintDocument1.DocumentName = "SaveIt Data"
-            PrintDocument1.Print()
+            If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
 
 
         Catch exception As Exception
@@ -151,7 +151,6 @@ Public Class SaveIt
         TextMaxLinesWePrintOnThisPage = ev.MarginBounds.Height / font.GetHeight(ev.Graphics)
 
         While xPos < TextMaxLinesWePrintOnThisPage  ' While we have not printed enough lines to print a full page
-            ' Setting line to Nothing here makes the check after the loop report no more pages.
             If (LineNumberLast > ListBox1.Items.Count - 1) Then
                 line = Nothing
                 Exit While
@@ -171,8 +170,8 @@ Public Class SaveIt
 
         End While
 
-        ' line is still set only when the loop stopped because the page was full.
-        If line <> Nothing Then ' Test to see if we hit the end of the list on our pages.
+        ' More pages follow only while lines are left, so a list that fills this page exactly ends here.
+        If LineNumberLast < ListBox1.Items.Count Then ' Test to see if we hit the end of the list on our pages.
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False

@@ -43,6 +43,11 @@ Public Class Calculators
         End Using
     End Sub
 
+    ' Prints through the print dialog, answered with its OK button.
+    Private Function PrintedFromTheDialog(ByVal print As Button) As String
+        Return Printed(Sub() WithDialogs(AddressOf print.PerformClick, Sub(d) d.AcceptButton.PerformClick()))
+    End Function
+
     <Fact>
     Public Sub SaveItPrintsTheListOnAsManyPagesAsItTakes()
         Using form As New WindowsApplication1.SaveIt
@@ -54,7 +59,12 @@ Public Class Calculators
             form.Button1.PerformClick()
             ' 101 months (the goal is passed, not met) and four more lines: more than a page, less than two
             Assert.Equal(105, form.ListBox1.Items.Count)
-            AssertPages(Printed(AddressOf form.Printbtn.PerformClick), 2, landscape:=False)
+            AssertPages(PrintedFromTheDialog(form.Printbtn), 2, landscape:=False)
+            ' 55 months and four lines: an A4 page between its margins holds just these 59 lines of 10-point Arial
+            form.NumericUpDown1.Value = 5400
+            form.Button1.PerformClick()
+            Assert.Equal(59, form.ListBox1.Items.Count)
+            AssertPages(PrintedFromTheDialog(form.Printbtn), 1, landscape:=False)
         End Using
     End Sub
 
