@@ -64,5 +64,6 @@ Public Class DebtReduce
             LineNumberLast += 1
         Loop
         ev.HasMorePages = LineNumberLast < ListBox1.Items.Count
+        font.Dispose()
     End Sub
 End Class

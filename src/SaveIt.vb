@@ -112,6 +112,7 @@ Public Class SaveIt
             AddHandler PrintDocument1.PrintPage, AddressOf Me.PrintPage
             PrintDocument1.DocumentName = "SaveIt Data"
             If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+            font.Dispose()
 
 
         Catch exception As Exception
@@ -176,6 +177,7 @@ Public Class SaveIt
         Else
             ev.HasMorePages = False
         End If
+        font.Dispose()
     End Sub
 
     ''' <summary>
