@@ -233,7 +233,6 @@ Public Class Graph
         TransferMrk = 0
         WithdrawnMrk = 0
 
-        txtMessages.BackColor = Color.White
         Try
             Dim MarkDesc As String = "MarkDesc"
             Dim MarkAmount As String = "MarkAmount"
@@ -298,9 +297,9 @@ Public Class Graph
 
                 Next
             End With
-            ' This runs after FindExpenses in the same redraw, so it replaces any error text
+            ' This runs after FindExpenses in the same redraw, so it keeps any error text
             ' FindExpenses left in txtMessages.
-            txtMessages.Text = "Chart Drawn Successfully"
+            If txtMessages.BackColor = Color.White Then txtMessages.Text = "Chart Drawn Successfully"
 
         Catch x As ArgumentNullException
             txtMessages.BackColor = Color.LightYellow
@@ -474,7 +473,12 @@ Public Class Graph
             Marksum = lblMoneySpent.Text
             ' Marksum is negative and TotalMoneyEarned positive, so Abs gives the share spent.
             ' Example: spent -450 and earned 1500 gives -0.3, shown as 30.
-            lblPercentSpent.Text = Math.Abs(CInt((Marksum / TotalMoneyEarned) * 100))
+            If lblMoneyEarned.Text = "0" Then
+                ' Nothing was earned (the guard above wrote 1 for the charts), so there is no share to show.
+                lblPercentSpent.Text = "----"
+            Else
+                lblPercentSpent.Text = Math.Abs(CInt((Marksum / TotalMoneyEarned) * 100))
+            End If
             'Income chart////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 
             myPictureGraph = PicGraph4.CreateGraphics

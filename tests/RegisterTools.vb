@@ -88,10 +88,25 @@ Public Class RegisterTools
         Using g As New WindowsApplication1.Graph
             g.Show()
             g.btnGraph.PerformClick()
-            Assert.Equal({"-10", "0"}, {g.lblMoneySpent.Text, g.lblMoneyEarned.Text})
+            ' Nothing earned: no percent of it was spent.
+            Assert.Equal({"-10", "0", "----"}, {g.lblMoneySpent.Text, g.lblMoneyEarned.Text, g.lblPercentSpent.Text})
             OpenRegister("earned_chkbk", "Euro")
             g.btnGraph.PerformClick()
             Assert.Equal({"0", "50", "0"}, {g.lblMoneySpent.Text, g.lblMoneyEarned.Text, g.lblPercentSpent.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GraphKeepsTheErrorOfTheExpensePassWhenTheIncomePassSucceeds()
+        OpenTestDatabase()
+        CreateRegister("home_chkbk", "Food", -10, Nothing, -5, "Payday", 50) ' an expense without a category
+        OpenRegister("home_chkbk", "Euro")
+        Using g As New WindowsApplication1.Graph
+            g.Show()
+            g.btnGraph.PerformClick()
+            Assert.StartsWith("Error" & vbCrLf & "System.InvalidCastException", g.txtMessages.Text)
+            Assert.Equal(Drawing.Color.LightYellow, g.txtMessages.BackColor)
+            Assert.Equal("50", g.lblMoneyEarned.Text)
         End Using
     End Sub
 
