@@ -361,6 +361,7 @@ Public Class Graph
             myPictureGraph.DrawString("Other - User Defined" & CInt((EURMrk / Marksum) * 100) & "%", Font, BlackBrush, CInt((EURMrk / Marksum) * 100), 180)
 
             'Expense chart////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
+            myPictureGraph.Dispose()
             myPictureGraph = PicGraph3.CreateGraphics
             myPictureGraph.Clear(Color.White)
             'creditcard
@@ -453,6 +454,7 @@ Public Class Graph
             End If
 
             ' Income bars use the same scale and row spacing as the expense bars.
+            myPictureGraph.Dispose()
             myPictureGraph = PicGraph2.CreateGraphics
             myPictureGraph.Clear(Color.White)
             myPictureGraph.FillRectangle(BlueBrush, 0, 0, CInt((PaydayMrk / TotalMoneyEarned) * 100), 10)
@@ -481,6 +483,7 @@ Public Class Graph
             End If
             'Income chart////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 
+            myPictureGraph.Dispose()
             myPictureGraph = PicGraph4.CreateGraphics
             myPictureGraph.Clear(Color.White)
 
@@ -522,6 +525,8 @@ Public Class Graph
         Catch ex As Exception
             txtMessages.BackColor = Color.LightYellow
             txtMessages.Text = ex.ToString()
+        Finally
+            If myPictureGraph IsNot Nothing Then myPictureGraph.Dispose()
         End Try
     End Sub
 #Region "PrintForm"
@@ -532,12 +537,15 @@ Public Class Graph
         ' Creates PrintImage 
         Dim g1 As Graphics = Me.CreateGraphics
         ' The bitmap takes its resolution from the form's Graphics.
+        If MyBitMap IsNot Nothing Then MyBitMap.Dispose() ' the previous print's
         MyBitMap = New Bitmap(Me.Size.Width, Me.Size.Height, g1) 'bitmap(x,y,graphic)
         Dim g2 As Graphics = Graphics.FromImage(MyBitMap) ' g2 = bitmap
         ' This copies screen pixels inside the form's outer bounds, title bar and border included.
         ' Any window lying over the form is captured too, and the form must be on screen.
         g2.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, Me.Size) 'copy screens to bitmap [I.e: Graph]
         'DeskTop Location = graph location [Equal to printscreen]
+        g2.Dispose()
+        g1.Dispose()
     End Sub
     'Prints To windows print manager
     Private Sub PrintFile(ByVal sender As System.Object, ByVal e As Printing.PrintPageEventArgs) Handles printdocument1.PrintPage
