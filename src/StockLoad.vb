@@ -126,7 +126,7 @@ Public Class StockLoad
                         Dim cdin As New OleDbCommand
                         Dim drin1 As DataRow = dsin.Tables(tbname).NewRow
 
-                        drin1("Symbol") = mg(15).ToString()
+                        drin1("Symbol") = mg(0).ToString()
                         drin1("Date") = mg(2).ToString() & " " & mg(3).ToString()
                         drin1("Last") = mg(1).ToString()
                         drin1("Change") = mg(4).ToString()
@@ -146,7 +146,7 @@ Public Class StockLoad
                         ' OleDb parameters are positional, so the values below must follow the
                         ' table's column order, 14 in all.
                         cdin.CommandText = "INSERT INTO " & tbname & " VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
-                        For Each value As String In New String() {mg(15).ToString(), mg(2).ToString() & " " & mg(3).ToString(), mg(1).ToString(), mg(4).ToString(), mg(11).ToString(), mg(5).ToString(), mg(6).ToString(), mg(7).ToString(), mg(10).ToString(), mg(8).ToString(), mg(13).ToString(), mg(9).ToString(), mg(12).ToString(), mg(14).ToString()}
+                        For Each value As String In New String() {mg(0).ToString(), mg(2).ToString() & " " & mg(3).ToString(), mg(1).ToString(), mg(4).ToString(), mg(11).ToString(), mg(5).ToString(), mg(6).ToString(), mg(7).ToString(), mg(10).ToString(), mg(8).ToString(), mg(13).ToString(), mg(9).ToString(), mg(12).ToString(), mg(14).ToString()}
                             cdin.Parameters.AddWithValue("?", value)
                         Next
                         cdin.Connection = Form1.gl

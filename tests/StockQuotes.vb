@@ -46,8 +46,8 @@ Public Class StockQuotes
             Click(form.Button2)
             Assert.Equal(1, Rows("IBM_stocks").Count)
             Assert.Equal(2, Rows("MSFT_stocks").Count)
-            Assert.Equal({"3/8/2024 4:00pm", "415.26", "-1.16", "-0.28%", "418.35", "421.10", "413.42", "416.42", "21850123", "11.06", "3.085T", "309.45 - 430.82", "37.55"},
-                         Rows("MSFT_stocks")(1).ItemArray.Skip(1).Cast(Of String))
+            Assert.Equal({"MSFT", "3/8/2024 4:00pm", "415.26", "-1.16", "-0.28%", "418.35", "421.10", "413.42", "416.42", "21850123", "11.06", "3.085T", "309.45 - 430.82", "37.55"},
+                         Rows("MSFT_stocks")(1).ItemArray.Cast(Of String))
             Click(form.Button2)
             Assert.Equal(1, Rows("IBM_stocks").Count)
             Assert.Equal(2, Rows("MSFT_stocks").Count)
