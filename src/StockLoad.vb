@@ -109,7 +109,7 @@ Public Class StockLoad
 
                             ' Item(1) is the stored date column, compared as text with the quote's
                             ' "date time".
-                            If System.DateTime.Today.ToShortDateString & " " & System.DateTime.Today.ToShortTimeString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Or mg(2).ToString() & " " & mg(3).ToString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Then
+                            If System.DateTime.Today.ToShortDateString & " " & System.DateTime.Now.ToShortTimeString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Or mg(2).ToString() & " " & mg(3).ToString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Then
                                 AlreadyInDB = True
 
                             End If
@@ -168,7 +168,7 @@ Public Class StockLoad
 
         Catch ex As Exception
             ' Any failure ends the pass for all remaining stocks and stops the update timer.
-            MsgBox("Cannot load current Stock Quotes, Internet Connection not found")
+            MsgBox("Cannot load current Stock Quotes, stopped at " & MyStock(0) & ": " & ex.Message)
             Form1.tmrAutoBackup.Enabled = False
 
         End Try
