@@ -162,6 +162,7 @@ Public Class AutoBalance
                 Label2.Text = "No File Open"
             End If
         Catch ex As Exception
+            MsgBox("Cannot list the files to balance with." & vbNewLine & ex.Message)
         End Try
 
     End Sub
