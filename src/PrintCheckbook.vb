@@ -77,6 +77,14 @@ Public Class PrintCheckbook
 
         End If
 
+        ' The callers show the viewer with ShowDialog and never dispose it, so the reports are
+        ' released when it closes.
+        AddHandler FormClosed, Sub()
+                                   cryRpt.Dispose()
+                                   cryRpt2.Dispose()
+                                   cryRpt3.Dispose()
+                               End Sub
+
     End Sub
 
     Private Sub PrintCheckbook_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
