@@ -109,7 +109,7 @@ Public Class StockLoad
 
                             ' Item(1) is the stored date column, compared as text with the quote's
                             ' "date time".
-                            If System.DateTime.Today.ToShortDateString & " " & System.DateTime.Today.ToShortTimeString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Or mg(2).ToString() & " " & mg(3).ToString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Then
+                            If System.DateTime.Today.ToShortDateString & " " & System.DateTime.Now.ToShortTimeString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Or mg(2).ToString() & " " & mg(3).ToString() = dsin.Tables(tbname).Rows(counter).Item(1).ToString() Then
                                 AlreadyInDB = True
 
                             End If
@@ -126,7 +126,7 @@ Public Class StockLoad
                         Dim cdin As New OleDbCommand
                         Dim drin1 As DataRow = dsin.Tables(tbname).NewRow
 
-                        drin1("Symbol") = mg(15).ToString()
+                        drin1("Symbol") = mg(0).ToString()
                         drin1("Date") = mg(2).ToString() & " " & mg(3).ToString()
                         drin1("Last") = mg(1).ToString()
                         drin1("Change") = mg(4).ToString()
@@ -146,7 +146,7 @@ Public Class StockLoad
                         ' OleDb parameters are positional, so the values below must follow the
                         ' table's column order, 14 in all.
                         cdin.CommandText = "INSERT INTO " & tbname & " VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
-                        For Each value As String In New String() {mg(15).ToString(), mg(2).ToString() & " " & mg(3).ToString(), mg(1).ToString(), mg(4).ToString(), mg(11).ToString(), mg(5).ToString(), mg(6).ToString(), mg(7).ToString(), mg(10).ToString(), mg(8).ToString(), mg(13).ToString(), mg(9).ToString(), mg(12).ToString(), mg(14).ToString()}
+                        For Each value As String In New String() {mg(0).ToString(), mg(2).ToString() & " " & mg(3).ToString(), mg(1).ToString(), mg(4).ToString(), mg(11).ToString(), mg(5).ToString(), mg(6).ToString(), mg(7).ToString(), mg(10).ToString(), mg(8).ToString(), mg(13).ToString(), mg(9).ToString(), mg(12).ToString(), mg(14).ToString()}
                             cdin.Parameters.AddWithValue("?", value)
                         Next
                         cdin.Connection = Form1.gl
@@ -168,7 +168,7 @@ Public Class StockLoad
 
         Catch ex As Exception
             ' Any failure ends the pass for all remaining stocks and stops the update timer.
-            MsgBox("Cannot load current Stock Quotes, Internet Connection not found")
+            MsgBox("Cannot load current Stock Quotes, stopped at " & MyStock(0) & ": " & ex.Message)
             Form1.tmrAutoBackup.Enabled = False
 
         End Try
