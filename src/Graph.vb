@@ -233,6 +233,9 @@ Public Class Graph
         TransferMrk = 0
         WithdrawnMrk = 0
 
+        ' An error FindExpenses left (yellow) is shown again at the end of this pass.
+        Dim expenseError As Boolean = txtMessages.BackColor = Color.LightYellow
+        txtMessages.BackColor = Color.White
         Try
             Dim MarkDesc As String = "MarkDesc"
             Dim MarkAmount As String = "MarkAmount"
@@ -299,7 +302,7 @@ Public Class Graph
             End With
             ' This runs after FindExpenses in the same redraw, so it keeps any error text
             ' FindExpenses left in txtMessages.
-            If txtMessages.BackColor = Color.White Then txtMessages.Text = "Chart Drawn Successfully"
+            If expenseError Then txtMessages.BackColor = Color.LightYellow Else txtMessages.Text = "Chart Drawn Successfully"
 
         Catch x As ArgumentNullException
             txtMessages.BackColor = Color.LightYellow
