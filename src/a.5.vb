@@ -172,10 +172,6 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
-    ''' column 2, then the amount column chosen by gp, each field as CsvField writes it.
-    ''' </summary>
     ' A field holding a comma, a quote or a line break is put in quotes, its quotes doubled.
     Private Shared Function CsvField(ByVal value As Object) As String
         Dim text As String = value.ToString
@@ -183,6 +179,10 @@ Partial Public Class Form1
         Return """" & text.Replace("""", """""") & """"
     End Function
 
+    ''' <summary>
+    ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
+    ''' column 2, then the amount column chosen by gp, each field as CsvField writes it.
+    ''' </summary>
     Private Sub jh(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
