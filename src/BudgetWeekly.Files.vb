@@ -5,7 +5,7 @@ Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
     ' The open budget's table name, DataSet, adapter and bill pattern under this file's names
-    ' (fname, spr and odaddapter in BudgetWeekly.9.vb, pattern in BudgetWeekly.vb).
+    ' (fname, spr and odaddapter in BudgetWeekly.Bills24To28.vb, pattern in BudgetWeekly.vb).
     Private Property FileText As String
         Get
             Return fname

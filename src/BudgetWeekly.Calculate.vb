@@ -4,7 +4,7 @@ Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
     ' The open budget's table name, DataSet and adapter under this file's names (fname, spr and
-    ' odaddapter in BudgetWeekly.9.vb).
+    ' odaddapter in BudgetWeekly.Bills24To28.vb).
     Private ReadOnly Property xTableName As String
         Get
             Return fname

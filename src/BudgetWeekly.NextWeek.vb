@@ -4,7 +4,7 @@ Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
     ' The open budget's DataSet, table name, adapter and bill pattern under this file's names
-    ' (spr, fname and odaddapter in BudgetWeekly.9.vb, pattern in BudgetWeekly.vb).
+    ' (spr, fname and odaddapter in BudgetWeekly.Bills24To28.vb, pattern in BudgetWeekly.vb).
     Private ReadOnly Property ds As DataSet
         Get
             Return spr
