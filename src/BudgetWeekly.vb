@@ -175,10 +175,10 @@ Partial Public Class BudgetWeekly
     Dim strDatabaseFile As String = Nothing
     ''' <summary>
     ''' Field initializers run when the form is constructed, after the base constructor and before
-    ''' InitializeComponent. This copies Form1.ih once per instance, so changing Form1.ih later does
+    ''' InitializeComponent. This copies Form1.GetUserFolder once per instance, so changing Form1.GetUserFolder later does
     ''' not affect a BudgetWeekly that already exists.
     ''' </summary>
-    Dim strDatabaseFileName As String = Form1.ih
+    Dim strDatabaseFileName As String = Form1.GetUserFolder
     ''' <summary>
     ''' Captures only the amount after a "$", with an optional space and sign. "$12.50" gives
     ''' "12.50" and "$ -3" gives "-3". At least one digit must come before any decimal point, so

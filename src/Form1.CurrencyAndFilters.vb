@@ -74,9 +74,9 @@ Partial Public Class Form1
             ftm.Text = B5AAA
             ftq.Text = gp
 
-            ' In VB a Nothing string compares equal to "", so ic runs only when gc holds text.
+            ' In VB a Nothing string compares equal to "", so FillRegister runs only when gc holds text.
             If Not gc = Nothing Or Not gc = "" Then
-                ic()
+                FillRegister()
             End If
         Catch ex As Exception
             frv.BackColor = Color.LightYellow
@@ -86,7 +86,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Public Sub ig()
+    Public Sub ExchangeRate()
 
         frv.BackColor = Color.White
 
@@ -223,7 +223,7 @@ Partial Public Class Form1
             End Select
 
             If Not gc = Nothing Or Not gc = "" Then
-                ic()
+                FillRegister()
             End If
         Catch ex As Exception
             frv.BackColor = Color.LightYellow
@@ -231,7 +231,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Public Function ih() As Object
+    Public Function GetUserFolder() As Object
         Return ez
     End Function
 
@@ -465,7 +465,7 @@ Partial Public Class Form1
                                 .fwf.Items.Add(tempColBreak)
                             End With
 
-                            ' The prefix here is the currency symbol set by ig or ResetCurrency,
+                            ' The prefix here is the currency symbol set by ExchangeRate or ResetCurrency,
                             ' not a per-column symbol.
                             fwi.Items.Add(B5AAA & fo.Tables(gc).Rows(C61A0)(col))
 

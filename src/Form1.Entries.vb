@@ -9,7 +9,7 @@ Partial Public Class Form1
   Private fd As Boolean
 #End Region
 
-  Private Sub ib(ByVal sender As Object, ByVal e As System.EventArgs) Handles B0AAA.Click
+  Private Sub AddEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles B0AAA.Click
 
       If fo.Tables(gc).Rows.Count <> 0 And hn = False And fo.Tables(gc).Rows.Count >= 50 Then
           MsgBox(FG04A.cda)
@@ -123,7 +123,7 @@ Partial Public Class Form1
 
 
       gp = fru.Text
-        Call ig()
+        Call ExchangeRate()
 
         If Me.C31A0 = True Then
             Me.C81A0 += 1
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
         gp = savedColumn
 
-        Call ig()
+        Call ExchangeRate()
       ha = False
         Dim summary As String = category & " " & itemName & " " & amounts(0) & " " & amounts(1) & " " & amounts(2) & " " & amounts(3) & " " & amounts(4) & " " & amounts(5) & " " & amounts(6) & FG04A.ceu
     newRow = fo.Tables(gc).NewRow()
@@ -252,7 +252,7 @@ Partial Public Class Form1
 
     frv.Text = FG04A.C91AA + summary
 
-        Call ic()
+        Call FillRegister()
 
     fwk.Text = amounts(0)
     ftl.Text = amounts(1)
@@ -267,23 +267,23 @@ Partial Public Class Form1
     frt.Value = 0
 
     Catch nullEx As ArgumentNullException
-      If ha = True Then gp = savedColumn : Call ig() : ha = False
+      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
       frv.BackColor = Color.LightYellow
       fsu.SetError(fsm, FG04A.cha)
       frv.Text = FG04A.chc & nullEx.ToString
     Catch fileEx As FileNotFoundException
-      If ha = True Then gp = savedColumn : Call ig() : ha = False
+      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.che & fileEx.ToString
     Catch ex As Exception
-      If ha = True Then gp = savedColumn : Call ig() : ha = False
+      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.chg & ex.ToString
     End Try
 
 
   End Sub
-  Private Sub ic()
+  Private Sub FillRegister()
 
     Dim total As Double = 0
     Dim textColor As Color = Color.Black
@@ -370,8 +370,8 @@ Partial Public Class Form1
       RemoveHandler fwi.DrawItem, AddressOf DueList_DrawItem
       AddHandler fwi.DrawItem, AddressOf DueList_DrawItem
 
-      RemoveHandler fwc.DrawItem, AddressOf jn
-      AddHandler fwc.DrawItem, AddressOf jn
+      RemoveHandler fwc.DrawItem, AddressOf TotalList_DrawItem
+      AddHandler fwc.DrawItem, AddressOf TotalList_DrawItem
 
       fwk.Text = fsp.Text * fuj.Text
       ftl.Text = fsp.Text * ful.Text

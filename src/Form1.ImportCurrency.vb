@@ -1015,7 +1015,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Loads the last stored rates of the seven tables into the rate arrays and shows them (ig), as
+    ''' Loads the last stored rates of the seven tables into the rate arrays and shows them (ExchangeRate), as
     ''' Load does when the rates are not downloaded.
     ''' </summary>
     Private Sub FillCombo()
@@ -1036,7 +1036,7 @@ Partial Public Class Form1
             End If
         Next
         gf = adapters(0) : gg = adapters(1) : B70AA = adapters(2) : gh = adapters(3) : gi = adapters(4) : gj = adapters(5) : gk = adapters(6)
-        ig()
+        ExchangeRate()
     End Sub
 
     ' Set when the rates could not be fetched or stored today.

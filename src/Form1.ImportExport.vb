@@ -19,11 +19,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Reads the file a line at a time. The date, amount and memo patterns in fb, fe and ff each
-    ''' fill their field, and a line matching FG04A.B07AA posts the collected fields through ib.
+    ''' fill their field, and a line matching FG04A.B07AA posts the collected fields through AddEntry.
     ''' Nothing is reset after a post, so each field keeps its value until a later line matches its
     ''' pattern again.
     ''' </summary>
-    Private Sub C4AA0(ByVal e As Object, ByVal o As System.EventArgs) Handles fvt.Click
+    Private Sub ImportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles fvt.Click
 
         Try
             Dim result As Integer
@@ -78,8 +78,8 @@ Partial Public Class Form1
                                 ' while the memo variable is kept empty.
                                 If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.C07AA : memo = ""
                                 ' Records with a zero amount are not posted. C31A0 is raised only
-                                ' for the length of the ib call and lowered right after it.
-                                If frt.Value <> 0 Then C31A0 = True : ib(e, o) : C31A0 = False
+                                ' for the length of the AddEntry call and lowered right after it.
+                                If frt.Value <> 0 Then C31A0 = True : AddEntry(e, o) : C31A0 = False
                             Next
                         End If
                     End While
@@ -105,7 +105,7 @@ Partial Public Class Form1
     ''' Writes the register as four lines per row: "D" with column 1, "T" with the amount column,
     ''' "P" with column 2, and a "^" line that ends the row.
     ''' </summary>
-    Private Sub jg(ByVal e As Object, ByVal o As System.EventArgs) Handles fvv.Click
+    Private Sub ExportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles fvv.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
@@ -183,7 +183,7 @@ Partial Public Class Form1
     ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
     ''' column 2, then the amount column chosen by gp, each field as CsvField writes it.
     ''' </summary>
-    Private Sub jh(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
+    Private Sub ExportCsv(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
@@ -241,7 +241,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Reads the whole file at once, and each match of the fg pattern is one transaction.
     ''' </summary>
-    Private Sub ji(ByVal e As Object, ByVal o As System.EventArgs) Handles fvx.Click
+    Private Sub ImportOfx(ByVal e As Object, ByVal o As System.EventArgs) Handles fvx.Click
         Try
             If ((gc <> "") Or (gc <> Nothing)) Then
                 Dim fileName, fileText, memo As String : fileName = "" : fileText = "" : memo = "" : Dim dayText, monthText, yearText As String : dayText = "" : monthText = "" : yearText = "" : Dim result As Integer
@@ -278,9 +278,9 @@ Partial Public Class Form1
                             ' An empty memo shows the FG04A.fie text while memo itself stays
                             ' empty.
                             If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.fie : memo = ""
-                            ' Zero amounts are skipped. C31A0 is True only while ib runs for this
+                            ' Zero amounts are skipped. C31A0 is True only while AddEntry runs for this
                             ' record.
-                            If frt.Value <> 0 Then C31A0 = True : ib(e, o) : C31A0 = False
+                            If frt.Value <> 0 Then C31A0 = True : AddEntry(e, o) : C31A0 = False
                         End If
                     Next
                     MsgBox(FG04A.B47AA & C81A0 & FG04A.C47AA & hm & FG04A.fig)
@@ -298,12 +298,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub jj(ByVal e As Object, ByVal o As System.EventArgs) Handles fvz.Click
+    Private Sub ShowDebtReduce_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles fvz.Click
         Dim dec As New WindowsApplication1.DebtReduce
         dec.Show()
     End Sub
 
-    Private Sub jk(ByVal e As Object, ByVal o As System.EventArgs) Handles BC0AA.Click
+    Private Sub ShowSaveIt_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles BC0AA.Click
         Dim sit As New WindowsApplication1.SaveIt
         sit.Show()
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class Form1
     ''' Asks first, and only a Yes goes on. The command built from FG04A.fiu and the selected table
     ''' name is run, then the table list is rebuilt from the connection's schema.
     ''' </summary>
-    Private Sub C5AA0(ByVal e As Object, ByVal o As System.EventArgs) Handles fwa.Click, fwb.Click, C5AAA.Click
+    Private Sub DeleteTable_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles fwa.Click, fwb.Click, C5AAA.Click
         Dim answer As Long = MsgBox(FG04A.fiq, MsgBoxStyle.YesNo, FG04A.fis)
         ' MsgBox returns the button's numeric value, so the compare is made against the Yes value
         ' as an integer.
@@ -355,7 +355,7 @@ Partial Public Class Form1
         frv.Text = FG04A.fjg
     End Sub
 
-    Private Sub jl(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fue.MouseUp
+    Private Sub IdList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fue.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             ' Right-click opens the fwm menu at the pointer, in the list's own coordinates.
             fwm.Show(fue, o.Location())
@@ -369,7 +369,7 @@ Partial Public Class Form1
     ''' selects the same row in all of them. The lists must hold the same number of rows in the same
     ''' order. Otherwise the assignment throws and the status line shows the message.
     ''' </summary>
-    Private Sub jm(ByVal e As Object, ByVal o As System.EventArgs) Handles fue.SelectedIndexChanged
+    Private Sub IdList_SelectedIndexChanged(ByVal e As Object, ByVal o As System.EventArgs) Handles fue.SelectedIndexChanged
         Try
             ' Setting SelectedIndex on another list raises that list's own SelectedIndexChanged
             ' handler, which copies the index back out again.
@@ -388,7 +388,7 @@ Partial Public Class Form1
     ''' zero. Items are compared with zero by late binding, so each one must convert to a number.
     ''' Otherwise the status line shows the error.
     ''' </summary>
-    Private Sub jn(ByVal e As Object, ByVal o As System.Windows.Forms.DrawItemEventArgs) Handles fwc.DrawItem
+    Private Sub TotalList_DrawItem(ByVal e As Object, ByVal o As System.Windows.Forms.DrawItemEventArgs) Handles fwc.DrawItem
         frv.BackColor = Color.White
         Try
             Dim textBrush As System.Drawing.Brush
@@ -413,13 +413,13 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub jo(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwc.MouseUp
+    Private Sub TotalList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwc.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwm.Show(fwc, o.Location())
         End If
     End Sub
 
-    Private Sub jp(ByVal e As Object, ByVal o As System.EventArgs) Handles fwc.SelectedIndexChanged
+    Private Sub TotalList_SelectedIndexChanged(ByVal e As Object, ByVal o As System.EventArgs) Handles fwc.SelectedIndexChanged
         Try
             fue.SelectedIndex() = fwc.SelectedIndex()
             fwh.SelectedIndex() = fwc.SelectedIndex()
@@ -431,13 +431,13 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub C6AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwi.MouseUp
+    Private Sub DueList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwi.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwm.Show(fwi, o.Location())
         End If
     End Sub
 
-    Private Sub jq(ByVal e As Object, ByVal o As System.EventArgs) Handles fwi.SelectedIndexChanged
+    Private Sub DueList_SelectedIndexChanged(ByVal e As Object, ByVal o As System.EventArgs) Handles fwi.SelectedIndexChanged
         Try
             fue.SelectedIndex() = fwi.SelectedIndex()
             fwh.SelectedIndex() = fwi.SelectedIndex()
@@ -449,13 +449,13 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub jr(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwh.MouseUp
+    Private Sub DateList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwh.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwm.Show(fwh, o.Location())
         End If
     End Sub
 
-    Private Sub js(ByVal e As Object, ByVal o As System.EventArgs) Handles fwh.SelectedIndexChanged
+    Private Sub DateList_SelectedIndexChanged(ByVal e As Object, ByVal o As System.EventArgs) Handles fwh.SelectedIndexChanged
         Try
             fue.SelectedIndex() = fwh.SelectedIndex()
             fwh.SelectedIndex() = fwh.SelectedIndex()
@@ -468,13 +468,13 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub jt(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwf.MouseUp
+    Private Sub DescriptionList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwf.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwm.Show(fwf, o.Location())
         End If
     End Sub
 
-    Private Sub ju(ByVal e As Object, ByVal o As System.EventArgs) Handles fwf.SelectedIndexChanged
+    Private Sub DescriptionList_SelectedIndexChanged(ByVal e As Object, ByVal o As System.EventArgs) Handles fwf.SelectedIndexChanged
         Try
             fue.SelectedIndex() = fwf.SelectedIndex()
             fwh.SelectedIndex() = fwf.SelectedIndex()
@@ -486,12 +486,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub C7AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseDoubleClick
+    Private Sub TableList_MouseDoubleClick(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseDoubleClick
         ' A double-click on the table list runs iz with the same arguments.
         OpenTable_Click(e, o)
     End Sub
 
-    Private Sub jv(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseUp
+    Private Sub TableList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             ' The table list uses the fwl menu, not the fwm menu used by the register lists.
             fwl.Show(fve, o.Location())
@@ -500,31 +500,31 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub jw(ByVal e As Object, ByVal o As System.EventArgs) Handles fwo.Click
+    Private Sub ShowStocks_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles fwo.Click
         Dim stocks As New WindowsApplication1.Stocks
         stocks.Show()
     End Sub
 
-    Private Sub jx(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwj.MouseUp
+    Private Sub RegisterGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwj.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwm.Show(fwj, o.Location())
         End If
     End Sub
 
-    Private Sub jy(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvf.MouseUp
+    Private Sub TablesGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvf.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             fwl.Show(fvf, o.Location())
         End If
     End Sub
 
-    Private Sub jz(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvj.MouseUp
+    Private Sub StatusGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvj.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             ' fvj and fvh share the C3AAA menu.
             C3AAA.Show(fvj, o.Location())
         End If
     End Sub
 
-    Private Sub C8AA0(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvh.MouseUp
+    Private Sub EntryGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvh.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
             C3AAA.Show(fvh, o.Location())
         End If

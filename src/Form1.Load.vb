@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' login, opens or creates the user's database, adds any missing tables and loads the data. The
     ''' Finally block starts fwp on every exit path, including cancel and errors.
     ''' </summary>
-    Private Sub hz(ByVal e As System.Object, ByVal o As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal e As System.Object, ByVal o As System.EventArgs) Handles MyBase.Load
         Dim appCon As OleDb.OleDbConnection
         Dim appDad As OleDb.OleDbDataAdapter
         Dim appDat As New DataSet
@@ -482,7 +482,7 @@ cont1:
                     fy.Clear()
                     fz.Fill(fy, FG04A.cas)
                     ' When the first value matches, Form6 is shown instead of loading the seven
-                    ' DataSets, and ig is not called.
+                    ' DataSets, and ExchangeRate is not called.
                     If fy.Tables(FG04A.cau).Rows.Item(0).ItemArray(0).ToString = FG04A.B11AA Then
                         My.Forms.Form6.ShowDialog()
                         hq = False
@@ -513,7 +513,7 @@ cont1:
                         fv.Clear()
                         gk.Fill(fv, FG04A.cbq)
 
-                        ig()
+                        ExchangeRate()
                     End If
 
                 Else
@@ -658,10 +658,10 @@ cont1:
     Private hr As Boolean
     Private C91A0 As Boolean
 
-    Private Sub ia(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fth.Click, B8AAA.Click
+    Private Sub Exit_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fth.Click, B8AAA.Click
         Me.Close()
     End Sub
-    Private Sub CAAA0(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fsz.Click, fud.Click
+    Private Sub ShowAbout_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fsz.Click, fud.Click
         Dim about_box As Object = New WindowsApplication1.AboutBox1()
         ' The method named by FG04A.ccy is resolved at run time, so a missing member fails only
         ' when clicked.

@@ -295,7 +295,7 @@ Partial Public Class Form1
         Using R As AutoBalance = New AutoBalance
         R.ShowDialog()
         End Using
-        Me.ic()
+        Me.FillRegister()
     End Sub
 
     Private Sub FormShown(ByVal e As Object, ByVal o As System.EventArgs) Handles Me.Shown

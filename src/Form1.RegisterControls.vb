@@ -36,7 +36,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Runs on every close request. Errors are not reported and never cancel the close.
     ''' </summary>
-    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Any failure skips the remaining steps, so the files may stay visible.
         Try
             ' Runs before the file calls because relative paths in fm resolve against the

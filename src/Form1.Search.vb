@@ -352,7 +352,7 @@ Partial Public Class Form1
         Finally
             ' Finally also runs after the early Return, a No answer or an exception, and its
             ' messages replace any status set above.
-            Me.ic()
+            Me.FillRegister()
             If deleted = True Then
                 Me.frv.BackColor = Color.White
                 Me.frv.Text = FG04A.dxu

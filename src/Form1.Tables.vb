@@ -148,7 +148,7 @@ Partial Public Class Form1
 
         Dim graphForm As New Graph
         graphForm.ShowDialog()
-        ic()
+        FillRegister()
     End Sub
 
     Private Sub ShowWeeklyBudget_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fuz.Click, fvn.Click
@@ -183,7 +183,7 @@ Partial Public Class Form1
 
             fvd.Clear()
 
-            ic()
+            FillRegister()
 
         Catch ex As Exception
 
@@ -262,7 +262,7 @@ Partial Public Class Form1
                 cat = Nothing
                 connection.Close()
                 connection = Nothing
-                ic()
+                FillRegister()
             Else
                 ' The yellow background marks this message as a warning.
                 frv.BackColor = Color.LightYellow

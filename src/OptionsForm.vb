@@ -32,7 +32,7 @@ Public Class OptionsForm
     Private Sub cboExchange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboExchange.TextChanged, cboExchange.SelectedIndexChanged
         txtMessages.BackColor = Color.White
         Try
-            Form1.ig()
+            Form1.ExchangeRate()
         Catch ex As Exception
             txtMessages.BackColor = Color.LightYellow
             txtMessages.Text = "Internet Connection Down " & vbNewLine & ex.ToString

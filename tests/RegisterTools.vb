@@ -169,7 +169,7 @@ Public Class RegisterTools
         f.Show()
         Assert.Equal({"Euro", "On", "Off", "On"}, {f.cboExchange.Text, f.ComboBox1.Text, f.ComboBox2.Text, f.ComboBox3.Text})
         f.cboExchange.SelectedItem = "Mexican Peso"
-        ' ExchangeRate (ig) takes the currency, then stops at its hidden settings table name.
+        ' ExchangeRate takes the currency, then stops at its hidden settings table name.
         Assert.Equal("Mexican Peso", Main.gp)
         Assert.Equal(Drawing.Color.LightYellow, Main.frv.BackColor)
         Assert.StartsWith("System.NullReferenceException", Main.frv.Text)
@@ -256,7 +256,7 @@ Public Class RegisterTools
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
         OpenRegister("home_chkbk", "Euro")
-        Main.gd.Fill(Main.fo, "home_chkbk") ' as ic does after OpenTable
+        Main.gd.Fill(Main.fo, "home_chkbk") ' as FillRegister does after OpenTable
         Dim shown As DataTable = Nothing
         Dim said = WithDialogs(Sub() Main.ftg.PerformClick(),
                                Sub(d)
