@@ -24,17 +24,17 @@ Public Class AutoBalance
             Dim blankrecs As Integer = 0
 
             If ListBox1.SelectedItem <> "" Or ListBox1.SelectedItem <> Nothing Then
-                If Form1.gc <> "" Or Form1.gc <> Nothing Then
+                If Form1.CurrentTable <> "" Or Form1.CurrentTable <> Nothing Then
                     fileopened = ListBox1.SelectedItem.ToString
-                    da1 = New OleDbDataAdapter("SELECT * FROM " & fileopened & "", Form1.gl)
+                    da1 = New OleDbDataAdapter("SELECT * FROM " & fileopened & "", Form1.cnMain)
                     ds1.Clear()
                     da1.Fill(ds1, fileopened)
-                    Form1.fo.Clear()
-                    Form1.gd.Fill(Form1.fo, Form1.gc) 'fill table with data from open file
+                    Form1.CurrentData.Clear()
+                    Form1.CurrentAdapter.Fill(Form1.CurrentData, Form1.CurrentTable) 'fill table with data from open file
 
                     ' Columns 3 to 9 hold the amount in each currency; a store name not listed
                     ' here keeps column 9.
-                    Dim str As String = Form1.gp
+                    Dim str As String = Form1.DefaultCurrency
                     If str = "Euro" Then
                         index = 3
                     ElseIf str = "British Pound" Then
@@ -51,10 +51,10 @@ Public Class AutoBalance
                         index = 9
                     End If
 
-                    For i = 0 To Form1.fo.Tables(Form1.gc).Rows.Count - 1
+                    For i = 0 To Form1.CurrentData.Tables(Form1.CurrentTable).Rows.Count - 1
                         ' Rows already carrying the cleared suffix are counted as skipped and
                         ' never compared again.
-                        If Form1.fo.Tables(Form1.gc).Rows(i).Item(2).ToString.Contains("_?!Cleared") Then
+                        If Form1.CurrentData.Tables(Form1.CurrentTable).Rows(i).Item(2).ToString.Contains("_?!Cleared") Then
                             ignoredrecs = ignoredrecs + 1
                             Continue For
                         End If
@@ -62,15 +62,15 @@ Public Class AutoBalance
                             If ds1.Tables(fileopened).Rows(i2).Item(2).ToString.Contains("_?!Cleared") Then
                                 Continue For
                             End If
-                            If Form1.fo.Tables(Form1.gc).Rows(i).Item(index) = ds1.Tables(fileopened).Rows(i2).Item(index) Then
-                                idcom1 = New OleDbCommand("Update " & Form1.gc & " Set Description=? where ID=?", Form1.gl)
+                            If Form1.CurrentData.Tables(Form1.CurrentTable).Rows(i).Item(index) = ds1.Tables(fileopened).Rows(i2).Item(index) Then
+                                idcom1 = New OleDbCommand("Update " & Form1.CurrentTable & " Set Description=? where ID=?", Form1.cnMain)
                                 ' Clearing is recorded only by appending the suffix to Description
                                 ' (column 2), looked up by ID in column 0.
-                                idcom1.Parameters.AddWithValue("@Description", Form1.fo.Tables(Form1.gc).Rows(i).Item(2).ToString & "_?!Cleared")
-                                idcom1.Parameters.AddWithValue("@ID", CInt(Form1.fo.Tables(Form1.gc).Rows(i).Item(0)))
+                                idcom1.Parameters.AddWithValue("@Description", Form1.CurrentData.Tables(Form1.CurrentTable).Rows(i).Item(2).ToString & "_?!Cleared")
+                                idcom1.Parameters.AddWithValue("@ID", CInt(Form1.CurrentData.Tables(Form1.CurrentTable).Rows(i).Item(0)))
                                 idcom1.ExecuteNonQuery()
                                 matchedrecs = matchedrecs + 1
-                                idcom2 = New OleDbCommand("Update " & fileopened & " Set Description=? where ID=?", Form1.gl)
+                                idcom2 = New OleDbCommand("Update " & fileopened & " Set Description=? where ID=?", Form1.cnMain)
                                 idcom2.Parameters.AddWithValue("@Description", ds1.Tables(fileopened).Rows(i2).Item(2).ToString & "_?!Cleared")
                                 idcom2.Parameters.AddWithValue("@ID", CInt(ds1.Tables(fileopened).Rows(i2).Item(0)))
                                 idcom2.ExecuteNonQuery()
@@ -80,8 +80,8 @@ Public Class AutoBalance
                                 ds1.Clear() 'ensure no duplicates
                                 da1.Fill(ds1, fileopened)
 
-                                Form1.fo.Clear()
-                                Form1.gd.Fill(Form1.fo, Form1.gc)
+                                Form1.CurrentData.Clear()
+                                Form1.CurrentAdapter.Fill(Form1.CurrentData, Form1.CurrentTable)
 
                                 ' Each open-file row clears at most one row of the selected file,
                                 ' the first uncleared one with an equal amount.
@@ -100,13 +100,13 @@ Public Class AutoBalance
                     ds1.Clear()
                     da1.Fill(ds1, fileopened)
 
-                    Form1.fo.Clear()
-                    Form1.gd.Fill(Form1.fo, Form1.gc)
+                    Form1.CurrentData.Clear()
+                    Form1.CurrentAdapter.Fill(Form1.CurrentData, Form1.CurrentTable)
 
                     ' Open-file rows still without the suffix had no equal amount in the selected
                     ' file.
-                    For i = 0 To Form1.fo.Tables(Form1.gc).Rows.Count - 1
-                        If Form1.fo.Tables(Form1.gc).Rows(i).Item(2).ToString.Contains("_?!Cleared") Then
+                    For i = 0 To Form1.CurrentData.Tables(Form1.CurrentTable).Rows.Count - 1
+                        If Form1.CurrentData.Tables(Form1.CurrentTable).Rows(i).Item(2).ToString.Contains("_?!Cleared") Then
                             Continue For
                         Else
                             notmatchedrecs = notmatchedrecs + 1
@@ -149,15 +149,15 @@ Public Class AutoBalance
             Dim Table As DataTable
             ' The restrictions are catalog, schema, table name and table type; only type "TABLE"
             ' is returned.
-            Table = Form1.gl.GetSchema("tables", restrict)
+            Table = Form1.cnMain.GetSchema("tables", restrict)
             For i = 0 To Table.Rows.Count - 1
                 ' Only tables whose name contains "_chkbk" are offered as ledgers.
                 If Table.Rows(i).Item(2).ToString.Contains("_chkbk") Then
                     ListBox1.Items.Add(Table.Rows(i).Item(2).ToString)
                 End If
             Next i
-            If Form1.gc <> "" Then
-                Label2.Text = Form1.gc
+            If Form1.CurrentTable <> "" Then
+                Label2.Text = Form1.CurrentTable
             Else
                 Label2.Text = "No File Open"
             End If

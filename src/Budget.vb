@@ -8,7 +8,7 @@ Public Class Budget
         If ListBox1.SelectedItem Is Nothing Then Exit Sub
         Try
             Dim table As New DataTable
-            Dim adapter As New OleDb.OleDbDataAdapter("SELECT * FROM [" & ListBox1.SelectedItem.ToString & "]", Form1.gl)
+            Dim adapter As New OleDb.OleDbDataAdapter("SELECT * FROM [" & ListBox1.SelectedItem.ToString & "]", Form1.cnMain)
             adapter.Fill(table)
             DataGridView1.DataSource = table
         Catch ex As Exception

@@ -70,7 +70,7 @@ Partial Public Class BudgetWeekly
                     CF1A0.Fill(agk, agj)
                     ' A table name cannot be a parameter, so agj is joined into the SQL text. The
                     ' WHERE clause changes every row whose Bill10 equals g2, not only row 0.
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     ' OLE DB binds ? placeholders by position and ignores these names, so the new
                     ' value must be added before the old one.
@@ -96,7 +96,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -129,7 +129,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -146,7 +146,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -177,7 +177,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -194,7 +194,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -225,7 +225,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -242,7 +242,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -273,7 +273,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -290,7 +290,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -321,7 +321,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -338,7 +338,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -369,7 +369,7 @@ Partial Public Class BudgetWeekly
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
@@ -386,7 +386,7 @@ Partial Public Class BudgetWeekly
 
                     agk.Clear()
                     CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.gl)
+                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()

@@ -73,7 +73,7 @@ Partial Public Class BudgetWeekly
                     ' OleDb binds ? placeholders by position, so the names @newValue and @oldValue
                     ' are ignored. The new value must be added first, for SET, and the old value
                     ' second, for WHERE.
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux17)
                     ' The WHERE compares the whole original cell text. Every row whose Bill17
                     ' equals it is rewritten, and no row is rewritten if the stored text no longer
@@ -100,7 +100,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
                     ' Same positional binding: new value first, old value second.
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill17=? where Bill17=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux17)
                     updatecmd.Parameters.AddWithValue("@oldValue", string17)
                     updatecmd.ExecuteNonQuery()
@@ -140,7 +140,7 @@ Partial Public Class BudgetWeekly
                     billaux18 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux18)
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
@@ -159,7 +159,7 @@ Partial Public Class BudgetWeekly
                     billaux18 = description.Value.ToString.Remove(description.Value.ToString.LastIndexOf("_"), 10) & " " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill18=? where Bill18=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux18)
                     updatecmd.Parameters.AddWithValue("@oldValue", string18)
                     updatecmd.ExecuteNonQuery()
@@ -193,7 +193,7 @@ Partial Public Class BudgetWeekly
                     billaux19 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux19)
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
@@ -212,7 +212,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill19=? where Bill19=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux19)
                     updatecmd.Parameters.AddWithValue("@oldValue", string19)
                     updatecmd.ExecuteNonQuery()
@@ -246,7 +246,7 @@ Partial Public Class BudgetWeekly
                     billaux20 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux20)
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
@@ -265,7 +265,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill20=? where Bill20=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux20)
                     updatecmd.Parameters.AddWithValue("@oldValue", string20)
                     updatecmd.ExecuteNonQuery()
@@ -298,7 +298,7 @@ Partial Public Class BudgetWeekly
                     billaux21 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux21)
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
@@ -317,7 +317,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill21=? where Bill21=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux21)
                     updatecmd.Parameters.AddWithValue("@oldValue", string21)
                     updatecmd.ExecuteNonQuery()
@@ -350,7 +350,7 @@ Partial Public Class BudgetWeekly
                     billaux22 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux22)
                     updatecmd.Parameters.AddWithValue("@oldValue", string22)
                     updatecmd.ExecuteNonQuery()
@@ -370,7 +370,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill22=? where Bill22=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux22)
                     updatecmd.Parameters.AddWithValue("@oldValue", string22)
                     updatecmd.ExecuteNonQuery()
@@ -403,7 +403,7 @@ Partial Public Class BudgetWeekly
                     billaux23 = description.Value & "_?!Cleared " & "$" & total.Value & " " & day.Value & " " & type.Value
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux23)
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()
@@ -422,7 +422,7 @@ Partial Public Class BudgetWeekly
                     datasetBudget.Clear()
                     dataaddaptBudget.Fill(datasetBudget, advancedListFill)
 
-                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.gl)
+                    Dim updatecmd As New OleDbCommand(("Update [" & advancedListFill & "] Set Bill23=? where Bill23=?"), Form1.cnMain)
                     updatecmd.Parameters.AddWithValue("@newValue", billaux23)
                     updatecmd.Parameters.AddWithValue("@oldValue", string23)
                     updatecmd.ExecuteNonQuery()

@@ -60,7 +60,7 @@ Partial Public Class BudgetWeekly
                     ' A table name cannot be a parameter, so fname is joined into the SQL. The
                     ' WHERE matches on the text read before the loop, so once one pass has updated
                     ' the column, later passes find no row still holding that text.
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     ' OleDb placeholders are positional and the parameter names are ignored, so
                     ' new text must be added before old text to match SET then WHERE.
@@ -84,7 +84,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill24=? where Bill24=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -120,7 +120,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -138,7 +138,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill25=? where Bill25=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -172,7 +172,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -190,7 +190,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill26=? where Bill26=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -224,7 +224,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -242,7 +242,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill27=? where Bill27=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -276,7 +276,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString + "_?!Cleared $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -294,7 +294,7 @@ Partial Public Class BudgetWeekly
                     newtext = amt.Value.ToString.Remove(amt.Value.ToString().LastIndexOf("_"), 10) + " $" + x.Value.ToString + " " + text1.Value.ToString + " " + text2.Value.ToString
                     spr.Clear()
                     odaddapter.Fill(spr, fname)
-                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.gl)
+                    addition = New OleDbCommand("Update [" + fname + "] Set Bill28=? where Bill28=?", Form1.cnMain)
                     addition.Parameters.AddWithValue("@newtext", newtext)
                     addition.Parameters.AddWithValue("@findthis", findthis)
                     addition.ExecuteNonQuery()
@@ -319,7 +319,7 @@ Partial Public Class BudgetWeekly
                     ' at it after reading the source.
                     Dim pname As String = fname
                     fname = ListBox2.SelectedItem.ToString
-                    odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
+                    odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.cnMain)
                     ' readfname and readmtype run while fname and odaddapter both point at the
                     ' selected budget, so they must stay between the two adapter assignments.
                     ' Both are pointed back at the open budget even when reading the source fails.
@@ -331,7 +331,7 @@ Partial Public Class BudgetWeekly
                         ' The adapter must be pointed back at the open budget before spr is
                         ' refilled; otherwise spr would be filled from the source table under the
                         ' source name.
-                        odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.gl)
+                        odaddapter = New OleDbDataAdapter("SELECT * FROM [" + fname + "]", Form1.cnMain)
                         spr.Clear()
                         odaddapter.Fill(spr, fname)
                     End Try

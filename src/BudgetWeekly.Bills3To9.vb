@@ -78,7 +78,7 @@ Partial Public Class BudgetWeekly
                     ' holding that exact text is rewritten, and a cell that changed since the read
                     ' is left alone.
                     sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     ' OleDb binds "?" by position, not by name. The new text must be added first
                     ' for SET, and the old text second for WHERE.
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
@@ -105,7 +105,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill3=? where Bill3=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -141,7 +141,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -161,7 +161,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill4=? where Bill4=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -196,7 +196,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -216,7 +216,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill5=? where Bill5=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -251,7 +251,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -271,7 +271,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill6=? where Bill6=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -306,7 +306,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -326,7 +326,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill7=? where Bill7=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -361,7 +361,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -381,7 +381,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill8=? where Bill8=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -416,7 +416,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()
@@ -436,7 +436,7 @@ Partial Public Class BudgetWeekly
                     dsBillapp.Clear()
                     daBillapp.Fill(dsBillapp, selTable)
                     sqlWeekBill = "Update [" & selTable & "] Set Bill9=? where Bill9=?"
-                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.gl)
+                    Dim daBillcmd As New OleDb.OleDbCommand(sqlWeekBill, Form1.cnMain)
                     daBillcmd.Parameters.AddWithValue("?", newrecord)
                     daBillcmd.Parameters.AddWithValue("?", records)
                     daBillcmd.ExecuteNonQuery()

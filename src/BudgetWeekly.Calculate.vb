@@ -246,7 +246,7 @@ Partial Public Class BudgetWeekly
             Dim SqlCmd As New OleDbCommand
             ' The delete and the insert are one transaction, so a failed insert leaves the saved
             ' record as it was.
-            SqlCmd.Transaction = Form1.gl.BeginTransaction()
+            SqlCmd.Transaction = Form1.cnMain.BeginTransaction()
             Try
 
             ' Only the first row is removed, so the table is expected to hold at most one record.
@@ -260,7 +260,7 @@ Partial Public Class BudgetWeekly
                 ' The delete must reach the database before the insert, because the new record
                 ' reuses ID 1.
                 SqlCmd.CommandText = "DELETE FROM [" & xTableName & "] WHERE( ID = " & oldrowid & ")"
-                SqlCmd.Connection = Form1.gl
+                SqlCmd.Connection = Form1.cnMain
                 DA.DeleteCommand = SqlCmd
                 ' This update sends only the pending delete. The later update then finds only the
                 ' added row pending.
@@ -326,7 +326,7 @@ Partial Public Class BudgetWeekly
                 SqlCmd.Parameters.AddWithValue("?", xRows(i))
             Next
 
-            SqlCmd.Connection = Form1.gl
+            SqlCmd.Connection = Form1.cnMain
 
             DA.InsertCommand = SqlCmd
             DA.Update(dsMaster, xTableName)

@@ -99,7 +99,7 @@ Partial Public Class BudgetWeekly
             ' GetSchema restrictions are catalog, schema, table name and table type. Only the
             ' fourth is set, so user tables of any name are returned, without views or system
             ' tables.
-            oDataTechTable = Form1.gl.GetSchema("tables", TableFilter)
+            oDataTechTable = Form1.cnMain.GetSchema("tables", TableFilter)
 
             For i = 0 To oDataTechTable.Rows.Count - 1
                 ' Column 2 of the schema row is the table name. Only tables whose names contain
@@ -209,7 +209,7 @@ Partial Public Class BudgetWeekly
             BFT = FileText
 
             'set adapter to requery data grid
-            monthlyTAV = New OleDb.OleDbDataAdapter("SELECT * FROM [" & FileText & "]", Form1.gl)
+            monthlyTAV = New OleDb.OleDbDataAdapter("SELECT * FROM [" & FileText & "]", Form1.cnMain)
 
 
             lblCurrentFile.Text = FileText
@@ -231,13 +231,13 @@ Partial Public Class BudgetWeekly
 
             ' The shared connection is closed while the table is created through a separate ADODB
             ' connection. It is reopened below, or as soon as the table can't be made.
-            Form1.gl.Close()
+            Form1.cnMain.Close()
 
             Dim MyConnection2 As ADODB.Connection = New ADODB.Connection
 
             MyConnection2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
-                                            "Data source=" & Form1.fm & ";" & _
-                                            "Jet OLEDB:Database Password=" & Form1.gm & ";"
+                                            "Data source=" & Form1.dataBasePath & ";" & _
+                                            "Jet OLEDB:Database Password=" & Form1.dbPassword & ";"
 
             MyConnection2.Open()
             Dim MyCatalog As New ADOX.Catalog
@@ -299,7 +299,7 @@ Partial Public Class BudgetWeekly
                 ' The ADODB connection is closed and the shared one opened again when the table
                 ' can't be made (a name already taken), so later queries still work.
                 MyConnection2.Close()
-                Form1.gl.Open()
+                Form1.cnMain.Open()
                 Throw
             End Try
             ' The new name is added to both lists directly instead of rereading the schema.
@@ -309,10 +309,10 @@ Partial Public Class BudgetWeekly
 
             FileText = tableName2
             ' Must be open again before the new adapter and FillCashflowGrid use it.
-            Form1.gl.Open()
+            Form1.cnMain.Open()
 
             'set adapter to requery data grid
-            monthlyTAV = New OleDb.OleDbDataAdapter("SELECT * FROM [" & FileText & "]", Form1.gl)
+            monthlyTAV = New OleDb.OleDbDataAdapter("SELECT * FROM [" & FileText & "]", Form1.cnMain)
 
             lblCurrentFile.Text = FileText
             MyKey = Nothing
@@ -337,7 +337,7 @@ Partial Public Class BudgetWeekly
                     Dim tname As String = ListBox1.SelectedItem.ToString
                     ' The table name is bracketed so names with spaces work. It drops the whole
                     ' budget table.
-                    Dim DeleteTableFromAccess As New OleDb.OleDbCommand("DROP TABLE [" + tname + "]", Form1.gl)
+                    Dim DeleteTableFromAccess As New OleDb.OleDbCommand("DROP TABLE [" + tname + "]", Form1.cnMain)
                     DeleteTableFromAccess.ExecuteNonQuery()
 
 
@@ -349,14 +349,14 @@ Partial Public Class BudgetWeekly
 
                     ' The schema is reread after the drop and both lists are rebuilt, so they
                     ' match the database.
-                    Form1.fn = Form1.gl.GetSchema("tables", TableFilter2)
+                    Form1.dtTables = Form1.cnMain.GetSchema("tables", TableFilter2)
 
                     ListBox1.Items.Clear()
                     ListBox2.Items.Clear()
-                    For iii = 0 To Form1.fn.Rows.Count - 1
-                        If Form1.fn.Rows(iii)(2).ToString.Contains(TableEnd) Then
-                            ListBox1.Items.Add(Form1.fn.Rows(iii)(2).ToString)
-                            ListBox2.Items.Add(Form1.fn.Rows(iii)(2).ToString)
+                    For iii = 0 To Form1.dtTables.Rows.Count - 1
+                        If Form1.dtTables.Rows(iii)(2).ToString.Contains(TableEnd) Then
+                            ListBox1.Items.Add(Form1.dtTables.Rows(iii)(2).ToString)
+                            ListBox2.Items.Add(Form1.dtTables.Rows(iii)(2).ToString)
                         End If
                     Next
                     RecordRetrieval()
@@ -439,7 +439,7 @@ Partial Public Class BudgetWeekly
 
                     ' OleDb parameters are matched by position, not by name. The new text must be
                     ' added first for SET and the old text second for WHERE.
-                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill1=? where Bill1=?", Form1.gl)
+                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill1=? where Bill1=?", Form1.cnMain)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@NewBill1", RecordNames)
                     ' The WHERE matches the full old text, so every row whose Bill1 holds exactly
                     ' that text is rewritten, not only row 0.
@@ -471,7 +471,7 @@ Partial Public Class BudgetWeekly
                     monthlyTAV.Fill(ProcessDTBW, FileText)
 
 
-                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill1=? where Bill1=?", Form1.gl)
+                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill1=? where Bill1=?", Form1.cnMain)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@NewBill1", RecordNames)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill1", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
@@ -509,7 +509,7 @@ Partial Public Class BudgetWeekly
                     ProcessDTBW.Clear()
                     monthlyTAV.Fill(ProcessDTBW, FileText)
 
-                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill2=? where Bill2=?", Form1.gl)
+                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill2=? where Bill2=?", Form1.cnMain)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@NewBill2", RecordNames)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()
@@ -534,7 +534,7 @@ Partial Public Class BudgetWeekly
                     monthlyTAV.Fill(ProcessDTBW, FileText)
 
 
-                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill2=? where Bill2=?", Form1.gl)
+                    Dim CmdUpdateTxtFld2 As New OleDb.OleDbCommand("Update [" & FileText & "] Set Bill2=? where Bill2=?", Form1.cnMain)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@NewBill2", RecordNames)
                     CmdUpdateTxtFld2.Parameters.AddWithValue("@OldBill2", Value)
                     CmdUpdateTxtFld2.ExecuteNonQuery()

@@ -6,40 +6,40 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region " Global Variables "
-    Private fh As String
+    Private taxPattern As String
     Public B5AAA As String
 
-    Private ha As Boolean
+    Private KeepCurrency As Boolean
 
     Private Sub ResetCurrency()
 
         Dim cmd As New Data.OleDb.OleDbCommand
 
         '1. To reset the currency settings - Deletion
-        If fp.Tables(FG04A.dmc).Rows.Count > 0 Then
+        If dsCurrency.Tables(FG04A.dmc).Rows.Count > 0 Then
             ' Read the key before calling Delete, because a deleted DataRow's current values can
             ' no longer be read.
-            Dim rowdel = fp.Tables(FG04A.dme).Rows(0)(0).ToString
-            fp.Tables(FG04A.dmg).Rows(0).Delete()
+            Dim rowdel = dsCurrency.Tables(FG04A.dme).Rows(0)(0).ToString
+            dsCurrency.Tables(FG04A.dmg).Rows(0).Delete()
             cmd.CommandText = FG04A.dmi & rowdel & "'"
-            cmd.Connection = gl
-            ge.DeleteCommand = cmd
+            cmd.Connection = cnMain
+            adpCurrency.DeleteCommand = cmd
             ' Only the first row is removed, so the table ends with exactly one currency row only
             ' if it held at most one before.
-            ge.Update(fp, FG04A.dmk)
+            adpCurrency.Update(dsCurrency, FG04A.dmk)
         End If
         '2. To reset the currency settings - Insertion
-        Dim xrowAd = fp.Tables(FG04A.dmm).NewRow()
-        xrowAd(FG04A.BF3AA) = gp
-        fp.Tables(FG04A.CF3AA).Rows.Add(xrowAd)
+        Dim xrowAd = dsCurrency.Tables(FG04A.dmm).NewRow()
+        xrowAd(FG04A.BF3AA) = DefaultCurrency
+        dsCurrency.Tables(FG04A.CF3AA).Rows.Add(xrowAd)
 
         ' The same command object serves as both DeleteCommand and InsertCommand, so the delete
         ' Update must run before CommandText is overwritten here. Otherwise the delete would run
         ' the insert text.
-        cmd.CommandText = FG04A.dmo & gp & FG04A.dmq
-        cmd.Connection = gl
-        ge.InsertCommand = cmd
-        ge.Update(fp, FG04A.dms)
+        cmd.CommandText = FG04A.dmo & DefaultCurrency & FG04A.dmq
+        cmd.Connection = cnMain
+        adpCurrency.InsertCommand = cmd
+        adpCurrency.Update(dsCurrency, FG04A.dms)
 
         frv.BackColor = Color.White
 
@@ -72,10 +72,10 @@ Partial Public Class Form1
                     B5AAA = "$"
             End Select
             ftm.Text = B5AAA
-            ftq.Text = gp
+            ftq.Text = DefaultCurrency
 
-            ' In VB a Nothing string compares equal to "", so FillRegister runs only when gc holds text.
-            If Not gc = Nothing Or Not gc = "" Then
+            ' In VB a Nothing string compares equal to "", so FillRegister runs only when CurrentTable holds text.
+            If Not CurrentTable = Nothing Or Not CurrentTable = "" Then
                 FillRegister()
             End If
         Catch ex As Exception
@@ -91,36 +91,36 @@ Partial Public Class Form1
         frv.BackColor = Color.White
 
         Try
-            ' When ha is True, the current gp is kept. Otherwise the currency comes from the
-            ' options form, and gp is then copied back from the box.
-            If ha = True Then
-                fuh.Text = gp
+            ' When KeepCurrency is True, the current DefaultCurrency is kept. Otherwise the currency comes from the
+            ' options form, and DefaultCurrency is then copied back from the box.
+            If KeepCurrency = True Then
+                fuh.Text = DefaultCurrency
             Else
                 fuh.Text = My.Forms.OptionsForm.GetCurrency()
             End If
-            gp = fuh.Text
+            DefaultCurrency = fuh.Text
 
             Dim cmd As New Data.OleDb.OleDbCommand
 
             'Empty Prev One
-            If fp.Tables(FG04A.BH3AA).Rows.Count > 0 Then
-                Dim rowdel = fp.Tables(FG04A.CH3AA).Rows(0)(0).ToString
-                fp.Tables(FG04A.doc).Rows(0).Delete()
+            If dsCurrency.Tables(FG04A.BH3AA).Rows.Count > 0 Then
+                Dim rowdel = dsCurrency.Tables(FG04A.CH3AA).Rows(0)(0).ToString
+                dsCurrency.Tables(FG04A.doc).Rows(0).Delete()
                 cmd.CommandText = FG04A.doe & rowdel & "'"
-                cmd.Connection = gl
-                ge.DeleteCommand = cmd
-                ge.Update(fp, FG04A.dog)
+                cmd.Connection = cnMain
+                adpCurrency.DeleteCommand = cmd
+                adpCurrency.Update(dsCurrency, FG04A.dog)
             End If
 
             'Update new
-            Dim xrowAd = fp.Tables(FG04A.doi).NewRow()
-            xrowAd(FG04A.dok) = gp
-            fp.Tables(FG04A.dom).Rows.Add(xrowAd)
+            Dim xrowAd = dsCurrency.Tables(FG04A.doi).NewRow()
+            xrowAd(FG04A.dok) = DefaultCurrency
+            dsCurrency.Tables(FG04A.dom).Rows.Add(xrowAd)
 
-            cmd.CommandText = FG04A.doo & gp & FG04A.doq
-            cmd.Connection = gl
-            ge.InsertCommand = cmd
-            ge.Update(fp, FG04A.dos)
+            cmd.CommandText = FG04A.doo & DefaultCurrency & FG04A.doq
+            cmd.Connection = cnMain
+            adpCurrency.InsertCommand = cmd
+            adpCurrency.Update(dsCurrency, FG04A.dos)
 
             'Set the currency name and symbol
             Select Case fuh.Text
@@ -150,10 +150,10 @@ Partial Public Class Form1
                     B5AAA = "$"
             End Select
             ftm.Text = B5AAA
-            ftq.Text = gp
+            ftq.Text = DefaultCurrency
 
             'Set the rates of the chosen currency
-            Select Case gp
+            Select Case DefaultCurrency
                 ' Each rate array needs at least seven entries. Any other currency shows 1 in
                 ' every box, so the products below equal the quantity.
                 Case FG04A.dpw
@@ -222,7 +222,7 @@ Partial Public Class Form1
                     fuv.Text = 1
             End Select
 
-            If Not gc = Nothing Or Not gc = "" Then
+            If Not CurrentTable = Nothing Or Not CurrentTable = "" Then
                 FillRegister()
             End If
         Catch ex As Exception
@@ -232,7 +232,7 @@ Partial Public Class Form1
     End Sub
 
     Public Function GetUserFolder() As Object
-        Return ez
+        Return UserFolder
     End Function
 
 #End Region
@@ -250,7 +250,7 @@ Partial Public Class Form1
 
         Try
 
-            If gc <> Nothing Then
+            If CurrentTable <> Nothing Then
 
                 Dim cho As String = fsq.SelectedItem
                 ' With nothing chosen there is nothing to search for, and the lists stay as they are.
@@ -265,11 +265,11 @@ Partial Public Class Form1
                 fwi.Items.Clear()
                 fwt.Items.Clear()
 
-                For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+                For C61A0 = 0 To CurrentData.Tables(CurrentTable).Rows.Count - 1
 
-                    ' gp picks which row column, 3 to 9, supplies the amount and its prefix. Every
+                    ' DefaultCurrency picks which row column, 3 to 9, supplies the amount and its prefix. Every
                     ' row must have at least col + 1 columns.
-                    Select Case gp
+                    Select Case DefaultCurrency
                         Case FG04A.C14AA
                             col = 3
                             columnText = FG04A.dqk
@@ -298,32 +298,32 @@ Partial Public Class Form1
 
                     ' The search runs on columns 0, 1, 2 and the amount joined into one string, so
                     ' a term can match any of them.
-                    columnText2 = fo.Tables(gc).Rows(C61A0)(0) & FG04A.drc & fo.Tables(gc).Rows(C61A0)(1) & FG04A.B24AA & fo.Tables(gc).Rows(C61A0)(2) & FG04A.C24AA & columnText & fo.Tables(gc).Rows(C61A0)(col)
+                    columnText2 = CurrentData.Tables(CurrentTable).Rows(C61A0)(0) & FG04A.drc & CurrentData.Tables(CurrentTable).Rows(C61A0)(1) & FG04A.B24AA & CurrentData.Tables(CurrentTable).Rows(C61A0)(2) & FG04A.C24AA & columnText & CurrentData.Tables(CurrentTable).Rows(C61A0)(col)
 
                     ' The match is a case-insensitive substring test.
                     If columnText2.ToLower.Contains(cho.ToLower) Then
-                        fue.Items.Add(fo.Tables(gc).Rows(C61A0)(0))
-                        fwh.Items.Add(fo.Tables(gc).Rows(C61A0)(1))
+                        fue.Items.Add(CurrentData.Tables(CurrentTable).Rows(C61A0)(0))
+                        fwh.Items.Add(CurrentData.Tables(CurrentTable).Rows(C61A0)(1))
 
                         With Me
-                            If .fo.Tables(gc).Rows(C61A0)(2).ToString.Contains(FG04A.dre) Then
+                            If .CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.Contains(FG04A.dre) Then
 
                                 ' Removes the last "_" and the nine characters after it, e.g.
                                 ' "AB_123456789" gives "AB". Fewer than ten characters from the
                                 ' last "_", or no "_" at all, throws.
-                                tempColBreak = .fo.Tables(gc).Rows(C61A0)(2).ToString.Remove(.fo.Tables(gc).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
+                                tempColBreak = .CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.Remove(.CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
 
                                 ' "X" marks rows whose column 2 had its suffix stripped.
                                 fwt.Items.Add("X")
                             Else
                                 fwt.Items.Add(" ")
-                                tempColBreak = .fo.Tables(gc).Rows(C61A0)(2)
+                                tempColBreak = .CurrentData.Tables(CurrentTable).Rows(C61A0)(2)
                             End If
 
                             .fwf.Items.Add(tempColBreak)
                         End With
 
-                        fwi.Items.Add(columnText & fo.Tables(gc).Rows(C61A0)(col))
+                        fwi.Items.Add(columnText & CurrentData.Tables(CurrentTable).Rows(C61A0)(col))
 
                         fwc.Items.Add(0)
 
@@ -360,10 +360,10 @@ Partial Public Class Form1
         Dim str5, str3 As String
         Dim beforetext As String = ""
 
-        ' gp picks the amount column, 3 to 9, as in UpdateInvoice, so that the amount is in the
+        ' DefaultCurrency picks the amount column, 3 to 9, as in UpdateInvoice, so that the amount is in the
         ' currency whose symbol (B5AAA) it is shown with.
         col = 9
-        Select Case gp
+        Select Case DefaultCurrency
             Case FG04A.C14AA : col = 3
             Case FG04A.dqm : col = 4
             Case FG04A.dqq : col = 5
@@ -376,7 +376,7 @@ Partial Public Class Form1
 
 
         Try
-            If gc <> Nothing Then
+            If CurrentTable <> Nothing Then
 
                 Dim cho2 As String = fss.SelectedItem
 
@@ -416,17 +416,17 @@ Partial Public Class Form1
                 fwi.Items.Clear()
                 fwt.Items.Clear()
 
-                For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
+                For C61A0 = 0 To CurrentData.Tables(CurrentTable).Rows.Count - 1
 
-                    ' After this loop, m4 holds the last match of fh in column 1, and that match
+                    ' After this loop, m4 holds the last match of taxPattern in column 1, and that match
                     ' supplies the tax group below.
-                    For Each m4 In Regex.Matches(fo.Tables(gc).Rows(C61A0)(1), fh)
+                    For Each m4 In Regex.Matches(CurrentData.Tables(CurrentTable).Rows(C61A0)(1), taxPattern)
 
                     Next
 
                     ' IsMatch guards m4, which otherwise still holds the previous row's match or
                     ' Nothing.
-                    If Regex.IsMatch(fo.Tables(gc).Rows(C61A0)(1), fh) Then
+                    If Regex.IsMatch(CurrentData.Tables(CurrentTable).Rows(C61A0)(1), taxPattern) Then
 
                         taxGroup = m4.Groups(FG04A.dsy)
                         ' The group value needs at least two characters, or Chars(1) throws and
@@ -435,7 +435,7 @@ Partial Public Class Form1
                         str3 = taxGroup.Value.ToString.Chars(1)
 
                         'This is the Concatenated information pertaining a particular Docket in the different lines.
-                        beforetext = fo.Tables(gc).Rows(C61A0)(0) & FG04A.dta & fo.Tables(gc).Rows(C61A0)(1) & FG04A.dtc & fo.Tables(gc).Rows(C61A0)(2) & FG04A.dte & str5 & fo.Tables(gc).Rows(C61A0)(col)
+                        beforetext = CurrentData.Tables(CurrentTable).Rows(C61A0)(0) & FG04A.dta & CurrentData.Tables(CurrentTable).Rows(C61A0)(1) & FG04A.dtc & CurrentData.Tables(CurrentTable).Rows(C61A0)(2) & FG04A.dte & str5 & CurrentData.Tables(CurrentTable).Rows(C61A0)(col)
 
                         ' A "/" in second place is dropped, so "A/" compares as "A" and "AB" as
                         ' "AB".
@@ -444,20 +444,20 @@ Partial Public Class Form1
                         End If
 
                         If str2 = cho2 Then
-                            fue.Items.Add(fo.Tables(gc).Rows(C61A0)(0))
-                            fwh.Items.Add(fo.Tables(gc).Rows(C61A0)(1))
+                            fue.Items.Add(CurrentData.Tables(CurrentTable).Rows(C61A0)(0))
+                            fwh.Items.Add(CurrentData.Tables(CurrentTable).Rows(C61A0)(1))
 
                             With Me
-                                If .fo.Tables(gc).Rows(C61A0)(2).ToString.Contains(FG04A.dtg) Then
+                                If .CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.Contains(FG04A.dtg) Then
 
-                                    tempColBreak = .fo.Tables(gc).Rows(C61A0)(2).ToString.Remove(.fo.Tables(gc).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
+                                    tempColBreak = .CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.Remove(.CurrentData.Tables(CurrentTable).Rows(C61A0)(2).ToString.LastIndexOf("_"), 10)
 
                                     fwt.Items.Add("X")
 
                                 Else
 
                                     fwt.Items.Add(" ")
-                                    tempColBreak = .fo.Tables(gc).Rows(C61A0)(2)
+                                    tempColBreak = .CurrentData.Tables(CurrentTable).Rows(C61A0)(2)
 
                                 End If
 
@@ -467,7 +467,7 @@ Partial Public Class Form1
 
                             ' The prefix here is the currency symbol set by ExchangeRate or ResetCurrency,
                             ' not a per-column symbol.
-                            fwi.Items.Add(B5AAA & fo.Tables(gc).Rows(C61A0)(col))
+                            fwi.Items.Add(B5AAA & CurrentData.Tables(CurrentTable).Rows(C61A0)(col))
 
                             fwc.Items.Add(0)
 
@@ -478,7 +478,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            ' These products run even when gc is empty, so the rate boxes update without a table.
+            ' These products run even when CurrentTable is empty, so the rate boxes update without a table.
             fwk.Text = CStr(fsp.Text * fuj.Text)
             ftl.Text = CStr(fsp.Text * ful.Text)
             fsh.Text = CStr(fsp.Text * fun.Text)

@@ -1780,7 +1780,7 @@ Partial Class Form1
     Private FG04A_Timer_Status As System.Windows.Forms.Timer
 
     Private Sub BindComponents()
-        C2AAA = FG04A_Category
+        CategoryBox = FG04A_Category
         frt = FG04A_Amount
         B0AAA = FG04A_AddCat
         fru = FG04A_Category2
@@ -1863,10 +1863,10 @@ Partial Class Form1
         fti = FG04A_PrintDialog1
         ftj = FG04A_PrintDocument1
         ftm = FG04A_Label_Interest
-        fto = FG04A_NumericUpDown1
+        AmountToConvert = FG04A_NumericUpDown1
         ftq = FG04B_Label_Move_A_C
         ftp = FG04B_Label_Total_Cat_Ac
-        ftr = FG04B_TNotes
+        ConvertedAmount = FG04B_TNotes
         fts = FG04B_Label_Notes
         ftt = FG04B_PictureBox
         C3AAA = FG04B_Edit

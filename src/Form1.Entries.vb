@@ -11,7 +11,7 @@ Partial Public Class Form1
 
   Private Sub AddEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles B0AAA.Click
 
-      If fo.Tables(gc).Rows.Count <> 0 And hn = False And fo.Tables(gc).Rows.Count >= 50 Then
+      If CurrentData.Tables(CurrentTable).Rows.Count <> 0 And hn = False And CurrentData.Tables(CurrentTable).Rows.Count >= 50 Then
           MsgBox(FG04A.cda)
           Exit Sub
       End If
@@ -20,8 +20,8 @@ Partial Public Class Form1
       frv.BackColor = Color.White
       frt.ForeColor = Color.Black
 
-      Dim rateSet As DataSet = fv
-      Dim rateAdapter As OleDb.OleDbDataAdapter = gk
+      Dim rateSet As DataSet = dsUSD
+      Dim rateAdapter As OleDb.OleDbDataAdapter = adpUSD
       Dim rateTable As String = FG04A.cdc
       Dim firstKey As String = ""
       ' Kept outside the Try, so that a failure can put the column selector back (see the Catches).
@@ -42,20 +42,20 @@ Partial Public Class Form1
       Dim newRow As DataRow
 
 
-      itemName = C2AAA.Text
+      itemName = CategoryBox.Text
       category = ""
 
       quantityText = frt.Value
       quantity = Val(quantityText)
 
-      If fc = "" Or fc = Nothing Then
+      If importDate = "" Or importDate = Nothing Then
           category = fsn.Value
       Else
-          category = fc
+          category = importDate
       End If
 
 
-        If C31A0 = True Then
+        If importing = True Then
             Dim found As Boolean
             Dim rowCategory As String
             Dim rowItem As String
@@ -68,9 +68,9 @@ Partial Public Class Form1
                 rowAmount = FG04A.cde
 
                 column = 9
-                .fo.Clear()
-                .gd.Fill(.fo, .gc)
-                Select Case .gp
+                .CurrentData.Clear()
+                .CurrentAdapter.Fill(.CurrentData, .CurrentTable)
+                Select Case .DefaultCurrency
                     Case FG04A.cdg
                         column = 3
                     Case FG04A.cdi
@@ -86,21 +86,21 @@ Partial Public Class Form1
                     Case FG04A.cds
                         column = 9
                 End Select
-                For C61A0 = 0 To .fo.Tables(.gc).Rows.Count - 1
-                    rowCategory = .fo.Tables(.gc).Rows(C61A0).Item(1)
-                    If .fo.Tables(.gc).Rows(C61A0).Item(2).ToString.Contains(FG04A.cdu) Then
-                        rowItem = .fo.Tables(.gc).Rows(C61A0).Item(2).ToString.Remove(.fo.Tables(.gc).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
+                For C61A0 = 0 To .CurrentData.Tables(.CurrentTable).Rows.Count - 1
+                    rowCategory = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(1)
+                    If .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.Contains(FG04A.cdu) Then
+                        rowItem = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.Remove(.CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
                     Else
-                        rowItem = .fo.Tables(.gc).Rows(C61A0).Item(2)
+                        rowItem = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2)
                     End If
-                    rowAmount = .fo.Tables(.gc).Rows(C61A0).Item(column)
+                    rowAmount = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(column)
 
                     If itemName = rowItem And quantity = rowAmount And rowCategory = category Then
                         found = True
                     End If
                 Next
                 If found = True Then
-                    Me.hm += 1
+                    Me.skippedCount += 1
                     Exit Sub
                 End If
             End With
@@ -109,7 +109,7 @@ Partial Public Class Form1
         End If
 
 
-        savedColumn = gp
+        savedColumn = DefaultCurrency
 
       Dim amounts(7) As Double
 
@@ -119,46 +119,46 @@ Partial Public Class Form1
           Exit Sub
       End If
 
-      ha = True
+      KeepCurrency = True
 
 
-      gp = fru.Text
+      DefaultCurrency = fru.Text
         Call ExchangeRate()
 
-        If Me.C31A0 = True Then
-            Me.C81A0 += 1
-            Select Case gp
+        If Me.importing = True Then
+            Me.addedCount += 1
+            Select Case DefaultCurrency
                 Case FG04A.B51AA
-                    rateSet = fq
-                    rateAdapter = gf
+                    rateSet = dsEUR
+                    rateAdapter = adpEUR
                     rateTable = FG04A.C51AA
                 Case FG04A.cdy
-                    rateSet = fr
-                    rateAdapter = gg
+                    rateSet = dsGBP
+                    rateAdapter = adpGBP
                     rateTable = FG04A.cea
                 Case FG04A.cec
-                    rateSet = C70AA
-                    rateAdapter = B70AA
+                    rateSet = dsCAD
+                    rateAdapter = adpCAD
                     rateTable = FG04A.cee
                 Case FG04A.ceg
-                    rateSet = fs
-                    rateAdapter = gh
+                    rateSet = dsAUD
+                    rateAdapter = adpAUD
                     rateTable = FG04A.cei
                 Case FG04A.cek
-                    rateSet = ft
-                    rateAdapter = gi
+                    rateSet = dsJPY
+                    rateAdapter = adpJPY
                     rateTable = FG04A.cem
                 Case FG04A.ceo
-                    rateSet = fu
-                    rateAdapter = gj
+                    rateSet = dsMXN
+                    rateAdapter = adpMXN
                     rateTable = FG04A.ceq
                 Case FG04A.B61AA
-                    rateSet = fv
-                    rateAdapter = gk
+                    rateSet = dsUSD
+                    rateAdapter = adpUSD
                     rateTable = FG04A.C61AA
                 Case Else
-                    rateSet = fv
-                    rateAdapter = gk
+                    rateSet = dsUSD
+                    rateAdapter = adpUSD
                     rateTable = FG04A.ces
             End Select
             firstKey = rateSet.Tables(rateTable).Rows(0).Item(0)
@@ -209,12 +209,12 @@ Partial Public Class Form1
             amounts(C61A0) = Math.Round(amounts(C61A0), 2)
         Next
 
-        gp = savedColumn
+        DefaultCurrency = savedColumn
 
         Call ExchangeRate()
-      ha = False
+      KeepCurrency = False
         Dim summary As String = category & " " & itemName & " " & amounts(0) & " " & amounts(1) & " " & amounts(2) & " " & amounts(3) & " " & amounts(4) & " " & amounts(5) & " " & amounts(6) & FG04A.ceu
-    newRow = fo.Tables(gc).NewRow()
+    newRow = CurrentData.Tables(CurrentTable).NewRow()
     newRow(FG04A.cew) = category
     newRow(FG04A.cey) = itemName
     newRow(FG04A.cfa) = CStr(amounts(0))
@@ -224,21 +224,21 @@ Partial Public Class Form1
     newRow(FG04A.cfi) = CStr(amounts(4))
     newRow(FG04A.cfk) = CStr(amounts(5))
     newRow(FG04A.B71AA) = CStr(amounts(6))
-    fo.Tables(gc).Rows.Add(newRow)
+    CurrentData.Tables(CurrentTable).Rows.Add(newRow)
 
     Dim command As New OleDb.OleDbCommand
 
-        If fo.Tables(gc).Rows.Count - 1 <= 0 Then
+        If CurrentData.Tables(CurrentTable).Rows.Count - 1 <= 0 Then
 
 
-            command.CommandText = FG04A.C71AA & gc & FG04A.cfm & fo.Tables(gc).Rows.Count _
+            command.CommandText = FG04A.C71AA & CurrentTable & FG04A.cfm & CurrentData.Tables(CurrentTable).Rows.Count _
                             & FG04A.cfo & category & FG04A.cfq & itemName _
                             & FG04A.cfs & amounts(0) & FG04A.cfu & amounts(1) & FG04A.cfw _
                             & amounts(2) & FG04A.cfy & amounts(3) & FG04A.cga & amounts(4) _
                             & FG04A.cgc & amounts(5) & FG04A.cge & amounts(6) & FG04A.B81AA
         Else
-            command.CommandText = FG04A.C81AA & gc & FG04A.cgg _
-                           & fo.Tables(gc).Rows(fo.Tables(gc).Rows.Count - 2).Item(0) + 1 _
+            command.CommandText = FG04A.C81AA & CurrentTable & FG04A.cgg _
+                           & CurrentData.Tables(CurrentTable).Rows(CurrentData.Tables(CurrentTable).Rows.Count - 2).Item(0) + 1 _
                            & FG04A.cgi & category & FG04A.cgk & itemName _
                            & FG04A.cgm & amounts(0) & FG04A.cgo & amounts(1) & FG04A.cgq _
                            & amounts(2) & FG04A.cgs & amounts(3) & FG04A.cgu & amounts(4) _
@@ -246,9 +246,9 @@ Partial Public Class Form1
         End If
 
 
-    command.Connection = gl
-    gd.InsertCommand = command
-    gd.Update(fo, fo.Tables(gc).TableName)
+    command.Connection = cnMain
+    CurrentAdapter.InsertCommand = command
+    CurrentAdapter.Update(CurrentData, CurrentData.Tables(CurrentTable).TableName)
 
     frv.Text = FG04A.C91AA + summary
 
@@ -263,20 +263,20 @@ Partial Public Class Form1
     fsx.Text = amounts(6)
 
 
-    C2AAA.Text = ""
+    CategoryBox.Text = ""
     frt.Value = 0
 
     Catch nullEx As ArgumentNullException
-      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
+      If KeepCurrency = True Then DefaultCurrency = savedColumn : Call ExchangeRate() : KeepCurrency = False
       frv.BackColor = Color.LightYellow
       fsu.SetError(fsm, FG04A.cha)
       frv.Text = FG04A.chc & nullEx.ToString
     Catch fileEx As FileNotFoundException
-      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
+      If KeepCurrency = True Then DefaultCurrency = savedColumn : Call ExchangeRate() : KeepCurrency = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.che & fileEx.ToString
     Catch ex As Exception
-      If ha = True Then gp = savedColumn : Call ExchangeRate() : ha = False
+      If KeepCurrency = True Then DefaultCurrency = savedColumn : Call ExchangeRate() : KeepCurrency = False
       frv.BackColor = Color.LightYellow
       frv.Text = FG04A.chg & ex.ToString
     End Try
@@ -308,10 +308,10 @@ Partial Public Class Form1
       Dim column As Integer = 9
 
       With Me
-        .fo.Clear()
-        .gd.Fill(.fo, .gc)
+        .CurrentData.Clear()
+        .CurrentAdapter.Fill(.CurrentData, .CurrentTable)
         .fue.Items.Clear()
-        Select Case .gp
+        Select Case .DefaultCurrency
           Case FG04A.chs
             column = 3
           Case FG04A.BB1AA
@@ -329,19 +329,19 @@ Partial Public Class Form1
           Case Else
             total += 0
         End Select
-            For C61A0 = 0 To .fo.Tables(.gc).Rows.Count - 1
+            For C61A0 = 0 To .CurrentData.Tables(.CurrentTable).Rows.Count - 1
 
 
-            rowId = .fo.Tables(.gc).Rows(C61A0).Item(0)
-            category = .fo.Tables(.gc).Rows(C61A0).Item(1)
-            If .fo.Tables(.gc).Rows(C61A0).Item(2).ToString.Contains(FG04A.cic) Then
-                item = .fo.Tables(.gc).Rows(C61A0).Item(2).ToString.Remove(.fo.Tables(.gc).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
+            rowId = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(0)
+            category = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(1)
+            If .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.Contains(FG04A.cic) Then
+                item = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.Remove(.CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
                 fwt.Items.Add("X")
             Else
                 fwt.Items.Add(" ")
-                item = .fo.Tables(.gc).Rows(C61A0).Item(2)
+                item = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(2)
             End If
-            amount = .fo.Tables(.gc).Rows(C61A0).Item(column)
+            amount = .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(column)
 
             line = rowId + FG04A.cie + category + FG04A.cig + item + FG04A.cii + B5AAA + amount
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
             .fwh.Items.Add(category)
             .fwf.Items.Add(item)
             .fwi.Items.Add(B5AAA + amount)
-            total += .fo.Tables(.gc).Rows(C61A0).Item(column)
+            total += .CurrentData.Tables(.CurrentTable).Rows(C61A0).Item(column)
             .fwc.Items.Add(total)
             Next
       End With

@@ -1,7 +1,7 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents C2AAA As System.Windows.Forms.ComboBox
+    Friend WithEvents CategoryBox As System.Windows.Forms.ComboBox
     Friend WithEvents frt As System.Windows.Forms.NumericUpDown
     Friend WithEvents B0AAA As System.Windows.Forms.Button
     Friend WithEvents fru As System.Windows.Forms.ComboBox
@@ -59,10 +59,10 @@ Partial Class Form1
     Friend WithEvents ftl As System.Windows.Forms.TextBox
     Friend WithEvents ftm As System.Windows.Forms.Label
     Friend WithEvents ftn As System.Windows.Forms.ComboBox
-    Friend WithEvents fto As System.Windows.Forms.NumericUpDown
+    Friend WithEvents AmountToConvert As System.Windows.Forms.NumericUpDown
     Friend WithEvents ftp As System.Windows.Forms.Label
     Friend WithEvents ftq As System.Windows.Forms.Label
-    Friend WithEvents ftr As System.Windows.Forms.TextBox
+    Friend WithEvents ConvertedAmount As System.Windows.Forms.TextBox
     Friend WithEvents fts As System.Windows.Forms.Label
     Friend WithEvents ftt As System.Windows.Forms.PictureBox
     Friend WithEvents C3AAA As System.Windows.Forms.ContextMenuStrip

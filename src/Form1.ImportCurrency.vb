@@ -15,16 +15,16 @@ Partial Public Class Form1
     ''' </summary>
     Sub ImportCurrency()
         ' Form1's own members under the names this routine uses.
-        Dim Cnt As OleDb.OleDbConnection = gl
+        Dim Cnt As OleDb.OleDbConnection = cnMain
         ' Form1's connection text (Load builds it from hidden parts) in its two parts: up to the
-        ' database path fm, and the rest, with the password gm.
-        Dim CachedPath As String = gl.ConnectionString.Substring(0, gl.ConnectionString.IndexOf(fm) + fm.Length)
-        Dim CachedPw As String = gl.ConnectionString.Substring(CachedPath.Length)
+        ' database path dataBasePath, and the rest, with the password dbPassword.
+        Dim CachedPath As String = cnMain.ConnectionString.Substring(0, cnMain.ConnectionString.IndexOf(dataBasePath) + dataBasePath.Length)
+        Dim CachedPw As String = cnMain.ConnectionString.Substring(CachedPath.Length)
         Dim MainForm As TextBox = frv
         Dim AddForeignExchange As ToolStripStatusLabel = fws
-        Dim dt As DataSet = fq, dt2 As DataSet = fr, dt3 As DataSet = C70AA, dt4 As DataSet = fs, dt5 As DataSet = ft, dt6 As DataSet = fu, dt7 As DataSet = fv
+        Dim dt As DataSet = dsEUR, dt2 As DataSet = dsGBP, dt3 As DataSet = dsCAD, dt4 As DataSet = dsAUD, dt5 As DataSet = dsJPY, dt6 As DataSet = dsMXN, dt7 As DataSet = dsUSD
         Dim Rates() As Double = gs, Rates2() As Double = gt, Rates3() As Double = B2AAA, Rates4() As Double = gu, Rates5() As Double = gv, Rates6() As Double = gw, Rates7() As Double = gr
-        ' Each adapter, once made, is kept as Form1's gf, gg, B70AA, gh, gi, gj, gk (USDExchData uses them).
+        ' Each adapter, once made, is kept as Form1's adpEUR, adpGBP, adpCAD, adpAUD, adpJPY, adpMXN, adpUSD (USDExchData uses them).
         Dim da, da2, da3, da4, da5, da6, da7 As OleDb.OleDbDataAdapter
 
         ' A:EUR,B:GBP,C:CAD,D:AUD,E:JPY,F:MXN,G:USD
@@ -37,7 +37,7 @@ Partial Public Class Form1
 
             ' A False flag sends the run through table creation and a first fetch. True assumes
             ' the tables exist.
-            If hd = False Then
+            If HasRateTables = False Then
 
                 ' If table not exist, create table
 
@@ -187,7 +187,7 @@ Partial Public Class Form1
                 '== store rates into array
                 ' 1 Create a OLEdb interface with the table "Currency"
                 da = New OleDb.OleDbDataAdapter("SELECT * FROM ExchangeRates", Cnt)
-                gf = da
+                adpEUR = da
 
                 ' 2 Fill the EXISTING table with the data
                 dt.Clear()
@@ -199,7 +199,7 @@ Partial Public Class Form1
                 Dim update As New OleDbCommand
 
                 ' Get all rates, fill the rows and add it still flag to false
-                hd = True
+                HasRateTables = True
 
                 Dim dr As DataRow = dt.Tables("ExchangeRates").NewRow
                 ' EUR is the base currency, so its rate against itself is 1.
@@ -263,7 +263,7 @@ Partial Public Class Form1
 
                 ' 1 Create a OLEdb interface with the table "Currency"
                 da = New OleDb.OleDbDataAdapter("SELECT * FROM ExchangeRates", Cnt)
-                gf = da
+                adpEUR = da
 
                 ' 2 Fill the EXISTING table with the data
                 dt.Clear()
@@ -387,7 +387,7 @@ Partial Public Class Form1
 
             'GBP.CAD
             da2 = New OleDb.OleDbDataAdapter("SELECT * FROM GBPExchanges", Cnt)
-            gg = da2
+            adpGBP = da2
 
             ' 2 Fill the EXISTING table with the data
             dt2.Clear()
@@ -491,7 +491,7 @@ Partial Public Class Form1
 
             'CAD.AUD
             da3 = New OleDb.OleDbDataAdapter("SELECT * FROM CADExchanges", Cnt)
-            B70AA = da3
+            adpCAD = da3
 
             ' 2 Fill the EXISTING table with the data
             dt3.Clear()
@@ -588,7 +588,7 @@ Partial Public Class Form1
 
             'AUD.JPY
             da4 = New OleDb.OleDbDataAdapter("SELECT * FROM AUDExchanges", Cnt)
-            gh = da4
+            adpAUD = da4
 
             ' 2 Fill the EXISTING table with the data
             dt4.Clear()
@@ -686,7 +686,7 @@ Partial Public Class Form1
 
             '*JPY.MXN
             da5 = New OleDb.OleDbDataAdapter("SELECT * FROM JPYExchanges", Cnt)
-            gi = da5
+            adpJPY = da5
 
             ' 2 Fill the EXISTING table with the data
             dt5.Clear()
@@ -780,7 +780,7 @@ Partial Public Class Form1
 
             'MXN.USD
             da6 = New OleDb.OleDbDataAdapter("SELECT * FROM MXNExchanges", Cnt)
-            gj = da6
+            adpMXN = da6
 
             ' 2 Fill the EXISTING table with the data
             dt6.Clear()
@@ -877,7 +877,7 @@ Partial Public Class Form1
 
             'USD.EUR
             da7 = New OleDb.OleDbDataAdapter("SELECT * FROM USDExchanges", Cnt)
-            gk = da7
+            adpUSD = da7
 
             ' 2 Fill the EXISTING table with the data
             dt7.Clear()
@@ -1019,12 +1019,12 @@ Partial Public Class Form1
     ''' Load does when the rates are not downloaded.
     ''' </summary>
     Private Sub FillCombo()
-        Dim sets() As DataSet = {fq, fr, C70AA, fs, ft, fu, fv}
+        Dim sets() As DataSet = {dsEUR, dsGBP, dsCAD, dsAUD, dsJPY, dsMXN, dsUSD}
         Dim tables() As String = {"ExchangeRates", "GBPExchanges", "CADExchanges", "AUDExchanges", "JPYExchanges", "MXNExchanges", "USDExchanges"}
         Dim rates()() As Double = {gs, gt, B2AAA, gu, gv, gw, gr}
         Dim adapters(6) As OleDb.OleDbDataAdapter
         For n As Integer = 0 To 6
-            adapters(n) = New OleDb.OleDbDataAdapter("SELECT * FROM " & tables(n), gl)
+            adapters(n) = New OleDb.OleDbDataAdapter("SELECT * FROM " & tables(n), cnMain)
             sets(n).Clear()
             adapters(n).Fill(sets(n), tables(n))
             Dim rows As DataRowCollection = sets(n).Tables(tables(n)).Rows
@@ -1035,7 +1035,7 @@ Partial Public Class Form1
                 fws.Text = rows(rows.Count - 1).Item(0)
             End If
         Next
-        gf = adapters(0) : gg = adapters(1) : B70AA = adapters(2) : gh = adapters(3) : gi = adapters(4) : gj = adapters(5) : gk = adapters(6)
+        adpEUR = adapters(0) : adpGBP = adapters(1) : adpCAD = adapters(2) : adpAUD = adapters(3) : adpJPY = adapters(4) : adpMXN = adapters(5) : adpUSD = adapters(6)
         ExchangeRate()
     End Sub
 

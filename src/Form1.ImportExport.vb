@@ -7,18 +7,18 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Dim fb As String
-    Dim fc As String
-    Dim C31A0 As Boolean
-    Dim fe As String
-    Dim ff As String
-    Dim fg As String
+    Dim datePattern As String
+    Dim importDate As String
+    Dim importing As Boolean
+    Dim amountPattern As String
+    Dim memoPattern As String
+    Dim transactionPattern As String
 
-    Dim hm As Integer
-    Dim C81A0 As Integer
+    Dim skippedCount As Integer
+    Dim addedCount As Integer
 
     ''' <summary>
-    ''' Reads the file a line at a time. The date, amount and memo patterns in fb, fe and ff each
+    ''' Reads the file a line at a time. The date, amount and memo patterns in datePattern, amountPattern and memoPattern each
     ''' fill their field, and a line matching FG04A.B07AA posts the collected fields through AddEntry.
     ''' Nothing is reset after a post, so each field keeps its value until a later line matches its
     ''' pattern again.
@@ -27,12 +27,12 @@ Partial Public Class Form1
 
         Try
             Dim result As Integer
-            If ((gc <> "") Or (gc <> Nothing)) Then
+            If ((CurrentTable <> "") Or (CurrentTable <> Nothing)) Then
                 Dim fileName As String = ""
                 Dim textLine As String = ""
                 Dim memo As String = ""
 
-                fvr.InitialDirectory = ez
+                fvr.InitialDirectory = UserFolder
                 fvr.Title = FG04A.fes
                 fvr.Filter = FG04A.feu
                 fvr.Multiselect = False
@@ -53,42 +53,42 @@ Partial Public Class Form1
                             Dim dateMatch As Match
                             Dim dateGroup As System.Text.RegularExpressions.Group
                             ' If a line holds several matches, the last one wins.
-                            For Each dateMatch In Regex.Matches(textLine, fb)
+                            For Each dateMatch In Regex.Matches(textLine, datePattern)
                                 dateGroup = dateMatch.Groups(FG04A.fey)
-                                fc = dateGroup.Value.ToString()
+                                importDate = dateGroup.Value.ToString()
                             Next
 
                             Dim amountMatch As Match
                             Dim amountGroup As System.Text.RegularExpressions.Group
-                            For Each amountMatch In Regex.Matches(textLine, fe)
+                            For Each amountMatch In Regex.Matches(textLine, amountPattern)
                                 amountGroup = amountMatch.Groups(FG04A.ffa)
                                 frt.Value = CDbl(amountGroup.Value)
                             Next
 
                             Dim memoMatch As Match
                             Dim memoGroup As System.Text.RegularExpressions.Group
-                            For Each memoMatch In Regex.Matches(textLine, ff)
+                            For Each memoMatch In Regex.Matches(textLine, memoPattern)
                                 memoGroup = memoMatch.Groups(FG04A.ffc)
-                                C2AAA.Text = memoGroup.Value.ToString()
+                                CategoryBox.Text = memoGroup.Value.ToString()
                                 memo = memoGroup.Value.ToString()
                             Next
 
                             For Each endMatch As Match In Regex.Matches(textLine, FG04A.B07AA)
                                 ' An empty memo is replaced by the FG04A.C07AA text for display,
                                 ' while the memo variable is kept empty.
-                                If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.C07AA : memo = ""
-                                ' Records with a zero amount are not posted. C31A0 is raised only
+                                If memo = "" Or memo = Nothing Then CategoryBox.Text = FG04A.C07AA : memo = ""
+                                ' Records with a zero amount are not posted. importing is raised only
                                 ' for the length of the AddEntry call and lowered right after it.
-                                If frt.Value <> 0 Then C31A0 = True : AddEntry(e, o) : C31A0 = False
+                                If frt.Value <> 0 Then importing = True : AddEntry(e, o) : importing = False
                             Next
                         End If
                     End While
                     reader.Close()
                     End Using
-                    ' C81A0 and hm are reported and then set back to zero, so the next import's
+                    ' addedCount and skippedCount are reported and then set back to zero, so the next import's
                     ' totals start from nothing.
-                    MsgBox(FG04A.ffe & C81A0 & FG04A.ffg & hm & FG04A.ffi)
-                    hm = 0 : C81A0 = 0
+                    MsgBox(FG04A.ffe & addedCount & FG04A.ffg & skippedCount & FG04A.ffi)
+                    skippedCount = 0 : addedCount = 0
                 Else
 
                 End If
@@ -109,8 +109,8 @@ Partial Public Class Form1
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
-            If ((gc <> "") Or (gc <> Nothing)) Then
-                fvr.InitialDirectory = ez
+            If ((CurrentTable <> "") Or (CurrentTable <> Nothing)) Then
+                fvr.InitialDirectory = UserFolder
                 fvr.Title = FG04A.ffs
                 fvr.Filter = FG04A.ffu
                 fvr.Multiselect = False
@@ -123,9 +123,9 @@ Partial Public Class Form1
                 fileName.Trim(CType(" ", Char))
                 If fileName <> "" Then
                     Using writer As New System.IO.StreamWriter(fileName)
-                    ' gp picks the amount column, from 3 to 9. For example, gp equal to FG04A.ffy
+                    ' DefaultCurrency picks the amount column, from 3 to 9. For example, DefaultCurrency equal to FG04A.ffy
                     ' exports column 5. Any value not listed falls back to column 9.
-                    Select Case gp
+                    Select Case DefaultCurrency
                         Case FG04A.B17AA
                             column = 3
                         Case FG04A.C17AA
@@ -146,15 +146,15 @@ Partial Public Class Form1
                     ' Fill adds rows to what the dataset already holds, so the dataset is cleared
                     ' first. Otherwise rows could appear twice, and the export reflects the table
                     ' as it is now.
-                    fo.Clear()
-                    gd.Fill(fo, gc)
+                    CurrentData.Clear()
+                    CurrentAdapter.Fill(CurrentData, CurrentTable)
                     writer.WriteLine(FG04A.fgi)
                     ' C61A0 is a form-level counter that several methods also use as their loop
                     ' variable.
-                    For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
-                        writer.WriteLine("D" & fo.Tables(gc).Rows(C61A0).Item(1))
-                        writer.WriteLine("T" & fo.Tables(gc).Rows(C61A0).Item(column))
-                        writer.WriteLine("P" & fo.Tables(gc).Rows(C61A0).Item(2))
+                    For C61A0 = 0 To CurrentData.Tables(CurrentTable).Rows.Count - 1
+                        writer.WriteLine("D" & CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1))
+                        writer.WriteLine("T" & CurrentData.Tables(CurrentTable).Rows(C61A0).Item(column))
+                        writer.WriteLine("P" & CurrentData.Tables(CurrentTable).Rows(C61A0).Item(2))
                         writer.WriteLine("^")
                     Next
                     writer.Close()
@@ -181,14 +181,14 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
-    ''' column 2, then the amount column chosen by gp, each field as CsvField writes it.
+    ''' column 2, then the amount column chosen by DefaultCurrency, each field as CsvField writes it.
     ''' </summary>
     Private Sub ExportCsv(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
-            If ((gc <> "") Or (gc <> Nothing)) Then
-                fvr.InitialDirectory = ez
+            If ((CurrentTable <> "") Or (CurrentTable <> Nothing)) Then
+                fvr.InitialDirectory = UserFolder
                 fvr.Title = FG04A.C27AA
                 fvr.Filter = FG04A.fgs
                 fvr.Multiselect = False
@@ -199,7 +199,7 @@ Partial Public Class Form1
                 fileName.Trim(CType(" ", Char))
                 If fileName <> "" Then
                     Using writer As New System.IO.StreamWriter(fileName)
-                    Select Case gp
+                    Select Case DefaultCurrency
                         Case FG04A.fgw
                             column = 3
                         Case FG04A.fgy
@@ -217,11 +217,11 @@ Partial Public Class Form1
                         Case Else
                             column = 9
                     End Select
-                    fo.Clear()
-                    gd.Fill(fo, gc)
+                    CurrentData.Clear()
+                    CurrentAdapter.Fill(CurrentData, CurrentTable)
                     writer.WriteLine(FG04A.fhk)
-                    For C61A0 = 0 To fo.Tables(gc).Rows.Count - 1
-                        writer.WriteLine(CsvField(fo.Tables(gc).Rows(C61A0).Item(1)) & "," & CsvField(fo.Tables(gc).Rows(C61A0).Item(2)) & "," & CsvField(fo.Tables(gc).Rows(C61A0).Item(column)))
+                    For C61A0 = 0 To CurrentData.Tables(CurrentTable).Rows.Count - 1
+                        writer.WriteLine(CsvField(CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1)) & "," & CsvField(CurrentData.Tables(CurrentTable).Rows(C61A0).Item(2)) & "," & CsvField(CurrentData.Tables(CurrentTable).Rows(C61A0).Item(column)))
                     Next
                     writer.Close()
                     End Using
@@ -239,13 +239,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reads the whole file at once, and each match of the fg pattern is one transaction.
+    ''' Reads the whole file at once, and each match of transactionPattern is one transaction.
     ''' </summary>
     Private Sub ImportOfx(ByVal e As Object, ByVal o As System.EventArgs) Handles fvx.Click
         Try
-            If ((gc <> "") Or (gc <> Nothing)) Then
+            If ((CurrentTable <> "") Or (CurrentTable <> Nothing)) Then
                 Dim fileName, fileText, memo As String : fileName = "" : fileText = "" : memo = "" : Dim dayText, monthText, yearText As String : dayText = "" : monthText = "" : yearText = "" : Dim result As Integer
-                fvr.InitialDirectory = ez
+                fvr.InitialDirectory = UserFolder
                 fvr.Title = FG04A.fhs
                 fvr.Filter = FG04A.fhu
                 fvr.Multiselect = False
@@ -259,33 +259,33 @@ Partial Public Class Form1
                     fileText = reader.ReadToEnd
                     reader.Close()
                     Dim fieldGroup As System.Text.RegularExpressions.Group
-                    For Each transactionMatch As Match In Regex.Matches(fileText, fg)
-                        If Regex.IsMatch(fileText, fg) Then
+                    For Each transactionMatch As Match In Regex.Matches(fileText, transactionPattern)
+                        If Regex.IsMatch(fileText, transactionPattern) Then
                             fieldGroup = transactionMatch.Groups(FG04A.fhy)
-                            fc = fieldGroup.Value.ToString()
+                            importDate = fieldGroup.Value.ToString()
                             ' The date group is read as eight characters in year, month, day
                             ' order, YYYYMMDD, and rebuilt as MM/DD/YYYY. A group shorter than
                             ' eight characters throws here, and the outer Catch ends the import at
                             ' that record.
-                            dayText = fc.Chars(6) & fc.Chars(7)
-                            monthText = fc.Chars(4) & fc.Chars(5)
-                            yearText = fc.Chars(0) & fc.Chars(1) & fc.Chars(2) & fc.Chars(3)
-                            fc = monthText & "/" & dayText & "/" & yearText
+                            dayText = importDate.Chars(6) & importDate.Chars(7)
+                            monthText = importDate.Chars(4) & importDate.Chars(5)
+                            yearText = importDate.Chars(0) & importDate.Chars(1) & importDate.Chars(2) & importDate.Chars(3)
+                            importDate = monthText & "/" & dayText & "/" & yearText
                             fieldGroup = transactionMatch.Groups(FG04A.fia)
                             frt.Value = CDbl(fieldGroup.Value)
                             fieldGroup = transactionMatch.Groups(FG04A.fic)
-                            C2AAA.Text = fieldGroup.Value.ToString() : memo = fieldGroup.Value.ToString()
+                            CategoryBox.Text = fieldGroup.Value.ToString() : memo = fieldGroup.Value.ToString()
                             ' An empty memo shows the FG04A.fie text while memo itself stays
                             ' empty.
-                            If memo = "" Or memo = Nothing Then C2AAA.Text = FG04A.fie : memo = ""
-                            ' Zero amounts are skipped. C31A0 is True only while AddEntry runs for this
+                            If memo = "" Or memo = Nothing Then CategoryBox.Text = FG04A.fie : memo = ""
+                            ' Zero amounts are skipped. importing is True only while AddEntry runs for this
                             ' record.
-                            If frt.Value <> 0 Then C31A0 = True : AddEntry(e, o) : C31A0 = False
+                            If frt.Value <> 0 Then importing = True : AddEntry(e, o) : importing = False
                         End If
                     Next
-                    MsgBox(FG04A.B47AA & C81A0 & FG04A.C47AA & hm & FG04A.fig)
+                    MsgBox(FG04A.B47AA & addedCount & FG04A.C47AA & skippedCount & FG04A.fig)
                     ' Totals are shown and then zeroed for the next import.
-                    hm = 0 : C81A0 = 0
+                    skippedCount = 0 : addedCount = 0
                 Else
 
                 End If
@@ -320,7 +320,7 @@ Partial Public Class Form1
             Try
                 If fve.SelectedItem() <> "" Or fve.SelectedItem() <> Nothing Then
                     Dim tableName As String = fve.SelectedItem.ToString()
-                    Dim command As New System.Data.OleDb.OleDbCommand(FG04A.fiu & tableName, gl)
+                    Dim command As New System.Data.OleDb.OleDbCommand(FG04A.fiu & tableName, cnMain)
                     command.ExecuteNonQuery()
                     ' The first three restrictions are left as Nothing, so they do not filter.
                     ' Only the fourth, FG04A.fiw, narrows the schema rows.
@@ -329,13 +329,13 @@ Partial Public Class Form1
                     restrictions(1) = Nothing
                     restrictions(2) = Nothing
                     restrictions(3) = FG04A.fiw
-                    fn = gl.GetSchema(FG04A.fiy, restrictions)
+                    dtTables = cnMain.GetSchema(FG04A.fiy, restrictions)
                     fve.Items.Clear()
-                    For C61A0 = 0 To fn.Rows.Count - 1
+                    For C61A0 = 0 To dtTables.Rows.Count - 1
                         ' Column 2 of each schema row is taken as the name, and only names
                         ' containing FG04A.B57AA are listed.
-                        If fn.Rows(C61A0).Item(2).ToString().Contains(FG04A.B57AA) Then
-                            fve.Items.Add(fn.Rows(C61A0).Item(2).ToString())
+                        If dtTables.Rows(C61A0).Item(2).ToString().Contains(FG04A.B57AA) Then
+                            fve.Items.Add(dtTables.Rows(C61A0).Item(2).ToString())
                         End If
                     Next
                     ' The register lists are emptied because they may have been showing the table

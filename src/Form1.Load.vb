@@ -129,7 +129,7 @@ Partial Public Class Form1
                 gv(C61A0) = 1.0
                 B2AAA(C61A0) = 1.0
                 gt(C61A0) = 1.0
-                gy(C61A0) = 1.0
+                xchangerates(C61A0) = 1.0
 
                 C61A0 = C61A0 + 1
             Loop Until C61A0 > 6
@@ -137,22 +137,22 @@ Partial Public Class Form1
 
             C61A0 = 0
 
-            ' On entry ez is a suffix for the current folder. Afterwards it holds the full data
+            ' On entry UserFolder is a suffix for the current folder. Afterwards it holds the full data
             ' folder path, and the user name is appended to it later.
             fl = Directory.GetCurrentDirectory
 
-            fl = fl + ez
+            fl = fl + UserFolder
 
-            ez = fl
+            UserFolder = fl
 
-            If Directory.Exists(ez) Then
+            If Directory.Exists(UserFolder) Then
 
             Else
-                Directory.CreateDirectory(ez)
+                Directory.CreateDirectory(UserFolder)
             End If
 
             ' From here on, relative file names resolve inside the data folder.
-            Directory.SetCurrentDirectory(ez)
+            Directory.SetCurrentDirectory(UserFolder)
 ' A failed database open jumps back here and shows the login again.
 LoginNow:
             Dim lgn11 As New WindowsApplication1.LoginForm1
@@ -163,45 +163,45 @@ LoginNow:
                 Application.ExitThread()
                 Exit Sub
             Else
-                gm = CStr(lgn11.GetPass())
-                ' The user name is appended directly to ez, and no separator is inserted here.
-                gn = CStr(ez & lgn11.GetUser())
+                dbPassword = CStr(lgn11.GetPass())
+                ' The user name is appended directly to UserFolder, and no separator is inserted here.
+                gn = CStr(UserFolder & lgn11.GetUser())
 
                 ' This is skipped when returning after a failed open, so the current directory
                 ' stays where the previous pass left it.
-                If gz = 0 Then
+                If openFailed = 0 Then
                     If Directory.Exists(gn) Then
-                        ez = gn + FG04A.bwa
+                        UserFolder = gn + FG04A.bwa
                         ' This throws FileNotFoundException if the path is missing, which is
                         ' handled by the outer catch.
-                        File.SetAttributes(ez, FileAttributes.Normal)
-                        Directory.SetCurrentDirectory(ez)
+                        File.SetAttributes(UserFolder, FileAttributes.Normal)
+                        Directory.SetCurrentDirectory(UserFolder)
                     Else
                         Directory.CreateDirectory(gn)
-                        ez = gn + FG04A.bwc
-                        File.SetAttributes(ez, FileAttributes.Normal)
-                        Directory.SetCurrentDirectory(ez)
+                        UserFolder = gn + FG04A.bwc
+                        File.SetAttributes(UserFolder, FileAttributes.Normal)
+                        Directory.SetCurrentDirectory(UserFolder)
                     End If
                 End If
 
-                ' gz is reset at once, so the check below always passes.
-                gz = 0
+                ' openFailed is reset at once, so the check below always passes.
+                openFailed = 0
 
-                If gz <= 0 Then
+                If openFailed <= 0 Then
                     ' GetFileName keeps only the file name, so the file is looked up in the
                     ' current directory set above.
-                    fm = Path.GetFileName(gn + FG04A.bwe)
-                    If Not File.Exists(fm) = True Then
+                    dataBasePath = Path.GetFileName(gn + FG04A.bwe)
+                    If Not File.Exists(dataBasePath) = True Then
                         GoTo CreateNow
                     Else
-                        File.SetAttributes(fm, FileAttributes.Normal)
+                        File.SetAttributes(dataBasePath, FileAttributes.Normal)
                     End If
 
-                    gl.ConnectionString = _
-                        FG04A.BE0AA + fm + FG04A.CE0AA + gm + ";"
+                    cnMain.ConnectionString = _
+                        FG04A.BE0AA + dataBasePath + FG04A.CE0AA + dbPassword + ";"
 
                     Try
-                        gl.Open()
+                        cnMain.Open()
 
                         ' Only the fourth restriction is set. The three Nothing entries leave
                         ' those restrictions open.
@@ -210,34 +210,34 @@ LoginNow:
                                                              FG04A.bwg}
 
 
-                        fn = gl.GetSchema(FG04A.bwi, schemaSupported)
+                        dtTables = cnMain.GetSchema(FG04A.bwi, schemaSupported)
 
                         ' This is an ElseIf chain, so a name matching an exact test never reaches
                         ' the Contains tests, and the first matching Contains wins. The flags are
                         ' only set here, never cleared.
-                        For C61A0 = 0 To fn.Rows.Count - 1
-                            If fn.Rows(C61A0).Item(2).ToString = FG04A.bwk Then
-                                hc = True
-                            ElseIf fn.Rows(C61A0).Item(2).ToString = FG04A.bwm Then
-                                hd = True
-                            ElseIf fn.Rows(C61A0).Item(2).ToString = FG04A.bwo Then
-                                ho = True
-                            ElseIf fn.Rows(C61A0).Item(2).ToString = FG04A.bwq Then
-                                hq = True
-                            ElseIf fn.Rows(C61A0).Item(2).ToString = FG04A.bws Then
-                                hr = True
-                            ElseIf fn.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwu) Then
-                                fve.Items.Add(fn.Rows(C61A0).Item(2).ToString)
-                            ElseIf fn.Rows(C61A0).Item(2).ToString.Contains(FG04A.bww) Then
-                                My.Forms.Budget.ListBox1.Items.Add(fn.Rows(C61A0).Item(2).ToString)
-                            ElseIf fn.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwy) Then
+                        For C61A0 = 0 To dtTables.Rows.Count - 1
+                            If dtTables.Rows(C61A0).Item(2).ToString = FG04A.bwk Then
+                                HasCurrencySetting = True
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString = FG04A.bwm Then
+                                HasRateTables = True
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString = FG04A.bwo Then
+                                HasAutoUpdateSetting = True
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString = FG04A.bwq Then
+                                HasExchangeSetting = True
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString = FG04A.bws Then
+                                HasStockSetting = True
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwu) Then
+                                fve.Items.Add(dtTables.Rows(C61A0).Item(2).ToString)
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bww) Then
+                                My.Forms.Budget.ListBox1.Items.Add(dtTables.Rows(C61A0).Item(2).ToString)
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwy) Then
 
-                            ElseIf fn.Rows(C61A0).Item(2).ToString.Contains(FG04A.BF0AA) Then
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.BF0AA) Then
 
-                            ElseIf fn.Rows(C61A0).Item(2).ToString.Contains(FG04A.CF0AA) Then
-                                ' hg counts every table name containing FG04A.CF0AA.
-                                hf = True
-                                hg = hg + 1
+                            ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.CF0AA) Then
+                                ' TotalTables counts every table name containing FG04A.CF0AA.
+                                HasStocks = True
+                                TotalTables = TotalTables + 1
                             End If
                         Next
                         ' A successful open skips the database creation below.
@@ -247,9 +247,9 @@ LoginNow:
                         MessageBox.Show(FG04A.bxa + ex.Source + FG04A.bxc + _
                                         ex.Message, FG04A.bxe, MessageBoxButtons.OK, _
                                         MessageBoxIcon.Exclamation)
-                        ' gz is 1 only after a failed open. Execution then falls to the GoTo below
+                        ' openFailed is 1 only after a failed open. Execution then falls to the GoTo below
                         ' and the login is shown again.
-                        gz = 1
+                        openFailed = 1
                     End Try
                 End If
                 GoTo LoginNow
@@ -259,14 +259,14 @@ CreateNow:
 
                 Try
                     ' This creates a new database file protected by the user's password, then
-                    ' reopens it through gl.
-                    myCat.Create(FG04A.bxg + fm + FG04A.bxi + gm + FG04A.bxk)
+                    ' reopens it through cnMain.
+                    myCat.Create(FG04A.bxg + dataBasePath + FG04A.bxi + dbPassword + FG04A.bxk)
                     myCat = Nothing
 
 
-                    Me.gl.ConnectionString = _
-                        FG04A.bxm + fm + FG04A.bxo + gm + ";"
-                    Me.gl.Open()
+                    Me.cnMain.ConnectionString = _
+                        FG04A.bxm + dataBasePath + FG04A.bxo + dbPassword + ";"
+                    Me.cnMain.Open()
 
                 Catch ex As Exception
                     ' Something went wrong.
@@ -278,20 +278,20 @@ CreateNow:
 
 
 cont1:
-                If gz > 0 Then
+                If openFailed > 0 Then
                     Application.ExitThread()
                 End If
 
-                ' hc is False when the table named by FG04A.bxw was not found.
-                If (Not hc) Then
+                ' HasCurrencySetting is False when the table named by FG04A.bxw was not found.
+                If (Not HasCurrencySetting) Then
 
-                    ' gl is closed while the ADO connection changes the schema. It is reopened
+                    ' cnMain is closed while the ADO connection changes the schema. It is reopened
                     ' only after the table is appended, so its later queries see the new table.
-                    gl.Close()
+                    cnMain.Close()
 
                     Dim conctx As New ADODB.Connection()
 
-                    conctx.ConnectionString = FG04A.CG0AA + fm + FG04A.bxu + gm + ";"
+                    conctx.ConnectionString = FG04A.CG0AA + dataBasePath + FG04A.bxu + dbPassword + ";"
                     conctx.Open()
 
                     Dim myCatxs As New ADOX.Catalog()
@@ -307,7 +307,7 @@ cont1:
 
                     myCatxs.Tables.Append(myTablexs)
 
-                    gl.Open()
+                    cnMain.Open()
 
                     myKeyx = Nothing
                     myTablexs = Nothing
@@ -315,50 +315,50 @@ cont1:
                     conctx.Close()
                     conctx = Nothing
 
-                    ge = New OleDb.OleDbDataAdapter(FG04A.bya, gl)
-                    fp.Clear()
-                    ge.Fill(fp, FG04A.byc)
+                    adpCurrency = New OleDb.OleDbDataAdapter(FG04A.bya, cnMain)
+                    dsCurrency.Clear()
+                    adpCurrency.Fill(dsCurrency, FG04A.byc)
 
-                    ' This branch runs for a new database, so gp is taken from the form instead of
+                    ' This branch runs for a new database, so DefaultCurrency is taken from the form instead of
                     ' being read from the table.
                     MsgBox(FG04A.bye)
                     C91A0 = True
 
-                    gp = fuh.Text
+                    DefaultCurrency = fuh.Text
                     ftq.Text = fuh.Text
 
                     ResetCurrency()
                 Else
 
-                    ge = New OleDb.OleDbDataAdapter(FG04A.byg, gl)
-                    fp.Clear()
-                    ge.Fill(fp, FG04A.byi)
+                    adpCurrency = New OleDb.OleDbDataAdapter(FG04A.byg, cnMain)
+                    dsCurrency.Clear()
+                    adpCurrency.Fill(dsCurrency, FG04A.byi)
                     ' Row 0 must exist. An empty table throws, the general catch handles it, and
                     ' the rest of loading is skipped.
-                    gp = fp.Tables(FG04A.byk).Rows.Item(0).ItemArray(0).ToString
-                    fuh.Text = gp
-                    ftq.Text = gp
+                    DefaultCurrency = dsCurrency.Tables(FG04A.byk).Rows.Item(0).ItemArray(0).ToString
+                    fuh.Text = DefaultCurrency
+                    ftq.Text = DefaultCurrency
                     ResetCurrency()
                 End If
 
-                If ho Then
-                    fx = New OleDb.OleDbDataAdapter(FG04A.bym, gl)
-                    fw.Clear()
-                    fx.Fill(fw, FG04A.BH0AA)
+                If HasAutoUpdateSetting Then
+                    AutoUpdateAdapter = New OleDb.OleDbDataAdapter(FG04A.bym, cnMain)
+                    AutoUpdateDB.Clear()
+                    AutoUpdateAdapter.Fill(AutoUpdateDB, FG04A.BH0AA)
 
                     ' This reads row 0, so an empty table goes to the general catch. When the
                     ' value equals FG04A.byo, kb runs with the Load arguments.
-                    If fw.Tables(FG04A.CH0AA).Rows.Item(0).ItemArray(0).ToString = FG04A.byo Then
+                    If AutoUpdateDB.Tables(FG04A.CH0AA).Rows.Item(0).ItemArray(0).ToString = FG04A.byo Then
                         CheckForUpdates(e, o)
-                        ho = False
+                        HasAutoUpdateSetting = False
                     End If
                 Else
                     Dim ComandTbla As New OleDb.OleDbCommand
-                    gl.Close()
+                    cnMain.Close()
                     Dim AddTable1 As New ADODB.Connection
 
                     AddTable1.ConnectionString = _
-                        FG04A.byq + fm + FG04A.bys + gm + ";"
+                        FG04A.byq + dataBasePath + FG04A.bys + dbPassword + ";"
 
                     ' The empty user ID and password leave the credentials to the connection
                     ' string. -1 is ADO's unspecified connect option.
@@ -376,7 +376,7 @@ cont1:
                     Table4x.Columns.Append(FG04A.byw, ADOX.DataTypeEnum.adVarWChar)
 
                     catx2s.Tables.Append(Table4x)
-                    gl.Open()
+                    cnMain.Open()
 
                     Keyx = Nothing
                     Table4x = Nothing
@@ -384,57 +384,57 @@ cont1:
                     AddTable1.Close()
                     AddTable1 = Nothing
 
-                    fx = New OleDb.OleDbDataAdapter(FG04A.byy, gl)
-                    fw.Clear()
-                    fx.Fill(fw, FG04A.bza)
+                    AutoUpdateAdapter = New OleDb.OleDbDataAdapter(FG04A.byy, cnMain)
+                    AutoUpdateDB.Clear()
+                    AutoUpdateAdapter.Fill(AutoUpdateDB, FG04A.bza)
 
                     ' The new table is seeded with one row, so the read of row 0 above has a row
                     ' on the next start.
                     Dim FieldRow As DataRow
-                    FieldRow = fw.Tables(FG04A.bzc).NewRow
+                    FieldRow = AutoUpdateDB.Tables(FG04A.bzc).NewRow
                     FieldRow.Item(FG04A.bze) = FG04A.bzg
-                    fw.Tables(FG04A.BA1AA).Rows.Add(FieldRow)
+                    AutoUpdateDB.Tables(FG04A.BA1AA).Rows.Add(FieldRow)
 
                     ' No parameters are added to this insert command, so its text alone decides
                     ' what is written.
                     ComandTbla.CommandText = FG04A.CA1AA
-                    ComandTbla.Connection = gl
-                    fx.InsertCommand = ComandTbla
-                    fx.Update(fw, FG04A.bzi)
+                    ComandTbla.Connection = cnMain
+                    AutoUpdateAdapter.InsertCommand = ComandTbla
+                    AutoUpdateAdapter.Update(AutoUpdateDB, FG04A.bzi)
                     ' The table is refilled after Update so the DataSet reflects what the database
                     ' now holds.
-                    fw.Clear()
-                    fx.Fill(fw, FG04A.bzk)
+                    AutoUpdateDB.Clear()
+                    AutoUpdateAdapter.Fill(AutoUpdateDB, FG04A.bzk)
 
                 End If
 
-                If hr Then
-                    gb = New OleDb.OleDbDataAdapter(FG04A.bzm, gl)
-                    ga.Clear()
-                    gb.Fill(ga, FG04A.bzo)
+                If HasStockSetting Then
+                    StockAdapter = New OleDb.OleDbDataAdapter(FG04A.bzm, cnMain)
+                    StockDB.Clear()
+                    StockAdapter.Fill(StockDB, FG04A.bzo)
 
-                    If ga.Tables(FG04A.bzq).Rows.Item(0).ItemArray(0).ToString = FG04A.bzs Then
+                    If StockDB.Tables(FG04A.bzq).Rows.Item(0).ItemArray(0).ToString = FG04A.bzs Then
                         ' StockLoad is shown only when this table's first value matches and a
                         ' table containing FG04A.CF0AA was seen.
-                        If hf Then
+                        If HasStocks Then
 
                             Dim Stock_Load As New WindowsApplication1.StockLoad()
                             Stock_Load.ShowDialog()
 
-                            hf = False
+                            HasStocks = False
                         End If
-                        hr = False
+                        HasStockSetting = False
                     End If
                 Else
 
                     Dim ComandTbla As New OleDb.OleDbCommand
 
-                    gl.Close()
+                    cnMain.Close()
 
                     Dim AddTablexx As New ADODB.Connection
 
                     AddTablexx.ConnectionString = _
-                        FG04A.bzu + fm + FG04A.bzw + gm + ";"
+                        FG04A.bzu + dataBasePath + FG04A.bzw + dbPassword + ";"
 
                     AddTablexx.Open("", "", "", -1)
 
@@ -450,7 +450,7 @@ cont1:
                     dtaTablez1.Columns.Append(FG04A.caa, ADOX.DataTypeEnum.adVarWChar)
 
                     MyCatez1x.Tables.Append(dtaTablez1)
-                    gl.Open()
+                    cnMain.Open()
 
                     Keyz1x = Nothing
                     dtaTablez1 = Nothing
@@ -458,60 +458,60 @@ cont1:
                     AddTablexx.Close()
                     AddTablexx = Nothing
 
-                    gb = New OleDb.OleDbDataAdapter(FG04A.B01AA, gl)
-                    ga.Clear()
-                    gb.Fill(ga, FG04A.C01AA)
+                    StockAdapter = New OleDb.OleDbDataAdapter(FG04A.B01AA, cnMain)
+                    StockDB.Clear()
+                    StockAdapter.Fill(StockDB, FG04A.C01AA)
 
                     Dim FieldRow1z As DataRow
 
-                    FieldRow1z = ga.Tables(FG04A.cac).NewRow
+                    FieldRow1z = StockDB.Tables(FG04A.cac).NewRow
                     FieldRow1z.Item(FG04A.cae) = FG04A.cag
-                    ga.Tables(FG04A.cai).Rows.Add(FieldRow1z)
+                    StockDB.Tables(FG04A.cai).Rows.Add(FieldRow1z)
 
                     ComandTbla.CommandText = FG04A.cak
-                    ComandTbla.Connection = gl
-                    gb.InsertCommand = ComandTbla
-                    gb.Update(ga, FG04A.cam)
-                    ga.Clear()
-                    gb.Fill(ga, FG04A.cao)
+                    ComandTbla.Connection = cnMain
+                    StockAdapter.InsertCommand = ComandTbla
+                    StockAdapter.Update(StockDB, FG04A.cam)
+                    StockDB.Clear()
+                    StockAdapter.Fill(StockDB, FG04A.cao)
 
                 End If
 
-                If hq Then
-                    fz = New OleDb.OleDbDataAdapter(FG04A.caq, gl)
-                    fy.Clear()
-                    fz.Fill(fy, FG04A.cas)
+                If HasExchangeSetting Then
+                    ExchAdapter = New OleDb.OleDbDataAdapter(FG04A.caq, cnMain)
+                    ExchangeDB.Clear()
+                    ExchAdapter.Fill(ExchangeDB, FG04A.cas)
                     ' When the first value matches, Form6 is shown instead of loading the seven
                     ' DataSets, and ExchangeRate is not called.
-                    If fy.Tables(FG04A.cau).Rows.Item(0).ItemArray(0).ToString = FG04A.B11AA Then
+                    If ExchangeDB.Tables(FG04A.cau).Rows.Item(0).ItemArray(0).ToString = FG04A.B11AA Then
                         My.Forms.Form6.ShowDialog()
-                        hq = False
+                        HasExchangeSetting = False
                     Else
-                        gf = New OleDb.OleDbDataAdapter(FG04A.C11AA, gl)
-                        fq.Clear()
-                        gf.Fill(fq, FG04A.caw)
+                        adpEUR = New OleDb.OleDbDataAdapter(FG04A.C11AA, cnMain)
+                        dsEUR.Clear()
+                        adpEUR.Fill(dsEUR, FG04A.caw)
 
-                        gg = New OleDb.OleDbDataAdapter(FG04A.cay, gl)
-                        fr.Clear()
-                        gg.Fill(fr, FG04A.cba)
-                        B70AA = New OleDb.OleDbDataAdapter(FG04A.cbc, gl)
-                        C70AA.Clear()
-                        B70AA.Fill(C70AA, FG04A.cbe)
-                        gh = New OleDb.OleDbDataAdapter(FG04A.cbg, gl)
-                        fs.Clear()
-                        gh.Fill(fs, FG04A.cbi)
+                        adpGBP = New OleDb.OleDbDataAdapter(FG04A.cay, cnMain)
+                        dsGBP.Clear()
+                        adpGBP.Fill(dsGBP, FG04A.cba)
+                        adpCAD = New OleDb.OleDbDataAdapter(FG04A.cbc, cnMain)
+                        dsCAD.Clear()
+                        adpCAD.Fill(dsCAD, FG04A.cbe)
+                        adpAUD = New OleDb.OleDbDataAdapter(FG04A.cbg, cnMain)
+                        dsAUD.Clear()
+                        adpAUD.Fill(dsAUD, FG04A.cbi)
 
-                        gj = New OleDb.OleDbDataAdapter(FG04A.cbk, gl)
-                        fu.Clear()
-                        gj.Fill(fu, FG04A.cbm)
+                        adpMXN = New OleDb.OleDbDataAdapter(FG04A.cbk, cnMain)
+                        dsMXN.Clear()
+                        adpMXN.Fill(dsMXN, FG04A.cbm)
 
-                        gi = New OleDb.OleDbDataAdapter(FG04A.cbo, gl)
-                        ft.Clear()
-                        gi.Fill(ft, FG04A.B21AA)
+                        adpJPY = New OleDb.OleDbDataAdapter(FG04A.cbo, cnMain)
+                        dsJPY.Clear()
+                        adpJPY.Fill(dsJPY, FG04A.B21AA)
 
-                        gk = New OleDb.OleDbDataAdapter(FG04A.C21AA, gl)
-                        fv.Clear()
-                        gk.Fill(fv, FG04A.cbq)
+                        adpUSD = New OleDb.OleDbDataAdapter(FG04A.C21AA, cnMain)
+                        dsUSD.Clear()
+                        adpUSD.Fill(dsUSD, FG04A.cbq)
 
                         ExchangeRate()
                     End If
@@ -519,12 +519,12 @@ cont1:
                 Else
                     Dim ComandTbla As New OleDb.OleDbCommand
 
-                    gl.Close()
+                    cnMain.Close()
 
                     Dim AddTable1z As New ADODB.Connection
 
                     AddTable1z.ConnectionString = _
-                        FG04A.cbs + fm + FG04A.cbu + gm + ";"
+                        FG04A.cbs + dataBasePath + FG04A.cbu + dbPassword + ";"
 
                     AddTable1z.Open("", "", "", -1)
 
@@ -540,7 +540,7 @@ cont1:
                     Table4xz.Columns.Append(FG04A.cby, ADOX.DataTypeEnum.adVarWChar)
 
                     catx2sz.Tables.Append(Table4xz)
-                    gl.Open()
+                    cnMain.Open()
 
                     Keyxz = Nothing
                     Table4xz = Nothing
@@ -548,22 +548,22 @@ cont1:
                     AddTable1z.Close()
                     AddTable1z = Nothing
 
-                    fz = New OleDb.OleDbDataAdapter(FG04A.cca, gl)
-                    fy.Clear()
-                    fz.Fill(fy, FG04A.ccc)
+                    ExchAdapter = New OleDb.OleDbDataAdapter(FG04A.cca, cnMain)
+                    ExchangeDB.Clear()
+                    ExchAdapter.Fill(ExchangeDB, FG04A.ccc)
 
                     Dim FieldRowz As DataRow
-                    FieldRowz = fy.Tables(FG04A.cce).NewRow
+                    FieldRowz = ExchangeDB.Tables(FG04A.cce).NewRow
                     FieldRowz.Item(FG04A.ccg) = FG04A.cci
 
-                    fy.Tables(FG04A.B31AA).Rows.Add(FieldRowz)
+                    ExchangeDB.Tables(FG04A.B31AA).Rows.Add(FieldRowz)
                     ComandTbla.CommandText = FG04A.C31AA
 
-                    ComandTbla.Connection = gl
-                    fz.InsertCommand = ComandTbla
-                    fz.Update(fy, FG04A.cck)
-                    fy.Clear()
-                    fz.Fill(fy, FG04A.ccm)
+                    ComandTbla.Connection = cnMain
+                    ExchAdapter.InsertCommand = ComandTbla
+                    ExchAdapter.Update(ExchangeDB, FG04A.cck)
+                    ExchangeDB.Clear()
+                    ExchAdapter.Fill(ExchangeDB, FG04A.ccm)
 
                 End If
 
@@ -601,40 +601,40 @@ cont1:
         End Try
     End Sub
 
-    Private ez As String
+    Private UserFolder As String
     Private fl As String
-    Public fm As String
-    Public fn As DataTable
-    Private fp As New DataSet
-    Public fq As New DataSet
-    Public fr As New DataSet
-    Public C70AA As New DataSet
-    Public fs As New DataSet
-    Public ft As New DataSet
-    Public fu As New DataSet
-    Public fv As New DataSet
-    Public fw As New DataSet
-    Public fx As OleDb.OleDbDataAdapter
-    Public fy As New DataSet
-    Public fz As OleDb.OleDbDataAdapter
-    Public ga As New DataSet
-    Public gb As OleDb.OleDbDataAdapter
-    Private ge As OleDb.OleDbDataAdapter
-    Public gf As OleDb.OleDbDataAdapter
-    Public gg As OleDb.OleDbDataAdapter
-    Public B70AA As OleDb.OleDbDataAdapter
-    Public gh As OleDb.OleDbDataAdapter
-    Public gi As OleDb.OleDbDataAdapter
-    Public gj As OleDb.OleDbDataAdapter
-    Public gk As OleDb.OleDbDataAdapter
+    Public dataBasePath As String
+    Public dtTables As DataTable
+    Private dsCurrency As New DataSet
+    Public dsEUR As New DataSet
+    Public dsGBP As New DataSet
+    Public dsCAD As New DataSet
+    Public dsAUD As New DataSet
+    Public dsJPY As New DataSet
+    Public dsMXN As New DataSet
+    Public dsUSD As New DataSet
+    Public AutoUpdateDB As New DataSet
+    Public AutoUpdateAdapter As OleDb.OleDbDataAdapter
+    Public ExchangeDB As New DataSet
+    Public ExchAdapter As OleDb.OleDbDataAdapter
+    Public StockDB As New DataSet
+    Public StockAdapter As OleDb.OleDbDataAdapter
+    Private adpCurrency As OleDb.OleDbDataAdapter
+    Public adpEUR As OleDb.OleDbDataAdapter
+    Public adpGBP As OleDb.OleDbDataAdapter
+    Public adpCAD As OleDb.OleDbDataAdapter
+    Public adpAUD As OleDb.OleDbDataAdapter
+    Public adpJPY As OleDb.OleDbDataAdapter
+    Public adpMXN As OleDb.OleDbDataAdapter
+    Public adpUSD As OleDb.OleDbDataAdapter
     ''' <summary>
-    ''' gl and the DataSets are used in Load without being created there, so they must exist before
+    ''' cnMain and the DataSets are used in Load without being created there, so they must exist before
     ''' Load runs.
     ''' </summary>
-    Public gl As New OleDb.OleDbConnection
-    Public gm As String
+    Public cnMain As New OleDb.OleDbConnection
+    Public dbPassword As String
     Private gn As String
-    Public gp As String
+    Public DefaultCurrency As String
     ''' <summary>
     ''' Load writes indexes 0 to 6 of these arrays.
     ''' </summary>
@@ -645,17 +645,17 @@ cont1:
     Public B2AAA(7) As Double
     Public gv(7) As Double
     Public gw(7) As Double
-    Public gy(7) As Double
-    Private gz As Integer
+    Public xchangerates(7) As Double
+    Private openFailed As Integer
     Private C61A0 As Integer
-    Private hc As Boolean
-    Private hd As Boolean
-    Public hf As Boolean
-    Public hg As Integer
+    Private HasCurrencySetting As Boolean
+    Private HasRateTables As Boolean
+    Public HasStocks As Boolean
+    Public TotalTables As Integer
     Private hn As Boolean
-    Private ho As Boolean
-    Private hq As Boolean
-    Private hr As Boolean
+    Private HasAutoUpdateSetting As Boolean
+    Private HasExchangeSetting As Boolean
+    Private HasStockSetting As Boolean
     Private C91A0 As Boolean
 
     Private Sub Exit_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fth.Click, B8AAA.Click

@@ -10,13 +10,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DBGTables()
         ' Form1's own members under the names this routine uses (as ImportCurrency has them).
-        Dim cnAccess As OleDbConnection = gl, AccessFile As String = fm, AccessPassword As String = gm
-        Dim chNewDB As Boolean = Yes_No, valMySql As Boolean = hd, strBzrat As String = gp
+        Dim cnAccess As OleDbConnection = cnMain, AccessFile As String = dataBasePath, AccessPassword As String = dbPassword
+        Dim chNewDB As Boolean = Yes_No, valMySql As Boolean = HasRateTables, strBzrat As String = DefaultCurrency
         ' fCN: the rates EnterManual took; then EUR, GBP, CAD, AUD, JPY, MXN and USD based rates.
-        Dim fCN() As Double = gy, FloatCn() As Double = gs, FloatCn6() As Double = gt, B7AAA() As Double = gu, B8AAA() As Double = gv, B9AAA() As Double = gw, B10AAA() As Double = gr
-        Dim gBindRate As DataSet = fq, gDesignById As DataSet = fr, gDDesignByPs As DataSet = C70AA, gDesignByPd As DataSet = fs, gBuildById As DataSet = ft, gBuildByPs As DataSet = fu, gBuildByPd As DataSet = fv
+        Dim fCN() As Double = xchangerates, FloatCn() As Double = gs, FloatCn6() As Double = gt, B7AAA() As Double = gu, B8AAA() As Double = gv, B9AAA() As Double = gw, B10AAA() As Double = gr
+        Dim gBindRate As DataSet = dsEUR, gDesignById As DataSet = dsGBP, gDDesignByPs As DataSet = dsCAD, gDesignByPd As DataSet = dsAUD, gBuildById As DataSet = dsJPY, gBuildByPs As DataSet = dsMXN, gBuildByPd As DataSet = dsUSD
         Dim txtOhRate As ToolStripStatusLabel = fuj, txtCnRate As ToolStripStatusLabel = ful, txtDeRate As ToolStripStatusLabel = fun, txtPsRate As ToolStripStatusLabel = fup, txtPeRate As ToolStripStatusLabel = fur, txtPdRate As ToolStripStatusLabel = fut, txtCmRate As ToolStripStatusLabel = fuv
-        ' Each adapter, once made, is kept as Form1's gf, gg, B70AA, gh, gi, gj, gk.
+        ' Each adapter, once made, is kept as Form1's adpEUR, adpGBP, adpCAD, adpAUD, adpJPY, adpMXN, adpUSD.
         Dim AdaptergvBindRate, AdapterDesignByid, AdapterDesignByPs, AdapterDesignByPd, AdapterBuildById, AdapterBuildByPs, AdapterBuildByPd As OleDbDataAdapter
 
         Try
@@ -218,7 +218,7 @@ Partial Public Class Form1
                 MyDB = Nothing
                 ' command add
                 AdaptergvBindRate = New OleDbDataAdapter(sgvBindRate, cnAccess)
-                gf = AdaptergvBindRate
+                adpEUR = AdaptergvBindRate
                 gBindRate.Clear()
                 AdaptergvBindRate.Fill(gBindRate, DesignRateTable)
                 Dim GLcommand As New OleDbCommand
@@ -264,7 +264,7 @@ Partial Public Class Form1
                 ' Existing file: reuse today's stored rates if a row for today is already there.
                 ' Otherwise store fCN as today's rates.
                 AdaptergvBindRate = New OleDbDataAdapter(sgvBdRtN, cnAccess)
-                gf = AdaptergvBindRate
+                adpEUR = AdaptergvBindRate
                 gBindRate.Clear()
                 AdaptergvBindRate.Fill(gBindRate, DesignRateTable)
                 Dim DateRecord As String = ""
@@ -356,7 +356,7 @@ Partial Public Class Form1
 
             ' command add
             AdapterDesignByid = New OleDbDataAdapter(sgvDesignById, cnAccess)
-            gg = AdapterDesignByid
+            adpGBP = AdapterDesignByid
             ' Every derived table follows the same once-a-day rule. Fill it, then insert today's
             ' row only if no row for today already exists.
             gDesignById.Clear()
@@ -431,7 +431,7 @@ Partial Public Class Form1
 
             ' Same once-a-day insert as above, this time with the B2AAA values.
             AdapterDesignByPs = New OleDbDataAdapter(sgvDesignByPs, cnAccess)
-            B70AA = AdapterDesignByPs
+            adpCAD = AdapterDesignByPs
             gDDesignByPs.Clear()
             AdapterDesignByPs.Fill(gDDesignByPs, DesignByPs)
 
@@ -500,7 +500,7 @@ Partial Public Class Form1
 
             ' Same once-a-day insert, this time with the B7AAA values.
             AdapterDesignByPd = New OleDbDataAdapter(sgvDesignByPd, cnAccess)
-            gh = AdapterDesignByPd
+            adpAUD = AdapterDesignByPd
             gDesignByPd.Clear()
             AdapterDesignByPd.Fill(gDesignByPd, DesignByPd)
             If gDesignByPd.Tables(DesignByPd).Rows.Count = 1 Then
@@ -566,7 +566,7 @@ Partial Public Class Form1
             B8AAA(6) = (FloatCn(6) / FloatCn(4)).ToString(fne1)
             ' Same once-a-day insert, this time with the B8AAA values.
             AdapterBuildById = New OleDbDataAdapter(sgvBuildById, cnAccess)
-            gi = AdapterBuildById
+            adpJPY = AdapterBuildById
             gBuildById.Clear()
             AdapterBuildById.Fill(gBuildById, BuildById)
 
@@ -632,7 +632,7 @@ Partial Public Class Form1
             B9AAA(6) = (FloatCn(6) / FloatCn(5)).ToString(fne1)
             ' Same once-a-day insert, this time with the B9AAA values.
             AdapterBuildByPs = New OleDbDataAdapter(sgvBuildByPs, cnAccess)
-            gj = AdapterBuildByPs
+            adpMXN = AdapterBuildByPs
             gBuildByPs.Clear()
             AdapterBuildByPs.Fill(gBuildByPs, BuildByPs)
 
@@ -702,7 +702,7 @@ Partial Public Class Form1
             B10AAA(6) = 1
             ' Same once-a-day insert, this time with the B10AAA values.
             AdapterBuildByPd = New OleDbDataAdapter(sgvBuildByPd, cnAccess)
-            gk = AdapterBuildByPd
+            adpUSD = AdapterBuildByPd
             gBuildByPd.Clear()
             AdapterBuildByPd.Fill(gBuildByPd, BuildByPd)
             If gBuildByPd.Tables(BuildByPd).Rows.Count = 1 Then

@@ -10,9 +10,9 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Public fo As New DataSet
-    Public gc As String
-    Public gd As OleDbDataAdapter
+    Public CurrentData As New DataSet
+    Public CurrentTable As String
+    Public CurrentAdapter As OleDbDataAdapter
 
 
 
@@ -166,7 +166,7 @@ Partial Public Class Form1
                         client.DownloadFile(FG04A.fkm, Application.StartupPath & FG04A.B77AA)
                     End If
                     frv.Text = FG04A.C77AA
-                    If ho = True Then
+                    If HasAutoUpdateSetting = True Then
                         'silent mode
                         hp = True 'keeps the program open long enough to finish the silent run
                     Else
@@ -174,7 +174,7 @@ Partial Public Class Form1
                         Application.ExitThread()
                     End If
                 End If
-            ElseIf ho = True Then
+            ElseIf HasAutoUpdateSetting = True Then
                 'nothing should show up
 
             Else
@@ -205,15 +205,15 @@ Partial Public Class Form1
         index = 0
 
         Try
-            If gc <> "" Or gc <> Nothing Then
+            If CurrentTable <> "" Or CurrentTable <> Nothing Then
 
                 If fue.SelectedIndex <> -1 Then
                     'fill the dataset again so the user sees the current values
-                    fo.Clear()
-                    gd.Fill(fo, gc)
+                    CurrentData.Clear()
+                    CurrentAdapter.Fill(CurrentData, CurrentTable)
                     index = fue.SelectedIndex
 
-                    cmd = New OleDbCommand(FG04A.flc & gc & FG04A.fle & fwf.SelectedItem.ToString & FG04A.flg & CInt(fue.SelectedItem) & "", gl)
+                    cmd = New OleDbCommand(FG04A.flc & CurrentTable & FG04A.fle & fwf.SelectedItem.ToString & FG04A.flg & CInt(fue.SelectedItem) & "", cnMain)
                     rowsAffected = cmd.ExecuteNonQuery()
                     frv.Text = FG04A.B87AA & CStr(rowsAffected)
                     fwt.Items.Item(index) = "X"
@@ -260,15 +260,15 @@ Partial Public Class Form1
         index = 0
 
         Try
-            If gc <> "" Or gc <> Nothing Then
+            If CurrentTable <> "" Or CurrentTable <> Nothing Then
 
                 If fue.SelectedIndex <> -1 Then
                     'fill the dataset again so the user sees the current values
-                    fo.Clear()
-                    gd.Fill(fo, gc)
+                    CurrentData.Clear()
+                    CurrentAdapter.Fill(CurrentData, CurrentTable)
                     index = fue.SelectedIndex
 
-                    cmd = New OleDbCommand(FG04A.flo & gc & FG04A.flq & fwf.Items.Item(index).ToString & FG04A.fls & CInt(fue.SelectedItem) & "", gl)
+                    cmd = New OleDbCommand(FG04A.flo & CurrentTable & FG04A.flq & fwf.Items.Item(index).ToString & FG04A.fls & CInt(fue.SelectedItem) & "", cnMain)
                     rowsAffected = cmd.ExecuteNonQuery()
                     frv.Text = FG04A.flu & CStr(rowsAffected)
                     fwt.Items.Item(index) = " "

@@ -39,17 +39,17 @@ Partial Public Class Form1
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Any failure skips the remaining steps, so the files may stay visible.
         Try
-            ' Runs before the file calls because relative paths in fm resolve against the
+            ' Runs before the file calls because relative paths in dataBasePath resolve against the
             ' current directory.
-            If Directory.GetCurrentDirectory() <> ez Then
-                Directory.SetCurrentDirectory(ez)
+            If Directory.GetCurrentDirectory() <> UserFolder Then
+                Directory.SetCurrentDirectory(UserFolder)
             End If
             ' If the connection was never created, this throws and the files are not hidden.
-            gl.Close()
+            cnMain.Close()
             ' SetAttributes replaces the whole attribute set, so flags such as ReadOnly or Archive
             ' are cleared and only Hidden remains.
-            File.SetAttributes(fm, FileAttributes.Hidden)
-            File.SetAttributes(ez, FileAttributes.Hidden)
+            File.SetAttributes(dataBasePath, FileAttributes.Hidden)
+            File.SetAttributes(UserFolder, FileAttributes.Hidden)
         Catch ex As Exception
 
         End Try

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' True only while the print dialog is open.
     ''' </summary>
-    Public he As Boolean
+    Public PrintReport As Boolean
 
     Private Sub SearchBySelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles fsb.Click
         Me.frv.BackColor = Color.White
@@ -22,7 +22,7 @@ Partial Public Class Form1
 
             ' For a String, "= Nothing" is also True for "", so an empty or unset table name
             ' returns here and leaves the status text unchanged.
-            If gc = Nothing Then Return
+            If CurrentTable = Nothing Then Return
 
             Dim searchText As String = CStr(Me.C40AA.SelectedItem)
             ' With nothing chosen there is nothing to search for, and the lists stay as they are.
@@ -39,8 +39,8 @@ Partial Public Class Form1
             Me.fwt.Items.Clear()
 
             ' The upper bound is evaluated once, before the first pass.
-            For C61A0 = 0 To (Me.fo.Tables(Me.gc).Rows.Count - 1)
-                Select Case gp
+            For C61A0 = 0 To (Me.CurrentData.Tables(Me.CurrentTable).Rows.Count - 1)
+                Select Case DefaultCurrency
                     Case FG04A.B54AA : amountColumn = 3 : currencySymbol = FG04A.C54AA
                     Case FG04A.dtm : amountColumn = 4 : currencySymbol = FG04A.dto
                     Case FG04A.dtq : amountColumn = 5 : currencySymbol = "$"
@@ -53,31 +53,31 @@ Partial Public Class Form1
 
                 ' The search runs against this whole composed line, separators and currency
                 ' symbol included, so searching "$" matches every row shown in dollars.
-                rowText = Me.fo.Tables(gc).Rows(C61A0).Item(0) & FG04A.duc & Me.fo.Tables(gc).Rows(C61A0).Item(1) & FG04A.due _
-                & Me.fo.Tables(gc).Rows(C61A0).Item(2) & FG04A.B64AA & currencySymbol & Me.fo.Tables(gc).Rows(C61A0).Item(amountColumn)
+                rowText = Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0) & FG04A.duc & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1) & FG04A.due _
+                & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(2) & FG04A.B64AA & currencySymbol & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(amountColumn)
 
                 ' Lowering both sides makes the match case-insensitive.
                 If rowText.ToLower.Contains(searchText.ToLower) Then
 
-                    Me.fue.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(0))
-                    Me.fwh.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(1))
+                    Me.fue.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0))
+                    Me.fwh.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1))
                     With Me
                         ' Remove needs at least 10 characters from the last "_". For a
                         ' 25-character text with the last "_" at index 15, it keeps the first
                         ' 15. At 20 characters it throws, and the lists stay partly filled.
-                        If .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Contains(FG04A.C64AA) Then
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Remove( _
-                                           .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
+                        If .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Contains(FG04A.C64AA) Then
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Remove( _
+                                           .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
                             ' " " in the else branch keeps fwt aligned with the other lists.
                             .fwt.Items.Add("X")
                         Else
                             .fwt.Items.Add(" ")
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2)
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2)
                         End If
                         .fwf.Items.Add(descriptionText)
 
                     End With
-                    Me.fwi.Items.Add(currencySymbol & Me.fo.Tables(Me.gc).Rows(C61A0).Item(amountColumn))
+                    Me.fwi.Items.Add(currencySymbol & Me.CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(amountColumn))
                     ' One 0 per match keeps fwc aligned.
                     Me.fwc.Items.Add(0)
 
@@ -118,7 +118,7 @@ Partial Public Class Form1
 
         Try
 
-            If gc = Nothing Then Return
+            If CurrentTable = Nothing Then Return
 
             Dim searchText As String = Me.fsc.Text
 
@@ -129,8 +129,8 @@ Partial Public Class Form1
             Me.fwi.Items.Clear()
             Me.fwt.Items.Clear()
 
-            For C61A0 = 0 To (Me.fo.Tables(Me.gc).Rows.Count - 1)
-                Select Case gp
+            For C61A0 = 0 To (Me.CurrentData.Tables(Me.CurrentTable).Rows.Count - 1)
+                Select Case DefaultCurrency
                     Case FG04A.duk : amountColumn = 3 : currencySymbol = FG04A.dum
                     Case FG04A.duo : amountColumn = 4 : currencySymbol = FG04A.duq
                     Case FG04A.dus : amountColumn = 5 : currencySymbol = "$"
@@ -141,26 +141,26 @@ Partial Public Class Form1
                     Case Else : amountColumn = 9 : currencySymbol = "$"
                 End Select
 
-                rowText = Me.fo.Tables(gc).Rows(C61A0).Item(0) & FG04A.dva & Me.fo.Tables(gc).Rows(C61A0).Item(1) & FG04A.dvc _
-                & Me.fo.Tables(gc).Rows(C61A0).Item(2) & FG04A.dve & currencySymbol & Me.fo.Tables(gc).Rows(C61A0).Item(amountColumn)
+                rowText = Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0) & FG04A.dva & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1) & FG04A.dvc _
+                & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(2) & FG04A.dve & currencySymbol & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(amountColumn)
 
                 If rowText.ToLower.Contains(searchText.ToLower) Then
 
-                    Me.fue.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(0))
-                    Me.fwh.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(1))
+                    Me.fue.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0))
+                    Me.fwh.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1))
                     With Me
-                        If .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Contains(FG04A.dvg) Then
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Remove( _
-                                           .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
+                        If .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Contains(FG04A.dvg) Then
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Remove( _
+                                           .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
                             .fwt.Items.Add("X")
                         Else
                             .fwt.Items.Add(" ")
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2)
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2)
                         End If
                         .fwf.Items.Add(descriptionText)
 
                     End With
-                    Me.fwi.Items.Add(currencySymbol & Me.fo.Tables(Me.gc).Rows(C61A0).Item(amountColumn))
+                    Me.fwi.Items.Add(currencySymbol & Me.CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(amountColumn))
                     Me.fwc.Items.Add(0)
 
                 End If
@@ -194,7 +194,7 @@ Partial Public Class Form1
 
         Try
 
-            If gc = Nothing Then Return
+            If CurrentTable = Nothing Then Return
 
             Dim descriptionText As String = ""
             Dim amountColumn As Integer = 9
@@ -210,8 +210,8 @@ Partial Public Class Form1
             Me.fwi.Items.Clear()
             Me.fwt.Items.Clear()
 
-            For C61A0 = 0 To (Me.fo.Tables(Me.gc).Rows.Count - 1)
-                Select Case gp
+            For C61A0 = 0 To (Me.CurrentData.Tables(Me.CurrentTable).Rows.Count - 1)
+                Select Case DefaultCurrency
                     Case FG04A.dvm : amountColumn = 3 : currencySymbol = FG04A.dvo
                     Case FG04A.dvq : amountColumn = 4 : currencySymbol = FG04A.dvs
                     Case FG04A.B84AA : amountColumn = 5 : currencySymbol = "$"
@@ -222,28 +222,28 @@ Partial Public Class Form1
                     Case Else : amountColumn = 9 : currencySymbol = "$"
                 End Select
 
-                rowText = Me.fo.Tables(gc).Rows(C61A0).Item(0) & FG04A.dwc & Me.fo.Tables(gc).Rows(C61A0).Item(1) & FG04A.dwe _
-                & Me.fo.Tables(gc).Rows(C61A0).Item(2) & FG04A.dwg & currencySymbol & Me.fo.Tables(gc).Rows(C61A0).Item(amountColumn)
+                rowText = Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0) & FG04A.dwc & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1) & FG04A.dwe _
+                & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(2) & FG04A.dwg & currencySymbol & Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(amountColumn)
 
                 ' A value of 12 matches any row whose composed text contains "12", such as id
                 ' 12 or an amount of 112.50.
                 If rowText.ToLower.Contains(searchValue) Then
 
-                    Me.fue.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(0))
-                    Me.fwh.Items.Add(Me.fo.Tables(gc).Rows(C61A0).Item(1))
+                    Me.fue.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0))
+                    Me.fwh.Items.Add(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(1))
                     With Me
-                        If .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Contains(FG04A.dwi) Then
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.Remove( _
-                                           .fo.Tables(Me.gc).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
+                        If .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Contains(FG04A.dwi) Then
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.Remove( _
+                                           .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2).ToString.LastIndexOf("_"), 10)
                             .fwt.Items.Add("X")
                         Else
                             .fwt.Items.Add(" ")
-                            descriptionText = .fo.Tables(Me.gc).Rows(C61A0).Item(2)
+                            descriptionText = .CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(2)
                         End If
                         .fwf.Items.Add(descriptionText)
 
                     End With
-                    Me.fwi.Items.Add(currencySymbol & Me.fo.Tables(Me.gc).Rows(C61A0).Item(amountColumn))
+                    Me.fwi.Items.Add(currencySymbol & Me.CurrentData.Tables(Me.CurrentTable).Rows(C61A0).Item(amountColumn))
                     Me.fwc.Items.Add(0)
 
                 End If
@@ -282,7 +282,7 @@ Partial Public Class Form1
 
         Try
 
-            If gc = Nothing Then Return
+            If CurrentTable = Nothing Then Return
 
             Dim message As String = FG04A.dwm
             Dim title As String = FG04A.B94AA
@@ -302,29 +302,29 @@ Partial Public Class Form1
                 Me.fwf.Items.Clear()
                 Me.fwi.Items.Clear()
 
-                For C61A0 = 0 To (Me.fo.Tables(Me.gc).Rows.Count - 1)
+                For C61A0 = 0 To (Me.CurrentData.Tables(Me.CurrentTable).Rows.Count - 1)
 
-                    If Me.fo.Tables(gc).Rows(C61A0).Item(0).ToString = selectedId Then
+                    If Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0).ToString = selectedId Then
 
                         deleted = True
                         'deletes the row from the table within the dataset and the database if the row is selected only
 
-                        entryId = CInt(Me.fo.Tables(gc).Rows(C61A0).Item(0))
+                        entryId = CInt(Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Item(0))
                         ' Delete only marks the row; the Update below sends it to the
                         ' database.
-                        Me.fo.Tables(gc).Rows(C61A0).Delete()
+                        Me.CurrentData.Tables(CurrentTable).Rows(C61A0).Delete()
 
                         Dim deleteCommand As New OleDbCommand
                         ' OleDb fills "?" placeholders by position, so "@id" is only a label
                         ' for the single value.
-                        deleteCommand.CommandText = FG04A.dxi & gc & FG04A.dxk & "?)"
+                        deleteCommand.CommandText = FG04A.dxi & CurrentTable & FG04A.dxk & "?)"
                         deleteCommand.Parameters.AddWithValue("@id", entryId)
-                        deleteCommand.Connection = Me.gl
-                        Me.gd.DeleteCommand = deleteCommand
+                        deleteCommand.Connection = Me.cnMain
+                        Me.CurrentAdapter.DeleteCommand = deleteCommand
                         ' Update sends every pending change in this table, not only this row.
                         ' It also removes the row from the table, so the loop ends here: the
                         ' ids are unique, and the fixed bound would now pass the last row.
-                        Me.gd.Update(Me.fo, Me.fo.Tables(gc).TableName)
+                        Me.CurrentAdapter.Update(Me.CurrentData, Me.CurrentData.Tables(CurrentTable).TableName)
                         Exit For
 
                     End If
@@ -373,19 +373,19 @@ Partial Public Class Form1
         Me.frv.BackColor = Color.White
         ' Both checks are the same for a String in Visual Basic: empty or unset blocks
         ' printing.
-        If Me.gc = "" Or Me.gc = Nothing Then
+        If Me.CurrentTable = "" Or Me.CurrentTable = Nothing Then
             Me.frv.BackColor = Color.LightYellow
             Me.frv.Text = FG04A.dya
         Else
 
             Try
-                ' ShowDialog blocks until the print form closes, so he stays True for exactly
+                ' ShowDialog blocks until the print form closes, so PrintReport stays True for exactly
                 ' that time.
-                he = True
+                PrintReport = True
                 Using printForm As New PrintCheckbook
                 printForm.ShowDialog()
                 End Using
-                he = False
+                PrintReport = False
 
             Catch ex As Exception
                 Me.frv.BackColor = Color.LightYellow
@@ -400,25 +400,25 @@ Partial Public Class Form1
         Try
 
             ' Val returns 0 when the value has no leading number.
-            Dim amount As Double = Val(Me.fto.Value)
+            Dim amount As Double = Val(Me.AmountToConvert.Value)
             ' Each case multiplies by the same rate box the searches use, e.g. 50 * 1.2 = 60,
             ' formatted with that currency's format string. A selection matching no case
-            ' leaves ftr unchanged.
+            ' leaves ConvertedAmount unchanged.
             Select Case Me.ftn.Text
                 Case FG04A.CC4AA
-                    Me.ftr.Text = (amount * CDbl(Me.fuj.Text)).ToString(FG04A.dyc)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fuj.Text)).ToString(FG04A.dyc)
                 Case FG04A.dye
-                    Me.ftr.Text = (amount * CDbl(Me.ful.Text)).ToString(FG04A.dyg)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.ful.Text)).ToString(FG04A.dyg)
                 Case FG04A.dyi
-                    Me.ftr.Text = (amount * CDbl(Me.fun.Text)).ToString(FG04A.dyk)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fun.Text)).ToString(FG04A.dyk)
                 Case FG04A.dym
-                    Me.ftr.Text = (amount * CDbl(Me.fup.Text)).ToString(FG04A.dyo)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fup.Text)).ToString(FG04A.dyo)
                 Case FG04A.dyq
-                    Me.ftr.Text = (amount * CDbl(Me.fur.Text)).ToString(FG04A.dys)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fur.Text)).ToString(FG04A.dys)
                 Case FG04A.dyu
-                    Me.ftr.Text = (amount * CDbl(Me.fut.Text)).ToString(FG04A.BD4AA)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fut.Text)).ToString(FG04A.BD4AA)
                 Case FG04A.CD4AA
-                    Me.ftr.Text = (amount * CDbl(Me.fuv.Text)).ToString(FG04A.dyw)
+                    Me.ConvertedAmount.Text = (amount * CDbl(Me.fuv.Text)).ToString(FG04A.dyw)
                 Case Else
                     Me.frv.BackColor = Color.LightYellow
                     Me.frv.Text = FG04A.dyy

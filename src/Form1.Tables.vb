@@ -5,7 +5,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region " Variables "
-    Private fi As String
+    Private duePattern As String
 #End Region
 
     ''' <summary>
@@ -13,8 +13,8 @@ Partial Public Class Form1
     ''' green, and any other gives 0 in black. The colour is set here as well as in the ValueChanged
     ''' handler, so it still updates when the value already matches.
     ''' </summary>
-    Private Sub CategoryBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles C2AAA.SelectedIndexChanged
-        Select Case C2AAA.Text
+    Private Sub CategoryBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryBox.SelectedIndexChanged
+        Select Case CategoryBox.Text
             Case FG04A.dzc
                 frt.ForeColor = Color.Red
                 frt.Value = -1
@@ -104,12 +104,12 @@ Partial Public Class Form1
             If e.Index > -1 Then
                 Dim lastMatch As Match 'The last match of the pattern in the item text
                 Dim itemBrush As Brush
-                ' The loop only leaves lastMatch holding the last match of pattern fi in the item
+                ' The loop only leaves lastMatch holding the last match of duePattern in the item
                 ' text.
-                For Each lastMatch In System.Text.RegularExpressions.Regex.Matches(fwi.Items(e.Index), fi)
+                For Each lastMatch In System.Text.RegularExpressions.Regex.Matches(fwi.Items(e.Index), duePattern)
                 Next
                 ' This check guarantees lastMatch is set before its group is read.
-                If System.Text.RegularExpressions.Regex.IsMatch(fwi.Items(e.Index), fi) = True Then
+                If System.Text.RegularExpressions.Regex.IsMatch(fwi.Items(e.Index), duePattern) = True Then
                     Dim totalGroup As Group = lastMatch.Groups(FG04A.eac) 'The group holding the due total
                     ' The group text is converted to a number for this comparison. Text that does
                     ' not convert ends in the Catch below and is shown in the status bar.
@@ -168,18 +168,18 @@ Partial Public Class Form1
 
     Private Sub OpenTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvc.Click
         Try
-            ' Database work runs with ez as the current directory.
-            If Directory.GetCurrentDirectory() <> ez Then
-                Directory.SetCurrentDirectory(ez)
+            ' Database work runs with UserFolder as the current directory.
+            If Directory.GetCurrentDirectory() <> UserFolder Then
+                Directory.SetCurrentDirectory(UserFolder)
             End If
 
-            gc = fve.SelectedItem
-            ' The selection is cleared once the name has been taken into gc.
+            CurrentTable = fve.SelectedItem
+            ' The selection is cleared once the name has been taken into CurrentTable.
             fve.ClearSelected()
 
-            gd = New OleDb.OleDbDataAdapter(FG04A.eag & gc & "", gl)
+            CurrentAdapter = New OleDb.OleDbDataAdapter(FG04A.eag & CurrentTable & "", cnMain)
 
-            fsm.Text = gc
+            fsm.Text = CurrentTable
 
             fvd.Clear()
 
@@ -195,21 +195,21 @@ Partial Public Class Form1
 
     Private Sub CreateTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvb.Click
         Try
-            If Directory.GetCurrentDirectory() <> ez Then
-                Directory.SetCurrentDirectory(ez)
+            If Directory.GetCurrentDirectory() <> UserFolder Then
+                Directory.SetCurrentDirectory(UserFolder)
             End If
             Dim tableName As String
             If fvd.Text <> "" Or fvd.Text <> Nothing Then
                 ' The new table's name is the typed text plus the FG04A.eak suffix. That full name
-                ' is what the list and gc hold.
+                ' is what the list and CurrentTable hold.
                 tableName = fvd.Text & FG04A.eak
                 fvd.Clear()
                 ' The OleDb connection stays closed while a separate ADODB connection builds the
                 ' table, and is reopened further down (or as soon as the table append fails).
-                gl.Close() 'Database Connections
+                cnMain.Close() 'Database Connections
                 Dim connection As ADODB.Connection
                 connection = New ADODB.Connection
-                connection.ConnectionString = FG04A.eam & fm & FG04A.eao & gm & ";"
+                connection.ConnectionString = FG04A.eam & dataBasePath & FG04A.eao & dbPassword & ";"
                 connection.Open()
                 Dim cat As ADOX.Catalog
                 Dim tbl As ADOX.Table
@@ -242,9 +242,9 @@ Partial Public Class Form1
                 cat.Tables.Append(tbl)
                 Catch
                     ' A failed append (a table of that name exists) closes the ADODB connection
-                    ' and reopens gl before the message below.
+                    ' and reopens cnMain before the message below.
                     connection.Close()
-                    gl.Open()
+                    cnMain.Open()
                     Throw
                 End Try
 
@@ -252,10 +252,10 @@ Partial Public Class Form1
                 ' list.
                 fve.Items.Add(tableName)
                 fve.ClearSelected()
-                gc = tableName
-                gl.Open() 'Needs to be open when Data Adapters are formed or Table needs to 'Exist'
-                gd = New OleDb.OleDbDataAdapter(FG04A.ebk & gc & "", gl) 'New Command
-                fsm.Text = gc
+                CurrentTable = tableName
+                cnMain.Open() 'Needs to be open when Data Adapters are formed or Table needs to 'Exist'
+                CurrentAdapter = New OleDb.OleDbDataAdapter(FG04A.ebk & CurrentTable & "", cnMain) 'New Command
+                fsm.Text = CurrentTable
                 'Misc
                 k = Nothing
                 tbl = Nothing
@@ -301,13 +301,13 @@ Partial Public Class Form1
 
     Private Sub ShowInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvp.Click
         ' The info window opens with the startup folder as the current directory. Afterwards the
-        ' directory is always set back to ez.
+        ' directory is always set back to UserFolder.
         If Directory.GetCurrentDirectory() <> Application.StartupPath Then
             Directory.SetCurrentDirectory(Application.StartupPath)
         End If
         Dim infoForm As b = New b
         infoForm.ShowDialog()
-        Directory.SetCurrentDirectory(ez)
+        Directory.SetCurrentDirectory(UserFolder)
     End Sub
 
 

@@ -18,7 +18,7 @@ Public Class Form6
             ' picture would otherwise stay undrawn until it returns.
             Me.Update()
             Form1.ImportCurrency()
-            Select Case Form1.gp
+            Select Case Form1.DefaultCurrency
                 Case "Euro"
                     ' Indexes 0 to 6 fill the seven fields in the same order for every currency;
                     ' an array shorter than seven throws and falls to the Catch block.

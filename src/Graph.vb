@@ -8,10 +8,10 @@ Imports System.Drawing.Imaging
 Public Class Graph
     Dim CurrentMarkDesc As String = Nothing
     ''' <summary>
-    ''' This is read once when the form is constructed. Later changes to Form1.gc are not
+    ''' This is read once when the form is constructed. Later changes to Form1.CurrentTable are not
     ''' seen.
     ''' </summary>
-    Dim FormatAndPrintFile As String = Form1.gc
+    Dim FormatAndPrintFile As String = Form1.CurrentTable
 
     Dim PatternRegex As String = "\u0024?\u20AC?\u00A3?\u00A5?\s?(?<value>[+-]?\d+(\.\d+)?)\s:.*?"
     Dim PatternRegex2 As String = "(?<date>\d+?\/\d+?\/\d+?)\s(?<desc>.*?)\s\u0024?\u20AC?\u00A3?\u00A5?\s?(?<value>-\d+(\.\d+)?)\s:.*?"
@@ -111,14 +111,14 @@ Public Class Graph
             With Me
                 ' Fill adds rows to what the table already holds, so clearing first keeps a redraw
                 ' from counting rows twice.
-                Form1.fo.Clear()
-                Form1.gd.Fill(Form1.fo, Form1.gc)
+                Form1.CurrentData.Clear()
+                Form1.CurrentAdapter.Fill(Form1.CurrentData, Form1.CurrentTable)
                 'Clear listbox
                 Form1.fue.Items.Clear()
 
                 ' Columns 3 to 9 hold the amount in each currency in this order. A DefaultUnit not
                 ' listed here keeps column 9, the US Dollar one.
-                Select Case Form1.gp
+                Select Case Form1.DefaultCurrency
                     Case "Euro"
                         MoneyUnit = 3
                     Case "British Pound"
@@ -136,12 +136,12 @@ Public Class Graph
 
                 End Select
 
-                For counter = 0 To (Form1.fo.Tables(Form1.gc).Rows.Count - 1) Step 1
+                For counter = 0 To (Form1.CurrentData.Tables(Form1.CurrentTable).Rows.Count - 1) Step 1
                     ' The amount comes from the column that DefaultUnit picks and is held as a
                     ' String, and the comparison below converts it to a number. A value that
                     ' cannot be converted throws and ends the loop. ReDrawGraph still charts the
                     ' totals gathered up to that point.
-                    MarkAmount = Form1.fo.Tables(Form1.gc).Rows(counter).Item(MoneyUnit)
+                    MarkAmount = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(MoneyUnit)
 
                     ' Only negative amounts are expenses, and zero rows count nowhere. Marksum and
                     ' every category total here end up negative or zero.
@@ -150,15 +150,15 @@ Public Class Graph
 
                         ' Without this check, a name with no underscore gives LastIndexOf -1 and
                         ' Remove throws.
-                        If Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().Contains("_?!Cleared") = True Then
+                        If Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().Contains("_?!Cleared") = True Then
                             ' "_?!Cleared" is 10 characters, so removing 10 from the last
                             ' underscore strips just that mark: "Credit_Card_?!Cleared" gives
                             ' "Credit_Card". Using the last underscore keeps underscores inside
                             ' the category name. Any text after the mark stays, and the name then
                             ' falls into Case Else.
-                            MarkDesc = Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().Remove(Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().LastIndexOf("_"), 10)
+                            MarkDesc = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().Remove(Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().LastIndexOf("_"), 10)
                         Else
-                            MarkDesc = Form1.fo.Tables(Form1.gc).Rows(counter).Item(2)
+                            MarkDesc = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2)
                         End If
 
                         Select Case MarkDesc
@@ -242,12 +242,12 @@ Public Class Graph
             Dim MoneyUnit As Integer = 9
 
             With Me
-                Form1.fo.Clear()
-                Form1.gd.Fill(Form1.fo, Form1.gc)
+                Form1.CurrentData.Clear()
+                Form1.CurrentAdapter.Fill(Form1.CurrentData, Form1.CurrentTable)
                 'Clear listbox
                 Form1.fue.Items.Clear()
 
-                Select Case Form1.gp
+                Select Case Form1.DefaultCurrency
                     Case "Euro"
                         MoneyUnit = 3
                     Case "British Pound"
@@ -265,20 +265,20 @@ Public Class Graph
 
                 End Select
 
-                For counter = 0 To (Form1.fo.Tables(Form1.gc).Rows.Count - 1) Step 1
-                    MarkAmount = Form1.fo.Tables(Form1.gc).Rows(counter).Item(MoneyUnit)
+                For counter = 0 To (Form1.CurrentData.Tables(Form1.CurrentTable).Rows.Count - 1) Step 1
+                    MarkAmount = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(MoneyUnit)
 
                     ' Only positive amounts count as income. Transfer and Other appear in both
                     ' charts, and the sign decides which one a row joins.
                     If MarkAmount > 0 Then
                         TotalMoneyEarned = TotalMoneyEarned + MarkAmount
 
-                        If Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().Contains("_?!Cleared") = True Then
+                        If Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().Contains("_?!Cleared") = True Then
                             ' This strips the 10-character cleared mark the same way FindExpenses
                             ' does.
-                            MarkDesc = Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().Remove(Form1.fo.Tables(Form1.gc).Rows(counter).Item(2).ToString().LastIndexOf("_"), 10)
+                            MarkDesc = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().Remove(Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2).ToString().LastIndexOf("_"), 10)
                         Else
-                            MarkDesc = Form1.fo.Tables(Form1.gc).Rows(counter).Item(2)
+                            MarkDesc = Form1.CurrentData.Tables(Form1.CurrentTable).Rows(counter).Item(2)
                         End If
 
                         Select Case MarkDesc
@@ -584,10 +584,10 @@ Public Class Graph
     Private Sub FormShown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' For strings, "= Nothing" is also true for "", so both tests cover the same cases. With
         ' no table, the charts stay blank until the user graphs.
-        If Form1.gc = Nothing Or Form1.gc = "" Then
+        If Form1.CurrentTable = Nothing Or Form1.CurrentTable = "" Then
             Exit Sub
         Else
-            Me.lblCurrentFile.Text = Form1.gc
+            Me.lblCurrentFile.Text = Form1.CurrentTable
             ' Each box is repainted now, before drawing, so a pending paint cannot wipe the charts
             ' just drawn.
             PicGraph.Refresh()

@@ -44,18 +44,18 @@ Public Class OptionsForm
     ''' leaves the matching box blank.
     ''' </summary>
     Private Sub OptionsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        cboExchange.Text = Form1.gp
+        cboExchange.Text = Form1.DefaultCurrency
 
-        If Form1.fw.Tables("AutoUpdate").Rows.Count > 0 Then
-            ComboBox1.Text = Form1.fw.Tables("AutoUpdate").Rows(0)(0).ToString
+        If Form1.AutoUpdateDB.Tables("AutoUpdate").Rows.Count > 0 Then
+            ComboBox1.Text = Form1.AutoUpdateDB.Tables("AutoUpdate").Rows(0)(0).ToString
         End If
 
-        If Form1.fy.Tables("ExchDownload").Rows.Count > 0 Then
-            ComboBox2.Text = Form1.fy.Tables("ExchDownload").Rows(0)(0).ToString
+        If Form1.ExchangeDB.Tables("ExchDownload").Rows.Count > 0 Then
+            ComboBox2.Text = Form1.ExchangeDB.Tables("ExchDownload").Rows(0)(0).ToString
         End If
 
-        If Form1.ga.Tables("StockDownload").Rows.Count > 0 Then
-            ComboBox3.Text = Form1.ga.Tables("StockDownload").Rows(0)(0).ToString
+        If Form1.StockDB.Tables("StockDownload").Rows.Count > 0 Then
+            ComboBox3.Text = Form1.StockDB.Tables("StockDownload").Rows(0)(0).ToString
         End If
 
     End Sub
@@ -70,25 +70,25 @@ Public Class OptionsForm
 
         'Delete AutoUpdate Table
         Dim DeleteCommand As OleDbCommand = New OleDbCommand
-        If Form1.fw.Tables("AutoUpdate").Rows.Count > 0 Then
+        If Form1.AutoUpdateDB.Tables("AutoUpdate").Rows.Count > 0 Then
             Dim strAutoUpdate As String
-            strAutoUpdate = Form1.fw.Tables("AutoUpdate").Rows(0)(0).ToString
+            strAutoUpdate = Form1.AutoUpdateDB.Tables("AutoUpdate").Rows(0)(0).ToString
             ' The value is read before Delete because a row marked Deleted can no longer be read
             ' through its current version.
-            Form1.fw.Tables("AutoUpdate").Rows(0).Delete()
+            Form1.AutoUpdateDB.Tables("AutoUpdate").Rows(0).Delete()
 
             DeleteCommand.CommandText = "DELETE FROM AutoUpdate WHERE AutoUpdateRow = ?"
             DeleteCommand.Parameters.AddWithValue("AutoUpdateRow", strAutoUpdate)
-            DeleteCommand.Connection = Form1.gl
-            Form1.fx.DeleteCommand = DeleteCommand
+            DeleteCommand.Connection = Form1.cnMain
+            Form1.AutoUpdateAdapter.DeleteCommand = DeleteCommand
             ' This Update sends the delete first, so the Update below only finds the new Added row
             ' and runs just the INSERT.
-            Form1.fx.Update(Form1.fw, "AutoUpdate")
+            Form1.AutoUpdateAdapter.Update(Form1.AutoUpdateDB, "AutoUpdate")
         End If
 
-        Dim AutoUpdateRow As DataRow = Form1.fw.Tables("AutoUpdate").NewRow
+        Dim AutoUpdateRow As DataRow = Form1.AutoUpdateDB.Tables("AutoUpdate").NewRow
         AutoUpdateRow("AutoUpdateRow") = AutoUpdate
-        Form1.fw.Tables("AutoUpdate").Rows.Add(AutoUpdateRow)
+        Form1.AutoUpdateDB.Tables("AutoUpdate").Rows.Add(AutoUpdateRow)
 
 
         'INSERT INTO AutoUpdate
@@ -97,9 +97,9 @@ Public Class OptionsForm
         ' by position, so the old parameter must go.
         DeleteCommand.Parameters.Clear()
         DeleteCommand.Parameters.AddWithValue("AutoUpdateRow", AutoUpdate)
-        DeleteCommand.Connection = Form1.gl
-        Form1.fx.InsertCommand = DeleteCommand
-        Form1.fx.Update(Form1.fw, "AutoUpdate")
+        DeleteCommand.Connection = Form1.cnMain
+        Form1.AutoUpdateAdapter.InsertCommand = DeleteCommand
+        Form1.AutoUpdateAdapter.Update(Form1.AutoUpdateDB, "AutoUpdate")
 
     End Sub
 
@@ -112,30 +112,30 @@ Public Class OptionsForm
 
         'Delete ExchDownload Table
         Dim DeleteCommand As OleDbCommand = New OleDbCommand
-        If Form1.fy.Tables("ExchDownload").Rows.Count > 0 Then
+        If Form1.ExchangeDB.Tables("ExchDownload").Rows.Count > 0 Then
             Dim strExchDownload As String
-            strExchDownload = Form1.fy.Tables("ExchDownload").Rows(0)(0).ToString
-            Form1.fy.Tables("ExchDownload").Rows(0).Delete()
+            strExchDownload = Form1.ExchangeDB.Tables("ExchDownload").Rows(0)(0).ToString
+            Form1.ExchangeDB.Tables("ExchDownload").Rows(0).Delete()
 
             DeleteCommand.CommandText = "DELETE FROM ExchDownload WHERE ExchDownloadRow = ?"
             DeleteCommand.Parameters.AddWithValue("ExchDownloadRow", strExchDownload)
-            DeleteCommand.Connection = Form1.gl
-            Form1.fz.DeleteCommand = DeleteCommand
-            Form1.fz.Update(Form1.fy, "ExchDownload")
+            DeleteCommand.Connection = Form1.cnMain
+            Form1.ExchAdapter.DeleteCommand = DeleteCommand
+            Form1.ExchAdapter.Update(Form1.ExchangeDB, "ExchDownload")
         End If
 
-        Dim ExchRow As DataRow = Form1.fy.Tables("ExchDownload").NewRow
+        Dim ExchRow As DataRow = Form1.ExchangeDB.Tables("ExchDownload").NewRow
         ExchRow("ExchDownloadRow") = ExchDownload
-        Form1.fy.Tables("ExchDownload").Rows.Add(ExchRow)
+        Form1.ExchangeDB.Tables("ExchDownload").Rows.Add(ExchRow)
 
 
         'INSERT INTO ExchDownload
         DeleteCommand.CommandText = "INSERT INTO ExchDownload VALUES (?)"
         DeleteCommand.Parameters.Clear()
         DeleteCommand.Parameters.AddWithValue("ExchDownloadRow", ExchDownload)
-        DeleteCommand.Connection = Form1.gl
-        Form1.fz.InsertCommand = DeleteCommand
-        Form1.fz.Update(Form1.fy, "ExchDownload")
+        DeleteCommand.Connection = Form1.cnMain
+        Form1.ExchAdapter.InsertCommand = DeleteCommand
+        Form1.ExchAdapter.Update(Form1.ExchangeDB, "ExchDownload")
 
     End Sub
 
@@ -149,30 +149,30 @@ Public Class OptionsForm
 
         'Delete StockDownload Table
         Dim DeleteCommand As OleDbCommand = New OleDbCommand
-        If Form1.ga.Tables("StockDownload").Rows.Count > 0 Then
+        If Form1.StockDB.Tables("StockDownload").Rows.Count > 0 Then
             Dim strStockDownloadRow As String
-            strStockDownloadRow = Form1.ga.Tables("StockDownload").Rows(0)(0).ToString
-            Form1.ga.Tables("StockDownload").Rows(0).Delete()
+            strStockDownloadRow = Form1.StockDB.Tables("StockDownload").Rows(0)(0).ToString
+            Form1.StockDB.Tables("StockDownload").Rows(0).Delete()
 
             DeleteCommand.CommandText = "DELETE FROM StockDownload WHERE StockDownloadRow = ?"
             DeleteCommand.Parameters.AddWithValue("StockDownloadRow", strStockDownloadRow)
-            DeleteCommand.Connection = Form1.gl
-            Form1.gb.DeleteCommand = DeleteCommand
-            Form1.gb.Update(Form1.ga, "StockDownload")
+            DeleteCommand.Connection = Form1.cnMain
+            Form1.StockAdapter.DeleteCommand = DeleteCommand
+            Form1.StockAdapter.Update(Form1.StockDB, "StockDownload")
         End If
 
-        Dim StockRow As DataRow = Form1.ga.Tables("StockDownload").NewRow
+        Dim StockRow As DataRow = Form1.StockDB.Tables("StockDownload").NewRow
         StockRow("StockDownloadRow") = StockDownload
-        Form1.ga.Tables("StockDownload").Rows.Add(StockRow)
+        Form1.StockDB.Tables("StockDownload").Rows.Add(StockRow)
 
 
         'INSERT INTO StockDownload
         DeleteCommand.CommandText = "INSERT INTO StockDownload VALUES (?)"
         DeleteCommand.Parameters.Clear()
         DeleteCommand.Parameters.AddWithValue("StockDownloadRow", StockDownload)
-        DeleteCommand.Connection = Form1.gl
-        Form1.gb.InsertCommand = DeleteCommand
-        Form1.gb.Update(Form1.ga, "StockDownload")
+        DeleteCommand.Connection = Form1.cnMain
+        Form1.StockAdapter.InsertCommand = DeleteCommand
+        Form1.StockAdapter.Update(Form1.StockDB, "StockDownload")
 
     End Sub
 End Class

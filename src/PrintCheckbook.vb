@@ -17,52 +17,52 @@ Public Class PrintCheckbook
         Dim cryRpt2 As New ExchDataReport
         Dim cryRpt3 As New StockReport1
 
-        If Form1.he = True Then
+        If Form1.PrintReport = True Then
 
-            cryRpt.SetDataSource(Form1.fo.Tables(Form1.gc))
+            cryRpt.SetDataSource(Form1.CurrentData.Tables(Form1.CurrentTable))
 
             CrystalReportViewer1.ReportSource = cryRpt
 
         ElseIf USDExchData.PrintUSD = True Then
 
             ' The one exchange report serves every currency; only the table name changes.
-            cryRpt2.SetDataSource(Form1.fv.Tables("USDExchanges"))
+            cryRpt2.SetDataSource(Form1.dsUSD.Tables("USDExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintMXN = True Then
 
-            cryRpt2.SetDataSource(Form1.fu.Tables("MXNExchanges"))
+            cryRpt2.SetDataSource(Form1.dsMXN.Tables("MXNExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintJPY = True Then
 
-            cryRpt2.SetDataSource(Form1.ft.Tables("JPYExchanges"))
+            cryRpt2.SetDataSource(Form1.dsJPY.Tables("JPYExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintAUD = True Then
 
-            cryRpt2.SetDataSource(Form1.fs.Tables("AUDExchanges"))
+            cryRpt2.SetDataSource(Form1.dsAUD.Tables("AUDExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintCAD = True Then
 
-            cryRpt2.SetDataSource(Form1.C70AA.Tables("CADExchanges"))
+            cryRpt2.SetDataSource(Form1.dsCAD.Tables("CADExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintGBP = True Then
 
-            cryRpt2.SetDataSource(Form1.fr.Tables("GBPExchanges"))
+            cryRpt2.SetDataSource(Form1.dsGBP.Tables("GBPExchanges"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 
         ElseIf USDExchData.PrintEUR = True Then
 
-            cryRpt2.SetDataSource(Form1.fq.Tables("ExchangeRates"))
+            cryRpt2.SetDataSource(Form1.dsEUR.Tables("ExchangeRates"))
 
             CrystalReportViewer1.ReportSource = cryRpt2
 

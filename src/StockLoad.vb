@@ -15,7 +15,7 @@ Public Class StockLoad
 
         ' Step is an Integer, so the Double quotient is rounded: 3 tables gives 33. A TotalTables
         ' of zero gives Infinity, and the conversion throws.
-        ProgressBar1.Step = 100 / Form1.hg
+        ProgressBar1.Step = 100 / Form1.TotalTables
 
 
     End Sub
@@ -41,7 +41,7 @@ Public Class StockLoad
             restrictions(2) = Nothing
             restrictions(3) = "TABLE"
 
-            TableList = Form1.gl.GetSchema("tables", restrictions)
+            TableList = Form1.cnMain.GetSchema("tables", restrictions)
 
 
             For num = 0 To TableList.Rows.Count - 1
@@ -98,7 +98,7 @@ Public Class StockLoad
                     Next
 
 
-                    Dim da1 As New OleDbDataAdapter("SELECT * FROM " & tbname & "", Form1.gl)
+                    Dim da1 As New OleDbDataAdapter("SELECT * FROM " & tbname & "", Form1.cnMain)
                     dsin.Clear()
                     da1.Fill(dsin, tbname)
 
@@ -149,7 +149,7 @@ Public Class StockLoad
                         For Each value As String In New String() {mg(0).ToString(), mg(2).ToString() & " " & mg(3).ToString(), mg(1).ToString(), mg(4).ToString(), mg(11).ToString(), mg(5).ToString(), mg(6).ToString(), mg(7).ToString(), mg(10).ToString(), mg(8).ToString(), mg(13).ToString(), mg(9).ToString(), mg(12).ToString(), mg(14).ToString()}
                             cdin.Parameters.AddWithValue("?", value)
                         Next
-                        cdin.Connection = Form1.gl
+                        cdin.Connection = Form1.cnMain
                         da1.InsertCommand = cdin
                         ' The one added row is written by InsertCommand, whose parameters hold
                         ' fixed values, not row bindings.

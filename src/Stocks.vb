@@ -11,16 +11,16 @@ Public Class Stocks
     End Sub
 
     ''' <summary>
-    ''' Lists the SYMBOL_stocks tables. Form1.hg keeps their count (StockLoad steps its bar by it).
+    ''' Lists the SYMBOL_stocks tables. Form1.TotalTables keeps their count (StockLoad steps its bar by it).
     ''' </summary>
     Private Sub ListStocks()
         Dim restrictions(3) As String
         restrictions(3) = "TABLE"
         ListBox1.Items.Clear()
-        For Each row As DataRow In Form1.gl.GetSchema("tables", restrictions).Rows
+        For Each row As DataRow In Form1.cnMain.GetSchema("tables", restrictions).Rows
             If row.Item(2).ToString.Contains("_stocks") Then ListBox1.Items.Add(row.Item(2).ToString)
         Next
-        Form1.hg = ListBox1.Items.Count
+        Form1.TotalTables = ListBox1.Items.Count
     End Sub
 
     'Add Symbol: creates its table with the columns StockLoad writes
@@ -32,11 +32,11 @@ Public Class Stocks
             Exit Sub
         End If
 
-        Form1.gl.Close()
+        Form1.cnMain.Close()
         Dim MyConnection2 As ADODB.Connection = New ADODB.Connection
         MyConnection2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
-                                        "Data source=" & Form1.fm & ";" & _
-                                        "Jet OLEDB:Database Password=" & Form1.gm & ";"
+                                        "Data source=" & Form1.dataBasePath & ";" & _
+                                        "Jet OLEDB:Database Password=" & Form1.dbPassword & ";"
         MyConnection2.Open()
         Dim MyCatalog As New ADOX.Catalog
         Dim MyTable As New ADOX.Table
@@ -49,7 +49,7 @@ Public Class Stocks
         Next
         MyCatalog.Tables.Append(MyTable)
         MyConnection2.Close()
-        Form1.gl.Open()
+        Form1.cnMain.Open()
 
         TextBox1.Clear()
         ListStocks()
@@ -63,7 +63,7 @@ Public Class Stocks
     End Sub
 
     Private Sub ShowStock()
-        Dim da As New OleDb.OleDbDataAdapter("SELECT * FROM " & StockName & "", Form1.gl)
+        Dim da As New OleDb.OleDbDataAdapter("SELECT * FROM " & StockName & "", Form1.cnMain)
         MyStockDataSet.Clear()
         da.Fill(MyStockDataSet, StockName)
         DataGridView1.DataSource = MyStockDataSet.Tables(StockName)
@@ -71,7 +71,7 @@ Public Class Stocks
 
     'Get Today's Quotes
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Form1.hg = 0 Then
+        If Form1.TotalTables = 0 Then
             MsgBox("Add a stock symbol first")
             Exit Sub
         End If

@@ -18,8 +18,8 @@ Public Class USDExchData
     ''' <summary>
     ''' These start on the USD data so that printing works before any currency is chosen.
     ''' </summary>
-    Dim gds As DataSet = Form1.fv
-    Dim ads As System.Data.OleDb.OleDbDataAdapter = Form1.gk
+    Dim gds As DataSet = Form1.dsUSD
+    Dim ads As System.Data.OleDb.OleDbDataAdapter = Form1.adpUSD
     Dim tbl As String = "USDExchanges"
     Public Shared PrintUSD As Boolean = False
     Public Shared PrintMXN As Boolean = False
@@ -280,36 +280,36 @@ Public Class USDExchData
             Me.Label14.Text = CurrencyFirst
             Select Case CurrencyFirst
                 Case "EUR"
-                    gds = Form1.fq
-                    ads = Form1.gf
+                    gds = Form1.dsEUR
+                    ads = Form1.adpEUR
                     tbl = "ExchangeRates"
                 Case "GBP"
-                    gds = Form1.fr
-                    ads = Form1.gg
+                    gds = Form1.dsGBP
+                    ads = Form1.adpGBP
                     tbl = "GBPExchanges"
                 Case "CAD"
-                    gds = Form1.C70AA
-                    ads = Form1.B70AA
+                    gds = Form1.dsCAD
+                    ads = Form1.adpCAD
                     tbl = "CADExchanges"
                 Case "AUD"
-                    gds = Form1.fs
-                    ads = Form1.gh
+                    gds = Form1.dsAUD
+                    ads = Form1.adpAUD
                     tbl = "AUDExchanges"
                 Case "JPY"
-                    gds = Form1.ft
-                    ads = Form1.gi
+                    gds = Form1.dsJPY
+                    ads = Form1.adpJPY
                     tbl = "JPYExchanges"
                 Case "MXN"
-                    gds = Form1.fu
-                    ads = Form1.gj
+                    gds = Form1.dsMXN
+                    ads = Form1.adpMXN
                     tbl = "MXNExchanges"
                 Case "USD"
-                    gds = Form1.fv
-                    ads = Form1.gk
+                    gds = Form1.dsUSD
+                    ads = Form1.adpUSD
                     tbl = "USDExchanges"
                 Case Else
-                    gds = Form1.fv
-                    ads = Form1.gk
+                    gds = Form1.dsUSD
+                    ads = Form1.adpUSD
                     tbl = "USDExchanges"
             End Select
             ' The range is read from rows already in the dataset, before the reload below. Row 0

@@ -176,7 +176,7 @@ Public Class Budgets
             Assert.Equal("File Deleted", f.txtMessages.Text)
             Assert.Equal({"B_BW"}, f.ListBox1.Items.Cast(Of String))
             Assert.Equal({"B_BW"}, f.ListBox2.Items.Cast(Of String))
-            Assert.Equal({"B_BW"}, Main.gl.GetSchema("tables", {Nothing, Nothing, Nothing, "TABLE"}).Rows.Cast(Of DataRow).Select(Function(r) r(2).ToString))
+            Assert.Equal({"B_BW"}, Main.cnMain.GetSchema("tables", {Nothing, Nothing, Nothing, "TABLE"}).Rows.Cast(Of DataRow).Select(Function(r) r(2).ToString))
         End Using
     End Sub
 

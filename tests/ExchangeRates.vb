@@ -33,7 +33,7 @@ Public Class ExchangeRates
 
     <Fact>
     Public Sub FirstRunCreatesTheTablesStoresTodaysRatesAndShowsThem()
-        Main.gp = "Japanese Yen"
+        Main.DefaultCurrency = "Japanese Yen"
         Dim dialogs = WithDialogs(Sub() WindowsApplication1.My.MyProject.Forms.Form6.ShowDialog())
         Assert.Empty(dialogs)
         For Each t In tables
@@ -64,7 +64,7 @@ Public Class ExchangeRates
         Dim dialogs = WithDialogs(AddressOf Main.ImportCurrency,
                                   Sub(f) If f.Text = "General Exception" Then f.DialogResult = DialogResult.No Else f.Close())
         Assert.StartsWith("General Exception", dialogs(0))
-        Assert.Equal(ConnectionState.Open, Main.gl.State)
+        Assert.Equal(ConnectionState.Open, Main.cnMain.State)
         Assert.StartsWith("Problems with web service", Main.frv.Text)
     End Sub
 
@@ -112,7 +112,7 @@ Public Class ExchangeRates
                                           f.Close()
                                       End If
                                   End Sub)
-        Assert.Equal(162.5, Main.gy(4))
+        Assert.Equal(162.5, Main.xchangerates(4))
         ' DBGTables stops at its hidden SQL (sgvBdRtN): its message (hidden, empty) shows, the last
         ' stored rates are loaded instead, and nothing is stored.
         Assert.Equal(3, dialogs.Count)

@@ -3,7 +3,7 @@ Imports System.IO
 
 ''' <summary>
 ''' What the tests share. Load builds Form1's connection text from hidden strings, so a test begins
-''' behind it: it opens Form1's one connection (gl) on a fresh database of its own, as Load would
+''' behind it: it opens Form1's one connection (cnMain) on a fresh database of its own, as Load would
 ''' after the login, and then drives a job through the program's own code.
 ''' </summary>
 Friend Module Harness
@@ -23,17 +23,17 @@ Friend Module Harness
         Dim text = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file & ";Jet OLEDB:Database Password=pw;"
         Dim cat As New ADOX.Catalog
         cat.Create(text)
-        If Main.gl.State <> ConnectionState.Closed Then Main.gl.Close()
-        Main.gl.ConnectionString = text
-        Main.gl.Open()
-        Main.fm = file
-        Main.gm = "pw"
+        If Main.cnMain.State <> ConnectionState.Closed Then Main.cnMain.Close()
+        Main.cnMain.ConnectionString = text
+        Main.cnMain.Open()
+        Main.dataBasePath = file
+        Main.dbPassword = "pw"
         Return file
     End Function
 
     ''' <summary>Runs SQL on Form1's connection, e.g. to create the tables a job reads.</summary>
     Friend Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim cmd As DbCommand = Main.gl.CreateCommand()
+        Dim cmd As DbCommand = Main.cnMain.CreateCommand()
         cmd.CommandText = sql
         For Each v In values
             Dim p = cmd.CreateParameter()
@@ -45,7 +45,7 @@ Friend Module Harness
 
     ''' <summary>Reads a whole table through Form1's connection.</summary>
     Friend Function Query(ByVal sql As String) As DataTable
-        Dim cmd As DbCommand = Main.gl.CreateCommand()
+        Dim cmd As DbCommand = Main.cnMain.CreateCommand()
         cmd.CommandText = sql
         Dim table As New DataTable
         table.Load(cmd.ExecuteReader())

@@ -52,9 +52,9 @@ Public Class MainFormTests
     ' Shown opens the options, which read the settings that Load would have filled from the
     ' user's database; the hidden connection text leaves them empty, so the test gives them.
     Private Shared Sub GiveSettings()
-        Main.fw.Tables.Add("AutoUpdate")
-        Main.fy.Tables.Add("ExchDownload")
-        Main.ga.Tables.Add("StockDownload")
+        Main.AutoUpdateDB.Tables.Add("AutoUpdate")
+        Main.ExchangeDB.Tables.Add("ExchDownload")
+        Main.StockDB.Tables.Add("StockDownload")
     End Sub
 
     <Fact>
@@ -93,7 +93,7 @@ Public Class MainFormTests
                         ' Load leaves before the user's folder and database (under My.Application its
                         ' Application.ExitThread then ends the program's message loop).
                         Assert.False(Directory.Exists(Application.StartupPath & "quitter"))
-                        Assert.Null(Main.gm)
+                        Assert.Null(Main.dbPassword)
                     End Sub)
     End Sub
 
@@ -124,7 +124,7 @@ Public Class MainFormTests
                             IO.File.SetAttributes(file, FileAttributes.ReadOnly)
                             exitItem().PerformClick()
                             ' FormClosing closed the connection and reset the file's attributes.
-                            Assert.Equal(ConnectionState.Closed, Main.gl.State)
+                            Assert.Equal(ConnectionState.Closed, Main.cnMain.State)
                             Assert.False(IO.File.GetAttributes(file).HasFlag(FileAttributes.ReadOnly))
                             Assert.False(Main.Visible)
                         End Sub)

@@ -16,17 +16,17 @@ Public Class RegisterTools
         Next
     End Sub
 
-    ' Opens a register as OpenTable does (gc, and gd selecting from it; its SELECT text is hidden).
+    ' Opens a register as OpenTable does (CurrentTable, and CurrentAdapter selecting from it; its SELECT text is hidden).
     Private Sub OpenRegister(ByVal name As String, ByVal currency As String)
-        Main.gc = name
-        Main.gp = currency
-        Main.gd = NewAdapter("SELECT * FROM " & name)
-        Main.fo.Tables.Clear()
+        Main.CurrentTable = name
+        Main.DefaultCurrency = currency
+        Main.CurrentAdapter = NewAdapter("SELECT * FROM " & name)
+        Main.CurrentData.Tables.Clear()
     End Sub
 
     ' The program's OleDbDataAdapter (tests can't name it: System.Data has one too).
     Private Function NewAdapter(ByVal sql As String) As Object
-        Return Activator.CreateInstance(GetType(WindowsApplication1.Form1).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), sql, Main.gl)
+        Return Activator.CreateInstance(GetType(WindowsApplication1.Form1).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), sql, Main.cnMain)
     End Function
 
     Private Function Field(ByVal form As Object, ByVal name As String) As Double
@@ -71,7 +71,7 @@ Public Class RegisterTools
             g.Show()
             g.GetType().GetMethod("FindExpenses", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, Nothing)
             Assert.Equal({-20.0, -30, -9, 0}, {Field(g, "CreditCardMrk"), Field(g, "TransferMrk"), Field(g, "EURMrk"), Field(g, "OtherMrk")})
-            Main.gp = "Canadian Dollar" ' column 5: three times each amount
+            Main.DefaultCurrency = "Canadian Dollar" ' column 5: three times each amount
             g.btnGraph.PerformClick()
             Assert.Equal({120.0, 15, 21, 0}, {Field(g, "TransferMrk"), Field(g, "OtherMrk"), Field(g, "EURMrk"), Field(g, "CreditCardMrk")})
             Assert.Equal("-177", g.lblMoneySpent.Text)
@@ -127,7 +127,7 @@ Public Class RegisterTools
                          "1 Records not Found." & vbNewLine & "1 Records not Accounted for.", Said(Sub() f.Button1.PerformClick()))
             Assert.Equal({"Food", "Rent_?!Cleared"}, Descriptions("home_chkbk"))
             Assert.Equal({"Rent_?!Cleared", "Fee"}, Descriptions("bank_chkbk"))
-            Main.gc = ""
+            Main.CurrentTable = ""
             Assert.Equal("WindowsApplication1: Open a file on your main form to be balanced first.", Said(Sub() f.Button1.PerformClick()))
         End Using
     End Sub
@@ -155,22 +155,22 @@ Public Class RegisterTools
         If autoUpdate IsNot Nothing Then Execute("INSERT INTO AutoUpdate VALUES (?)", autoUpdate)
         If exch IsNot Nothing Then Execute("INSERT INTO ExchDownload VALUES (?)", exch)
         If stock IsNot Nothing Then Execute("INSERT INTO StockDownload VALUES (?)", stock)
-        Main.fx = NewAdapter("SELECT * FROM AutoUpdate") : Main.fw.Tables.Clear() : Main.fx.Fill(Main.fw, "AutoUpdate")
-        Main.fz = NewAdapter("SELECT * FROM ExchDownload") : Main.fy.Tables.Clear() : Main.fz.Fill(Main.fy, "ExchDownload")
-        Main.gb = NewAdapter("SELECT * FROM StockDownload") : Main.ga.Tables.Clear() : Main.gb.Fill(Main.ga, "StockDownload")
+        Main.AutoUpdateAdapter = NewAdapter("SELECT * FROM AutoUpdate") : Main.AutoUpdateDB.Tables.Clear() : Main.AutoUpdateAdapter.Fill(Main.AutoUpdateDB, "AutoUpdate")
+        Main.ExchAdapter = NewAdapter("SELECT * FROM ExchDownload") : Main.ExchangeDB.Tables.Clear() : Main.ExchAdapter.Fill(Main.ExchangeDB, "ExchDownload")
+        Main.StockAdapter = NewAdapter("SELECT * FROM StockDownload") : Main.StockDB.Tables.Clear() : Main.StockAdapter.Fill(Main.StockDB, "StockDownload")
     End Sub
 
     <Fact>
     Public Sub OptionsShowsTheSettingsAndNeedsACurrencyToClose()
         OpenTestDatabase()
         LoadSettings("On", "Off", "On")
-        Main.gp = "Euro"
+        Main.DefaultCurrency = "Euro"
         Dim f = WindowsApplication1.My.MyProject.Forms.OptionsForm
         f.Show()
         Assert.Equal({"Euro", "On", "Off", "On"}, {f.cboExchange.Text, f.ComboBox1.Text, f.ComboBox2.Text, f.ComboBox3.Text})
         f.cboExchange.SelectedItem = "Mexican Peso"
         ' ExchangeRate takes the currency, then stops at its hidden settings table name.
-        Assert.Equal("Mexican Peso", Main.gp)
+        Assert.Equal("Mexican Peso", Main.DefaultCurrency)
         Assert.Equal(Drawing.Color.LightYellow, Main.frv.BackColor)
         Assert.StartsWith("System.NullReferenceException", Main.frv.Text)
         f.cboExchange.SelectedIndex = -1
@@ -185,7 +185,7 @@ Public Class RegisterTools
     Public Sub OptionsKeepsEachSettingAsTheOneRowOfItsTable()
         OpenTestDatabase()
         LoadSettings("On", Nothing, Nothing)
-        Main.gp = "Euro"
+        Main.DefaultCurrency = "Euro"
         Dim f = WindowsApplication1.My.MyProject.Forms.OptionsForm
         f.Show()
         For Each value In {"Off", "On", "Off"}
@@ -204,18 +204,18 @@ Public Class RegisterTools
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10)
         OpenRegister("home_chkbk", "Euro")
-        Main.gd.Fill(Main.fo, "home_chkbk")
+        Main.CurrentAdapter.Fill(Main.CurrentData, "home_chkbk")
         ' An entry in another currency (the selector's names are hidden texts) while the rate
         ' boxes hold no number: the conversion fails.
         Main.fru.SelectedIndex = 4
-        Main.C2AAA.Text = "Bread"
+        Main.CategoryBox.Text = "Bread"
         Main.frt.Value = 5
         Main.fuj.Text = ""
         ' a click on the Add button (the main form is not shown here, so PerformClick would not click)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.B0AAA, {EventArgs.Empty})
         Assert.StartsWith("System.InvalidCastException", Main.frv.Text)
-        Assert.Equal("Euro", Main.gp)
-        Assert.False(CBool(Main.GetType().GetField("ha", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)))
+        Assert.Equal("Euro", Main.DefaultCurrency)
+        Assert.False(CBool(Main.GetType().GetField("KeepCurrency", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)))
     End Sub
 
     ' Answers the program's file dialog with a file name, as a user types it and presses the button.
@@ -242,7 +242,7 @@ Public Class RegisterTools
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
         OpenRegister("home_chkbk", "Euro")
-        Main.gd.Fill(Main.fo, "home_chkbk")
+        Main.CurrentAdapter.Fill(Main.CurrentData, "home_chkbk")
         Main.fue.Items.Add("1")
         Main.fue.SelectedIndex = 0
         ' The row is found; its DELETE (hidden text) fails, and the status says so.
@@ -256,7 +256,7 @@ Public Class RegisterTools
         OpenTestDatabase()
         CreateRegister("home_chkbk", "Food", -10, "Payday", 500)
         OpenRegister("home_chkbk", "Euro")
-        Main.gd.Fill(Main.fo, "home_chkbk") ' as FillRegister does after OpenTable
+        Main.CurrentAdapter.Fill(Main.CurrentData, "home_chkbk") ' as FillRegister does after OpenTable
         Dim shown As DataTable = Nothing
         Dim said = WithDialogs(Sub() Main.ftg.PerformClick(),
                                Sub(d)
@@ -266,7 +266,7 @@ Public Class RegisterTools
                                End Sub)
         Assert.Single(said)
         Assert.Equal({"Food", "Payday"}, shown.Rows.Cast(Of DataRow).Select(Function(r) r(2).ToString()).ToArray())
-        Assert.False(Main.he)
+        Assert.False(Main.PrintReport)
     End Sub
 
 End Class

@@ -30,7 +30,7 @@ Public Class StockQuotes
             Assert.Equal({"MSFT_stocks"}, form.ListBox1.Items.Cast(Of String))
             Assert.Equal({"Symbol", "Date", "Last", "Change", "ChangePercent", "Open", "High", "Low", "PreviousClose", "Volume", "Earns", "MktCap", "AnnRange", "PE"},
                          Query("SELECT * FROM MSFT_stocks").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName))
-            Assert.Equal(1, Main.hg)
+            Assert.Equal(1, Main.TotalTables)
             ' StockLoad reads the symbol up to the first "_": such a name is refused.
             form.TextBox1.Text = "BRK_B"
             Assert.Contains("new stock symbol", Click(form.Button1).Single())
