@@ -45,7 +45,7 @@ Partial Public Class Form1
 
         Try
             'Set the currency name and symbol
-            Select Case fuh.Text
+            Select Case CurrencyStatus.Text
                 Case FG04A.dmu
                     fru.Text = FG04A.dmw
                     B5AAA = FG04A.dmy
@@ -71,8 +71,8 @@ Partial Public Class Form1
                     fru.Text = FG04A.dny
                     B5AAA = "$"
             End Select
-            ftm.Text = B5AAA
-            ftq.Text = DefaultCurrency
+            SymbolLabel.Text = B5AAA
+            CurrencyLabel.Text = DefaultCurrency
 
             ' In VB a Nothing string compares equal to "", so FillRegister runs only when CurrentTable holds text.
             If Not CurrentTable = Nothing Or Not CurrentTable = "" Then
@@ -94,11 +94,11 @@ Partial Public Class Form1
             ' When KeepCurrency is True, the current DefaultCurrency is kept. Otherwise the currency comes from the
             ' options form, and DefaultCurrency is then copied back from the box.
             If KeepCurrency = True Then
-                fuh.Text = DefaultCurrency
+                CurrencyStatus.Text = DefaultCurrency
             Else
-                fuh.Text = My.Forms.OptionsForm.GetCurrency()
+                CurrencyStatus.Text = My.Forms.OptionsForm.GetCurrency()
             End If
-            DefaultCurrency = fuh.Text
+            DefaultCurrency = CurrencyStatus.Text
 
             Dim cmd As New Data.OleDb.OleDbCommand
 
@@ -123,7 +123,7 @@ Partial Public Class Form1
             adpCurrency.Update(dsCurrency, FG04A.dos)
 
             'Set the currency name and symbol
-            Select Case fuh.Text
+            Select Case CurrencyStatus.Text
                 Case FG04A.dou
                     fru.Text = FG04A.BA4AA
                     B5AAA = FG04A.CA4AA
@@ -149,8 +149,8 @@ Partial Public Class Form1
                     fru.Text = FG04A.dpu
                     B5AAA = "$"
             End Select
-            ftm.Text = B5AAA
-            ftq.Text = DefaultCurrency
+            SymbolLabel.Text = B5AAA
+            CurrencyLabel.Text = DefaultCurrency
 
             'Set the rates of the chosen currency
             Select Case DefaultCurrency
@@ -239,7 +239,7 @@ Partial Public Class Form1
 
 #Region " UpdateInvoice "
 
-    Private Sub UpdateInvoice(ByVal sender As Object, ByVal e As EventArgs) Handles B1AAA.Click
+    Private Sub UpdateInvoice(ByVal sender As Object, ByVal e As EventArgs) Handles InvoiceButton.Click
 
         Dim col As Integer = 9
         Dim tempColBreak As String = ""
@@ -252,7 +252,7 @@ Partial Public Class Form1
 
             If CurrentTable <> Nothing Then
 
-                Dim cho As String = fsq.SelectedItem
+                Dim cho As String = InvoiceList.SelectedItem
                 ' With nothing chosen there is nothing to search for, and the lists stay as they are.
                 If cho Is Nothing Then Return
 
@@ -333,13 +333,13 @@ Partial Public Class Form1
                 ' Multiplying the two Text values converts both strings to Double, e.g. "3" *
                 ' "1.5" gives 4.5. Non-numeric text throws InvalidCastException and is reported
                 ' below.
-                fwk.Text = CStr(fsp.Text * fuj.Text)
-                ftl.Text = CStr(fsp.Text * ful.Text)
-                fsh.Text = CStr(fsp.Text * fun.Text)
-                fsi.Text = CStr(fsp.Text * fup.Text)
-                fsj.Text = CStr(fsp.Text * fur.Text)
-                fsk.Text = CStr(fsp.Text * fut.Text)
-                fsx.Text = CStr(fsp.Text * fuv.Text)
+                EURBalance.Text = CStr(fsp.Text * fuj.Text)
+                GBPBalance.Text = CStr(fsp.Text * ful.Text)
+                CADBalance.Text = CStr(fsp.Text * fun.Text)
+                AUDBalance.Text = CStr(fsp.Text * fup.Text)
+                JPYBalance.Text = CStr(fsp.Text * fur.Text)
+                MXNBalance.Text = CStr(fsp.Text * fut.Text)
+                USDBalance.Text = CStr(fsp.Text * fuv.Text)
 
                 frv.Text = FG04A.drg
             End If
@@ -350,7 +350,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub UpdateInvoice2(ByVal sender As Object, ByVal e As EventArgs) Handles fsr.Click
+    Private Sub UpdateInvoice2(ByVal sender As Object, ByVal e As EventArgs) Handles TaxCodeButton.Click
 
         Dim col As Integer
         Dim str2 As String
@@ -378,7 +378,7 @@ Partial Public Class Form1
         Try
             If CurrentTable <> Nothing Then
 
-                Dim cho2 As String = fss.SelectedItem
+                Dim cho2 As String = TaxCodeList.SelectedItem
 
                 ' Maps the displayed tax choice to the code compared against each row. A choice
                 ' not listed is compared as it stands.
@@ -479,13 +479,13 @@ Partial Public Class Form1
             End If
 
             ' These products run even when CurrentTable is empty, so the rate boxes update without a table.
-            fwk.Text = CStr(fsp.Text * fuj.Text)
-            ftl.Text = CStr(fsp.Text * ful.Text)
-            fsh.Text = CStr(fsp.Text * fun.Text)
-            fsi.Text = CStr(fsp.Text * fup.Text)
-            fsj.Text = CStr(fsp.Text * fur.Text)
-            fsk.Text = CStr(fsp.Text * fut.Text)
-            fsx.Text = CStr(fsp.Text * fuv.Text)
+            EURBalance.Text = CStr(fsp.Text * fuj.Text)
+            GBPBalance.Text = CStr(fsp.Text * ful.Text)
+            CADBalance.Text = CStr(fsp.Text * fun.Text)
+            AUDBalance.Text = CStr(fsp.Text * fup.Text)
+            JPYBalance.Text = CStr(fsp.Text * fur.Text)
+            MXNBalance.Text = CStr(fsp.Text * fut.Text)
+            USDBalance.Text = CStr(fsp.Text * fuv.Text)
 
             frv.Text = FG04A.dti
 

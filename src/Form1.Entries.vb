@@ -9,7 +9,7 @@ Partial Public Class Form1
   Private fd As Boolean
 #End Region
 
-  Private Sub AddEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles B0AAA.Click
+  Private Sub AddEntry(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddEntryButton.Click
 
       If CurrentData.Tables(CurrentTable).Rows.Count <> 0 And hn = False And CurrentData.Tables(CurrentTable).Rows.Count >= 50 Then
           MsgBox(FG04A.cda)
@@ -30,7 +30,7 @@ Partial Public Class Form1
     Try
       'počáteční nastavení textboxů
 
-      fsu.SetError(fsm, "")
+      EntryErrors.SetError(TableLabel, "")
 
 
       'Deklarace proměnných
@@ -49,7 +49,7 @@ Partial Public Class Form1
       quantity = Val(quantityText)
 
       If importDate = "" Or importDate = Nothing Then
-          category = fsn.Value
+          category = EntryDate.Value
       Else
           category = importDate
       End If
@@ -254,13 +254,13 @@ Partial Public Class Form1
 
         Call FillRegister()
 
-    fwk.Text = amounts(0)
-    ftl.Text = amounts(1)
-    fsh.Text = amounts(2)
-    fsi.Text = amounts(3)
-    fsj.Text = amounts(4)
-    fsk.Text = amounts(5)
-    fsx.Text = amounts(6)
+    EURBalance.Text = amounts(0)
+    GBPBalance.Text = amounts(1)
+    CADBalance.Text = amounts(2)
+    AUDBalance.Text = amounts(3)
+    JPYBalance.Text = amounts(4)
+    MXNBalance.Text = amounts(5)
+    USDBalance.Text = amounts(6)
 
 
     CategoryBox.Text = ""
@@ -269,7 +269,7 @@ Partial Public Class Form1
     Catch nullEx As ArgumentNullException
       If KeepCurrency = True Then DefaultCurrency = savedColumn : Call ExchangeRate() : KeepCurrency = False
       frv.BackColor = Color.LightYellow
-      fsu.SetError(fsm, FG04A.cha)
+      EntryErrors.SetError(TableLabel, FG04A.cha)
       frv.Text = FG04A.chc & nullEx.ToString
     Catch fileEx As FileNotFoundException
       If KeepCurrency = True Then DefaultCurrency = savedColumn : Call ExchangeRate() : KeepCurrency = False
@@ -373,13 +373,13 @@ Partial Public Class Form1
       RemoveHandler fwc.DrawItem, AddressOf TotalList_DrawItem
       AddHandler fwc.DrawItem, AddressOf TotalList_DrawItem
 
-      fwk.Text = fsp.Text * fuj.Text
-      ftl.Text = fsp.Text * ful.Text
-      fsh.Text = fsp.Text * fun.Text
-      fsi.Text = fsp.Text * fup.Text
-      fsj.Text = fsp.Text * fur.Text
-      fsk.Text = fsp.Text * fut.Text
-      fsx.Text = fsp.Text * fuv.Text
+      EURBalance.Text = fsp.Text * fuj.Text
+      GBPBalance.Text = fsp.Text * ful.Text
+      CADBalance.Text = fsp.Text * fun.Text
+      AUDBalance.Text = fsp.Text * fup.Text
+      JPYBalance.Text = fsp.Text * fur.Text
+      MXNBalance.Text = fsp.Text * fut.Text
+      USDBalance.Text = fsp.Text * fuv.Text
 
       fwc.SelectedIndex = fwc.Items.Count - 1
       fue.SelectedIndex = fue.Items.Count - 1

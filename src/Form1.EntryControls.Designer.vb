@@ -3,69 +3,69 @@ Partial Class Form1
 
     Friend WithEvents CategoryBox As System.Windows.Forms.ComboBox
     Friend WithEvents frt As System.Windows.Forms.NumericUpDown
-    Friend WithEvents B0AAA As System.Windows.Forms.Button
+    Friend WithEvents AddEntryButton As System.Windows.Forms.Button
     Friend WithEvents fru As System.Windows.Forms.ComboBox
     Friend WithEvents frv As System.Windows.Forms.TextBox
-    Friend WithEvents frw As System.Windows.Forms.Button
-    Friend WithEvents C40AA As System.Windows.Forms.ListBox
+    Friend WithEvents SearchTextButton As System.Windows.Forms.Button
+    Friend WithEvents SearchSelectionList As System.Windows.Forms.ListBox
     Friend WithEvents frx As System.Windows.Forms.MenuStrip
     Friend WithEvents B9AAA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fry As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents frz As System.Windows.Forms.Label
     Friend WithEvents CHAAA As System.Windows.Forms.Label
     Friend WithEvents fsa As System.Windows.Forms.Label
-    Friend WithEvents fsb As System.Windows.Forms.Button
-    Friend WithEvents fsc As System.Windows.Forms.TextBox
+    Friend WithEvents SearchSelectionButton As System.Windows.Forms.Button
+    Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents fsd As System.Windows.Forms.Label
     Friend WithEvents fse As System.Windows.Forms.Label
     Friend WithEvents C10AA As System.Windows.Forms.Label
     Friend WithEvents fsf As System.Windows.Forms.Label
     Friend WithEvents fsg As System.Windows.Forms.Label
     Friend WithEvents CFAAA As System.Windows.Forms.Label
-    Friend WithEvents fsh As System.Windows.Forms.TextBox
-    Friend WithEvents fsi As System.Windows.Forms.TextBox
-    Friend WithEvents fsj As System.Windows.Forms.TextBox
-    Friend WithEvents fsk As System.Windows.Forms.TextBox
+    Friend WithEvents CADBalance As System.Windows.Forms.TextBox
+    Friend WithEvents AUDBalance As System.Windows.Forms.TextBox
+    Friend WithEvents JPYBalance As System.Windows.Forms.TextBox
+    Friend WithEvents MXNBalance As System.Windows.Forms.TextBox
     Friend WithEvents fsl As System.Windows.Forms.Label
-    Friend WithEvents fsm As System.Windows.Forms.Label
-    Friend WithEvents fsn As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TableLabel As System.Windows.Forms.Label
+    Friend WithEvents EntryDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents fso As System.Windows.Forms.Label
     Friend WithEvents fsp As System.Windows.Forms.TextBox
-    Friend WithEvents B1AAA As System.Windows.Forms.Button
-    Friend WithEvents fsq As System.Windows.Forms.ListBox
-    Friend WithEvents fsr As System.Windows.Forms.Button
-    Friend WithEvents fss As System.Windows.Forms.ListBox
+    Friend WithEvents InvoiceButton As System.Windows.Forms.Button
+    Friend WithEvents InvoiceList As System.Windows.Forms.ListBox
+    Friend WithEvents TaxCodeButton As System.Windows.Forms.Button
+    Friend WithEvents TaxCodeList As System.Windows.Forms.ListBox
     Friend WithEvents fst As System.Windows.Forms.ToolTip
-    Friend WithEvents fsu As System.Windows.Forms.ErrorProvider
+    Friend WithEvents EntryErrors As System.Windows.Forms.ErrorProvider
     Friend WithEvents fsv As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fsw As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fsx As System.Windows.Forms.TextBox
+    Friend WithEvents USDBalance As System.Windows.Forms.TextBox
     Friend WithEvents fsy As System.Windows.Forms.Label
     Friend WithEvents fsz As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents C6AAA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fta As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ftb As System.Windows.Forms.Label
-    Friend WithEvents ftc As System.Windows.Forms.Label
-    Friend WithEvents ftd As System.Windows.Forms.Label
-    Friend WithEvents fte As System.Windows.Forms.Label
-    Friend WithEvents ftf As System.Windows.Forms.Label
-    Friend WithEvents C30AA As System.Windows.Forms.Label
-    Friend WithEvents C20AA As System.Windows.Forms.Label
+    Friend WithEvents EURSymbol As System.Windows.Forms.Label
+    Friend WithEvents USDSymbol As System.Windows.Forms.Label
+    Friend WithEvents MXNSymbol As System.Windows.Forms.Label
+    Friend WithEvents JPYSymbol As System.Windows.Forms.Label
+    Friend WithEvents AUDSymbol As System.Windows.Forms.Label
+    Friend WithEvents CADSymbol As System.Windows.Forms.Label
+    Friend WithEvents GBPSymbol As System.Windows.Forms.Label
     Friend WithEvents ftg As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fth As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fti As System.Windows.Forms.PrintDialog
     Friend WithEvents ftj As System.Drawing.Printing.PrintDocument
     Friend WithEvents ftk As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ftl As System.Windows.Forms.TextBox
-    Friend WithEvents ftm As System.Windows.Forms.Label
-    Friend WithEvents ftn As System.Windows.Forms.ComboBox
+    Friend WithEvents GBPBalance As System.Windows.Forms.TextBox
+    Friend WithEvents SymbolLabel As System.Windows.Forms.Label
+    Friend WithEvents ConvertCurrencyBox As System.Windows.Forms.ComboBox
     Friend WithEvents AmountToConvert As System.Windows.Forms.NumericUpDown
     Friend WithEvents ftp As System.Windows.Forms.Label
-    Friend WithEvents ftq As System.Windows.Forms.Label
+    Friend WithEvents CurrencyLabel As System.Windows.Forms.Label
     Friend WithEvents ConvertedAmount As System.Windows.Forms.TextBox
     Friend WithEvents fts As System.Windows.Forms.Label
     Friend WithEvents ftt As System.Windows.Forms.PictureBox
-    Friend WithEvents C3AAA As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FormMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ftu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ftv As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ftw As System.Windows.Forms.ToolStripMenuItem

@@ -21,7 +21,7 @@ Partial Public Class Form1
         Dim CachedPath As String = cnMain.ConnectionString.Substring(0, cnMain.ConnectionString.IndexOf(dataBasePath) + dataBasePath.Length)
         Dim CachedPw As String = cnMain.ConnectionString.Substring(CachedPath.Length)
         Dim MainForm As TextBox = frv
-        Dim AddForeignExchange As ToolStripStatusLabel = fws
+        Dim AddForeignExchange As ToolStripStatusLabel = DateStatus
         Dim dt As DataSet = dsEUR, dt2 As DataSet = dsGBP, dt3 As DataSet = dsCAD, dt4 As DataSet = dsAUD, dt5 As DataSet = dsJPY, dt6 As DataSet = dsMXN, dt7 As DataSet = dsUSD
         Dim Rates() As Double = gs, Rates2() As Double = gt, Rates3() As Double = B2AAA, Rates4() As Double = gu, Rates5() As Double = gv, Rates6() As Double = gw, Rates7() As Double = gr
         ' Each adapter, once made, is kept as Form1's adpEUR, adpGBP, adpCAD, adpAUD, adpJPY, adpMXN, adpUSD (USDExchData uses them).
@@ -1032,7 +1032,7 @@ Partial Public Class Form1
                 For i As Integer = 0 To 6
                     rates(n)(i) = rows(rows.Count - 1).Item(i + 1)
                 Next
-                fws.Text = rows(rows.Count - 1).Item(0)
+                DateStatus.Text = rows(rows.Count - 1).Item(0)
             End If
         Next
         adpEUR = adapters(0) : adpGBP = adapters(1) : adpCAD = adapters(2) : adpAUD = adapters(3) : adpJPY = adapters(4) : adpMXN = adapters(5) : adpUSD = adapters(6)

@@ -318,8 +318,8 @@ Partial Public Class Form1
         ' as an integer.
         If answer = CInt(MsgBoxResult.Yes) Then
             Try
-                If fve.SelectedItem() <> "" Or fve.SelectedItem() <> Nothing Then
-                    Dim tableName As String = fve.SelectedItem.ToString()
+                If TableList.SelectedItem() <> "" Or TableList.SelectedItem() <> Nothing Then
+                    Dim tableName As String = TableList.SelectedItem.ToString()
                     Dim command As New System.Data.OleDb.OleDbCommand(FG04A.fiu & tableName, cnMain)
                     command.ExecuteNonQuery()
                     ' The first three restrictions are left as Nothing, so they do not filter.
@@ -330,12 +330,12 @@ Partial Public Class Form1
                     restrictions(2) = Nothing
                     restrictions(3) = FG04A.fiw
                     dtTables = cnMain.GetSchema(FG04A.fiy, restrictions)
-                    fve.Items.Clear()
+                    TableList.Items.Clear()
                     For C61A0 = 0 To dtTables.Rows.Count - 1
                         ' Column 2 of each schema row is taken as the name, and only names
                         ' containing FG04A.B57AA are listed.
                         If dtTables.Rows(C61A0).Item(2).ToString().Contains(FG04A.B57AA) Then
-                            fve.Items.Add(dtTables.Rows(C61A0).Item(2).ToString())
+                            TableList.Items.Add(dtTables.Rows(C61A0).Item(2).ToString())
                         End If
                     Next
                     ' The register lists are emptied because they may have been showing the table
@@ -357,8 +357,8 @@ Partial Public Class Form1
 
     Private Sub IdList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fue.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            ' Right-click opens the fwm menu at the pointer, in the list's own coordinates.
-            fwm.Show(fue, o.Location())
+            ' Right-click opens RegisterMenu at the pointer, in the list's own coordinates.
+            RegisterMenu.Show(fue, o.Location())
         Else
 
         End If
@@ -415,7 +415,7 @@ Partial Public Class Form1
 
     Private Sub TotalList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwc.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwm.Show(fwc, o.Location())
+            RegisterMenu.Show(fwc, o.Location())
         End If
     End Sub
 
@@ -433,7 +433,7 @@ Partial Public Class Form1
 
     Private Sub DueList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwi.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwm.Show(fwi, o.Location())
+            RegisterMenu.Show(fwi, o.Location())
         End If
     End Sub
 
@@ -451,7 +451,7 @@ Partial Public Class Form1
 
     Private Sub DateList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwh.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwm.Show(fwh, o.Location())
+            RegisterMenu.Show(fwh, o.Location())
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class Form1
 
     Private Sub DescriptionList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwf.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwm.Show(fwf, o.Location())
+            RegisterMenu.Show(fwf, o.Location())
         End If
     End Sub
 
@@ -486,15 +486,15 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub TableList_MouseDoubleClick(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseDoubleClick
+    Private Sub TableList_MouseDoubleClick(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles TableList.MouseDoubleClick
         ' A double-click on the table list runs iz with the same arguments.
         OpenTable_Click(e, o)
     End Sub
 
-    Private Sub TableList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fve.MouseUp
+    Private Sub TableList_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles TableList.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            ' The table list uses the fwl menu, not the fwm menu used by the register lists.
-            fwl.Show(fve, o.Location())
+            ' The table list uses TableMenu, not the RegisterMenu used by the register lists.
+            TableMenu.Show(TableList, o.Location())
         Else
 
         End If
@@ -505,28 +505,28 @@ Partial Public Class Form1
         stocks.Show()
     End Sub
 
-    Private Sub RegisterGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwj.MouseUp
+    Private Sub RegisterGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles RegisterGroup.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwm.Show(fwj, o.Location())
+            RegisterMenu.Show(RegisterGroup, o.Location())
         End If
     End Sub
 
-    Private Sub TablesGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvf.MouseUp
+    Private Sub TablesGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles TablesGroup.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            fwl.Show(fvf, o.Location())
+            TableMenu.Show(TablesGroup, o.Location())
         End If
     End Sub
 
-    Private Sub StatusGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvj.MouseUp
+    Private Sub StatusGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles StatusGroup.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            ' fvj and fvh share the C3AAA menu.
-            C3AAA.Show(fvj, o.Location())
+            ' StatusGroup and EntryGroup share FormMenu.
+            FormMenu.Show(StatusGroup, o.Location())
         End If
     End Sub
 
-    Private Sub EntryGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fvh.MouseUp
+    Private Sub EntryGroup_MouseUp(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles EntryGroup.MouseUp
         If o.Button = Windows.Forms.MouseButtons.Right Then
-            C3AAA.Show(fvh, o.Location())
+            FormMenu.Show(EntryGroup, o.Location())
         End If
     End Sub
 

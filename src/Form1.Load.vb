@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Load runs in a fixed order. It checks the registration and sets the menus, then shows the
     ''' login, opens or creates the user's database, adds any missing tables and loads the data. The
-    ''' Finally block starts fwp on every exit path, including cancel and errors.
+    ''' Finally block starts SyncTimer on every exit path, including cancel and errors.
     ''' </summary>
     Private Sub Form1_Load(ByVal e As System.Object, ByVal o As System.EventArgs) Handles MyBase.Load
         Dim appCon As OleDb.OleDbConnection
@@ -227,7 +227,7 @@ LoginNow:
                             ElseIf dtTables.Rows(C61A0).Item(2).ToString = FG04A.bws Then
                                 HasStockSetting = True
                             ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwu) Then
-                                fve.Items.Add(dtTables.Rows(C61A0).Item(2).ToString)
+                                TableList.Items.Add(dtTables.Rows(C61A0).Item(2).ToString)
                             ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bww) Then
                                 My.Forms.Budget.ListBox1.Items.Add(dtTables.Rows(C61A0).Item(2).ToString)
                             ElseIf dtTables.Rows(C61A0).Item(2).ToString.Contains(FG04A.bwy) Then
@@ -324,8 +324,8 @@ cont1:
                     MsgBox(FG04A.bye)
                     C91A0 = True
 
-                    DefaultCurrency = fuh.Text
-                    ftq.Text = fuh.Text
+                    DefaultCurrency = CurrencyStatus.Text
+                    CurrencyLabel.Text = CurrencyStatus.Text
 
                     ResetCurrency()
                 Else
@@ -336,8 +336,8 @@ cont1:
                     ' Row 0 must exist. An empty table throws, the general catch handles it, and
                     ' the rest of loading is skipped.
                     DefaultCurrency = dsCurrency.Tables(FG04A.byk).Rows.Item(0).ItemArray(0).ToString
-                    fuh.Text = DefaultCurrency
-                    ftq.Text = DefaultCurrency
+                    CurrencyStatus.Text = DefaultCurrency
+                    CurrencyLabel.Text = DefaultCurrency
                     ResetCurrency()
                 End If
 
@@ -567,15 +567,15 @@ cont1:
 
                 End If
 
-                C30AA.Text = "$"
-                ftc.Text = "$"
-                ftd.Text = "$"
-                ftf.Text = "$"
-                fte.Text = FG04A.cco
-                C20AA.Text = FG04A.ccq
-                ftb.Text = FG04A.ccs
+                CADSymbol.Text = "$"
+                USDSymbol.Text = "$"
+                MXNSymbol.Text = "$"
+                AUDSymbol.Text = "$"
+                JPYSymbol.Text = FG04A.cco
+                GBPSymbol.Text = FG04A.ccq
+                EURSymbol.Text = FG04A.ccs
                 frv.BackColor = Color.White
-                fsn.Value = Date.Today
+                EntryDate.Value = Date.Today
 
                 ' This shows the bare user name, without the folder prefix held in gn.
                 C4AAA.Text = CStr(lgn11.GetUser())
@@ -593,11 +593,11 @@ cont1:
             C91A0 = True
             Exit Sub
         Finally
-            ' A 1 ms interval makes fwp fire as soon as the message loop runs.
-            fwp.Interval = 1
-            fwp.Enabled = True
-            fwp.Start()
-            fws.Text = Date.Today.ToShortDateString
+            ' A 1 ms interval makes SyncTimer fire as soon as the message loop runs.
+            SyncTimer.Interval = 1
+            SyncTimer.Enabled = True
+            SyncTimer.Start()
+            DateStatus.Text = Date.Today.ToShortDateString
         End Try
     End Sub
 

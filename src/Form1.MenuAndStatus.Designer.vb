@@ -9,7 +9,7 @@ Partial Class Form1
     Friend WithEvents fue As System.Windows.Forms.ListBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents lblStatus1 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents fuh As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents CurrencyStatus As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblStatus4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents fuj As System.Windows.Forms.ToolStripStatusLabel
@@ -31,21 +31,21 @@ Partial Class Form1
     Friend WithEvents fuz As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fva As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents C60AA As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvb As System.Windows.Forms.Button
-    Friend WithEvents fvc As System.Windows.Forms.Button
-    Friend WithEvents fvd As System.Windows.Forms.TextBox
-    Friend WithEvents fve As System.Windows.Forms.ListBox
-    Friend WithEvents fvf As System.Windows.Forms.GroupBox
+    Friend WithEvents CreateTableButton As System.Windows.Forms.Button
+    Friend WithEvents OpenTableButton As System.Windows.Forms.Button
+    Friend WithEvents NewTableName As System.Windows.Forms.TextBox
+    Friend WithEvents TableList As System.Windows.Forms.ListBox
+    Friend WithEvents TablesGroup As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents fvh As System.Windows.Forms.GroupBox
+    Friend WithEvents EntryGroup As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox4 As System.Windows.Forms.GroupBox
-    Friend WithEvents fvj As System.Windows.Forms.GroupBox
+    Friend WithEvents StatusGroup As System.Windows.Forms.GroupBox
     Friend WithEvents grpBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents fvl As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvm As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvn As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BD0AA As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvo As System.Windows.Forms.Timer
+    Friend WithEvents StatusTimer As System.Windows.Forms.Timer
     Friend WithEvents fvp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvq As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvr As System.Windows.Forms.OpenFileDialog

@@ -857,7 +857,7 @@ Partial Public Class Form1
 
     Private ReadOnly Property lbRateDate As ToolStripStatusLabel
         Get
-            Return fws
+            Return DateStatus
         End Get
     End Property
 

@@ -35,7 +35,7 @@ Partial Public Class Form1
 
     '######################################SYNC SELECTION INDEXES####################################
     '************************************************************************************************
-    Private Sub SyncTopIndexes(ByVal e As Object, ByVal o As System.EventArgs) Handles fwp.Tick
+    Private Sub SyncTopIndexes(ByVal e As Object, ByVal o As System.EventArgs) Handles SyncTimer.Tick
 
         hh = fue.TopIndex
         C71A0 = fwh.TopIndex
@@ -235,7 +235,7 @@ Partial Public Class Form1
     End Sub
     Private Sub ShowContextMenu(ByVal e As Object, ByVal o As System.Windows.Forms.MouseEventArgs) Handles fwt.MouseUp
         If o.Button = MouseButtons.Right Then
-            fwm.Show(fwt, o.Location)
+            RegisterMenu.Show(fwt, o.Location)
 
         End If
     End Sub

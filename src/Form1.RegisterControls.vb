@@ -6,17 +6,17 @@ Partial Public Class Form1
     Friend WithEvents fwh As System.Windows.Forms.ListBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents fwi As System.Windows.Forms.ListBox
-    Friend WithEvents fwj As System.Windows.Forms.GroupBox
-    Friend WithEvents fwk As System.Windows.Forms.TextBox
-    Friend WithEvents fwl As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RegisterGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents EURBalance As System.Windows.Forms.TextBox
+    Friend WithEvents TableMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents C5AAA As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fwm As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RegisterMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents fwn As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fwo As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fwp As System.Windows.Forms.Timer
+    Friend WithEvents SyncTimer As System.Windows.Forms.Timer
     Friend WithEvents fwq As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsslCount As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents fws As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DateStatus As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents B71AA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BAAAA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fwt As System.Windows.Forms.ListBox

@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Public PrintReport As Boolean
 
-    Private Sub SearchBySelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles fsb.Click
+    Private Sub SearchBySelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchSelectionButton.Click
         Me.frv.BackColor = Color.White
         Dim amountColumn As Integer
         Dim descriptionText As String = ""
@@ -24,7 +24,7 @@ Partial Public Class Form1
             ' returns here and leaves the status text unchanged.
             If CurrentTable = Nothing Then Return
 
-            Dim searchText As String = CStr(Me.C40AA.SelectedItem)
+            Dim searchText As String = CStr(Me.SearchSelectionList.SelectedItem)
             ' With nothing chosen there is nothing to search for, and the lists stay as they are.
             If searchText Is Nothing Then Return
 
@@ -87,15 +87,15 @@ Partial Public Class Form1
             ' Each conversion is the balance in fsp times a rate box, e.g. 200 * 0.5 = 100.
             ' CDbl throws on empty or non-numeric text, which reaches the Catch after the
             ' lists are already filled.
-            Me.fwk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
-            Me.ftl.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
+            Me.EURBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
+            Me.GBPBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
 
-            Me.fsh.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
-            Me.fsi.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
-            Me.fsj.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
+            Me.CADBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
+            Me.AUDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
+            Me.JPYBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
 
-            Me.fsk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
-            Me.fsx.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
+            Me.MXNBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
+            Me.USDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
 
             ' Set only when the lists and all conversions succeeded.
             Me.frv.Text = FG04A.dug
@@ -108,7 +108,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub SearchByText(ByVal sender As Object, ByVal e As System.EventArgs) Handles frw.Click
+    Private Sub SearchByText(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTextButton.Click
         Dim amountColumn As Integer = 9
         Dim descriptionText As String = ""
 
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
             If CurrentTable = Nothing Then Return
 
-            Dim searchText As String = Me.fsc.Text
+            Dim searchText As String = Me.SearchTextBox.Text
 
             Me.fwc.Items.Clear()
             Me.fue.Items.Clear()
@@ -166,15 +166,15 @@ Partial Public Class Form1
                 End If
             Next
 
-            Me.fwk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
-            Me.ftl.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
+            Me.EURBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
+            Me.GBPBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
 
-            Me.fsh.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
-            Me.fsi.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
-            Me.fsj.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
+            Me.CADBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
+            Me.AUDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
+            Me.JPYBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
 
-            Me.fsk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
-            Me.fsx.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
+            Me.MXNBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
+            Me.USDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
 
             Me.frv.Text = FG04A.dvi
 
@@ -186,9 +186,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs on every change of fsn. Unlike the other searches, success sets no status text.
+    ''' Runs on every change of EntryDate. Unlike the other searches, success sets no status text.
     ''' </summary>
-    Private Sub SearchByValue(ByVal sender As Object, ByVal e As System.EventArgs) Handles fsn.ValueChanged
+    Private Sub SearchByValue(ByVal sender As Object, ByVal e As System.EventArgs) Handles EntryDate.ValueChanged
 
         Me.frv.BackColor = Color.White
 
@@ -201,7 +201,7 @@ Partial Public Class Form1
             Dim currencySymbol As String
 
             Dim rowText As String = ""
-            Dim searchValue As String = Me.fsn.Value
+            Dim searchValue As String = Me.EntryDate.Value
 
             Me.fwc.Items.Clear()
             Me.fue.Items.Clear()
@@ -249,15 +249,15 @@ Partial Public Class Form1
                 End If
             Next
 
-            Me.fwk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
-            Me.ftl.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
+            Me.EURBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuj.Text)
+            Me.GBPBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.ful.Text)
 
-            Me.fsh.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
-            Me.fsi.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
-            Me.fsj.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
+            Me.CADBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fun.Text)
+            Me.AUDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fup.Text)
+            Me.JPYBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fur.Text)
 
-            Me.fsk.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
-            Me.fsx.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
+            Me.MXNBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fut.Text)
+            Me.USDBalance.Text = CDbl(Me.fsp.Text) * CDbl(Me.fuv.Text)
 
         Catch ex As Exception
             Me.frv.BackColor = Color.LightYellow
@@ -394,7 +394,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ConvertAmount(ByVal sender As Object, ByVal e As System.EventArgs) Handles ftn.SelectedIndexChanged
+    Private Sub ConvertAmount(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConvertCurrencyBox.SelectedIndexChanged
         Me.frv.BackColor = Color.White
 
         Try
@@ -404,7 +404,7 @@ Partial Public Class Form1
             ' Each case multiplies by the same rate box the searches use, e.g. 50 * 1.2 = 60,
             ' formatted with that currency's format string. A selection matching no case
             ' leaves ConvertedAmount unchanged.
-            Select Case Me.ftn.Text
+            Select Case Me.ConvertCurrencyBox.Text
                 Case FG04A.CC4AA
                     Me.ConvertedAmount.Text = (amount * CDbl(Me.fuj.Text)).ToString(FG04A.dyc)
                 Case FG04A.dye

@@ -87,7 +87,7 @@ Partial Public Class Form1
     Private Sub Form_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            C3AAA.Show(Me, e.Location)
+            FormMenu.Show(Me, e.Location)
         End If
 
     End Sub
@@ -166,22 +166,22 @@ Partial Public Class Form1
         budgetForm.Show()
     End Sub
 
-    Private Sub OpenTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvc.Click
+    Private Sub OpenTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenTableButton.Click
         Try
             ' Database work runs with UserFolder as the current directory.
             If Directory.GetCurrentDirectory() <> UserFolder Then
                 Directory.SetCurrentDirectory(UserFolder)
             End If
 
-            CurrentTable = fve.SelectedItem
+            CurrentTable = TableList.SelectedItem
             ' The selection is cleared once the name has been taken into CurrentTable.
-            fve.ClearSelected()
+            TableList.ClearSelected()
 
             CurrentAdapter = New OleDb.OleDbDataAdapter(FG04A.eag & CurrentTable & "", cnMain)
 
-            fsm.Text = CurrentTable
+            TableLabel.Text = CurrentTable
 
-            fvd.Clear()
+            NewTableName.Clear()
 
             FillRegister()
 
@@ -193,17 +193,17 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CreateTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvb.Click
+    Private Sub CreateTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CreateTableButton.Click
         Try
             If Directory.GetCurrentDirectory() <> UserFolder Then
                 Directory.SetCurrentDirectory(UserFolder)
             End If
             Dim tableName As String
-            If fvd.Text <> "" Or fvd.Text <> Nothing Then
+            If NewTableName.Text <> "" Or NewTableName.Text <> Nothing Then
                 ' The new table's name is the typed text plus the FG04A.eak suffix. That full name
                 ' is what the list and CurrentTable hold.
-                tableName = fvd.Text & FG04A.eak
-                fvd.Clear()
+                tableName = NewTableName.Text & FG04A.eak
+                NewTableName.Clear()
                 ' The OleDb connection stays closed while a separate ADODB connection builds the
                 ' table, and is reopened further down (or as soon as the table append fails).
                 cnMain.Close() 'Database Connections
@@ -250,12 +250,12 @@ Partial Public Class Form1
 
                 ' The new table becomes the current one, just as if it had been opened from the
                 ' list.
-                fve.Items.Add(tableName)
-                fve.ClearSelected()
+                TableList.Items.Add(tableName)
+                TableList.ClearSelected()
                 CurrentTable = tableName
                 cnMain.Open() 'Needs to be open when Data Adapters are formed or Table needs to 'Exist'
                 CurrentAdapter = New OleDb.OleDbDataAdapter(FG04A.ebk & CurrentTable & "", cnMain) 'New Command
-                fsm.Text = CurrentTable
+                TableLabel.Text = CurrentTable
                 'Misc
                 k = Nothing
                 tbl = Nothing
@@ -282,8 +282,8 @@ Partial Public Class Form1
             frv.ForeColor = Color.Red
         End If
         ' Restarting the timer gives each new message a full interval before it is cleared.
-        fvo.Enabled = True
-        fvo.Start()
+        StatusTimer.Enabled = True
+        StatusTimer.Start()
     End Sub
 
     ''' <summary>
@@ -291,10 +291,10 @@ Partial Public Class Form1
     ''' white background and does not turn the text red. That clear also restarts the timer once
     ''' more.
     ''' </summary>
-    Private Sub StatusTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fvo.Tick
+    Private Sub StatusTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusTimer.Tick
         frv.ForeColor = Color.Black
-        fvo.Stop()
-        fvo.Enabled = False
+        StatusTimer.Stop()
+        StatusTimer.Enabled = False
         frv.BackColor = Color.White
         frv.Text = ""
     End Sub

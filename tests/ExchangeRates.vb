@@ -43,7 +43,7 @@ Public Class ExchangeRates
         ' Form6 shows the default currency's row: one yen in EUR, GBP, CAD, AUD, JPY, MXN, USD
         Dim shown = {Main.fuj, Main.ful, Main.fun, Main.fup, Main.fur, Main.fut, Main.fuv}.Select(Function(l) l.Text)
         Assert.Equal({"0.0063", "0.0053", "0.0091", "0.01", "1", "0.125", "0.0069"}, shown)
-        Assert.Equal(today, Main.fws.Text)
+        Assert.Equal(today, Main.DateStatus.Text)
     End Sub
 
     <Fact>

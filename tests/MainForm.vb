@@ -101,7 +101,7 @@ Public Class MainFormTests
     Public Sub CtrlVAndCtrlXInATextBoxAreItsOwnPasteAndCutKeys()
         FromScratch(Sub()
                         ' A key as the focused box hands it on, up to the form and the menus' shortcuts.
-                        Dim box = Main.fvd
+                        Dim box = Main.NewTableName
                         Dim processCmdKey = GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         Dim taken = Function(key As Keys)
                                         Dim result As Boolean

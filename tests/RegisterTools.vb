@@ -212,7 +212,7 @@ Public Class RegisterTools
         Main.frt.Value = 5
         Main.fuj.Text = ""
         ' a click on the Add button (the main form is not shown here, so PerformClick would not click)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.B0AAA, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.AddEntryButton, {EventArgs.Empty})
         Assert.StartsWith("System.InvalidCastException", Main.frv.Text)
         Assert.Equal("Euro", Main.DefaultCurrency)
         Assert.False(CBool(Main.GetType().GetField("KeepCurrency", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)))
