@@ -4,45 +4,12 @@ Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Pattern applied to every bill's stored text; the handlers depend on its named groups.
-    ''' </summary>
-    Private ReadOnly Property agf As String
-        Get
-            Return pattern
-        End Get
-    End Property
-    ''' <summary>
-    ''' Names both the DataSet table read from and the database table updated, so the two must refer
-    ''' to the same table.
-    ''' </summary>
-    Private ReadOnly Property agj As String
-        Get
-            Return fname
-        End Get
-    End Property
-    ''' <summary>
-    ''' Cleared and refilled through CF1A0 before each update in every handler.
-    ''' </summary>
-    Private ReadOnly Property agk As System.Data.DataSet
-        Get
-            Return spr
-        End Get
-    End Property
-    Private ReadOnly Property CF1A0 As System.Data.OleDb.OleDbDataAdapter
-        Get
-            Return odaddapter
-        End Get
-    End Property
-    ' CAAA0 saves the sheet, as Calculate does.
-    Private ReadOnly CAAA0 As EventHandler = AddressOf btnCalculate_Click
-
-    ''' <summary>
     ''' Switches Bill10 between paid and unpaid by rewriting its stored text with or without the
     ''' cleared marker, driven by the button caption.
     ''' </summary>
     Private Sub Billtenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billtenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             ' Any caption other than "UnPaid" counts as paid and is switched back to "UnPaid".
@@ -51,26 +18,26 @@ Partial Public Class BudgetWeekly
                 ' uses the bill number plus 4, so Bill16 is column 20. If index and column
                 ' disagree, the WHERE finds no row and nothing is saved. An empty table makes
                 ' Rows(0) throw, which is caught below.
-                g2 = agk.Tables(agj).Rows(0).Item(14).ToString
-                ' agf must define the groups value, one, two and three, and a group it lacks
+                g2 = spr.Tables(fname).Rows(0).Item(14).ToString
+                ' pattern must define the groups value, one, two and three, and a group it lacks
                 ' yields an empty string. With no match the loop is skipped and nothing is
                 ' written, though the caption still switches after the loop.
-                For Each m As Match In Regex.Matches(g2, agf)
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
-                    ' Only the four groups are kept, joined by single spaces, so text that agf
+                    ' Only the four groups are kept, joined by single spaces, so text that pattern
                     ' does not capture is dropped. E.g. one "Rent", value "500", two "a", three
                     ' "b" gives "Rent_?!Cleared $500 a b".
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
                     ' The set is emptied first so Fill does not add rows on top of the old ones;
                     ' g2 was read before this and keeps the earlier text.
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    ' A table name cannot be a parameter, so agj is joined into the SQL text. The
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    ' A table name cannot be a parameter, so fname is joined into the SQL text. The
                     ' WHERE clause changes every row whose Bill10 equals g2, not only row 0.
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.cnMain)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill10=? where Bill10=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     ' OLE DB binds ? placeholders by position and ignores these names, so the new
                     ' value must be added before the old one.
@@ -81,8 +48,8 @@ Partial Public Class BudgetWeekly
                 Next
                 Billtenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(14).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(14).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
@@ -94,16 +61,16 @@ Partial Public Class BudgetWeekly
                     ' Either way the error text is shown.
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill10=? where Bill10=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill10=? where Bill10=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billtenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             ' ex.ToString includes the exception type and stack trace, and it replaces whatever
             ' the box held.
@@ -116,44 +83,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billelevenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billelevenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billelevenbtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(15).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(15).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill11=? where Bill11=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billelevenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(15).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(15).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill11=? where Bill11=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill11=? where Bill11=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billelevenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try
@@ -164,44 +131,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billtwelvebtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billtwelvebtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billtwelvebtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(16).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(16).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill12=? where Bill12=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billtwelvebtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(16).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(16).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill12=? where Bill12=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill12=? where Bill12=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billtwelvebtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try
@@ -212,44 +179,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billthirteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billthirteenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billthirteenbtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(17).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(17).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill13=? where Bill13=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billthirteenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(17).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(17).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill13=? where Bill13=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill13=? where Bill13=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billthirteenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try
@@ -260,44 +227,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billfourteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billfourteenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billfourteenbtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(18).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(18).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill14=? where Bill14=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billfourteenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(18).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(18).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill14=? where Bill14=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill14=? where Bill14=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billfourteenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try
@@ -308,44 +275,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billfifteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billfifteenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billfifteenbtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(19).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(19).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill15=? where Bill15=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billfifteenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(19).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(19).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill15=? where Bill15=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill15=? where Bill15=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billfifteenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try
@@ -356,44 +323,44 @@ Partial Public Class BudgetWeekly
     ''' </summary>
     Private Sub Billsixteenbtn_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles Billsixteenbtn.Click
         Try
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
             Dim g2 As String = ""
             Dim g5 As String = ""
             If Billsixteenbtn.Text = "UnPaid" Then
-                g2 = agk.Tables(agj).Rows(0).Item(20).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(20).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value + "_?!Cleared $" + pre.Value + " " + pre2.Value + " " + pre3.Value
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill16=? where Bill16=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billsixteenbtn.Text = "Paid"
             Else
-                g2 = agk.Tables(agj).Rows(0).Item(20).ToString
-                For Each m As Match In Regex.Matches(g2, agf)
+                g2 = spr.Tables(fname).Rows(0).Item(20).ToString
+                For Each m As Match In Regex.Matches(g2, pattern)
                     Dim pre As Group = m.Groups("value")
                     Dim pre1 As Group = m.Groups("one")
                     Dim pre2 As Group = m.Groups("two")
                     Dim pre3 As Group = m.Groups("three")
                     g5 = pre1.Value.ToString.Remove(pre1.Value.ToString.LastIndexOf("_"), 10) + " $" + pre.Value + " " + pre2.Value + " " + pre3.Value
 
-                    agk.Clear()
-                    CF1A0.Fill(agk, agj)
-                    Dim abn As New OleDbCommand("Update [" + agj + "] Set Bill16=? where Bill16=?", Form1.cnMain)
+                    spr.Clear()
+                    odaddapter.Fill(spr, fname)
+                    Dim abn As New OleDbCommand("Update [" + fname + "] Set Bill16=? where Bill16=?", Form1.cnMain)
                     abn.Parameters.AddWithValue("@newvalue", g5)
                     abn.Parameters.AddWithValue("@oldvalue", g2)
                     abn.ExecuteNonQuery()
                 Next
                 Billsixteenbtn.Text = "UnPaid"
             End If
-            CAAA0(e, o)
+            btnCalculate_Click(e, o)
         Catch ex As Exception
             txtMessages.Text = "Error Detected" + ex.ToString
         End Try

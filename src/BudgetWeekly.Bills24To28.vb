@@ -4,17 +4,13 @@ Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Used as the regex pattern for the bill text; the handlers read its groups named value, one,
-    ''' two and three, and a name the pattern lacks gives an empty value.
+    ''' Names both the DataSet table read from and the database table updated, so the two must refer
+    ''' to the same table.
     ''' </summary>
-    Private ReadOnly Property dof As String
-        Get
-            Return pattern
-        End Get
-    End Property
     Dim fname As String
     ''' <summary>
     ''' Holds the open budget in a table named by fname; the handlers always read row 0.
+    ''' Cleared and refilled through odaddapter before each update in every handler.
     ''' </summary>
     Dim spr As New DataSet
     Dim odaddapter As OleDbDataAdapter
@@ -45,7 +41,7 @@ Partial Public Class BudgetWeekly
                 findthis = spr.Tables(fname).Rows(0).Item(28).ToString
                 ' If nothing matches, or the column is DBNull (read as ""), the loop never runs
                 ' and only the button text changes.
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -70,7 +66,7 @@ Partial Public Class BudgetWeekly
                 Billtwentyfourbtn.Text = "Paid"
             Else
                 findthis = spr.Tables(fname).Rows(0).Item(28).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -110,7 +106,7 @@ Partial Public Class BudgetWeekly
             If Billtwentyfivebtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
                 findthis = spr.Tables(fname).Rows(0).Item(29).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -128,7 +124,7 @@ Partial Public Class BudgetWeekly
                 Billtwentyfivebtn.Text = "Paid"
             Else
                 findthis = spr.Tables(fname).Rows(0).Item(29).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -162,7 +158,7 @@ Partial Public Class BudgetWeekly
             If Billtwentysixbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
                 findthis = spr.Tables(fname).Rows(0).Item(30).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -180,7 +176,7 @@ Partial Public Class BudgetWeekly
                 Billtwentysixbtn.Text = "Paid"
             Else
                 findthis = spr.Tables(fname).Rows(0).Item(30).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -214,7 +210,7 @@ Partial Public Class BudgetWeekly
             If Billtwentysevenbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
                 findthis = spr.Tables(fname).Rows(0).Item(31).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -232,7 +228,7 @@ Partial Public Class BudgetWeekly
                 Billtwentysevenbtn.Text = "Paid"
             Else
                 findthis = spr.Tables(fname).Rows(0).Item(31).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -266,7 +262,7 @@ Partial Public Class BudgetWeekly
             If Billtwentyeightbtn.Text = "UnPaid" Then
                 'Need to Mark the payment as paid.
                 findthis = spr.Tables(fname).Rows(0).Item(32).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")
@@ -284,7 +280,7 @@ Partial Public Class BudgetWeekly
                 Billtwentyeightbtn.Text = "Paid"
             Else
                 findthis = spr.Tables(fname).Rows(0).Item(32).ToString
-                regexResults = Regex.Matches(findthis, dof)
+                regexResults = Regex.Matches(findthis, pattern)
                 For Each m In regexResults
                     Dim x As Text.RegularExpressions.Group = m.Groups("value")
                     Dim amt As Text.RegularExpressions.Group = m.Groups("one")

@@ -3,9 +3,6 @@ Imports System.Data.OleDb
 Partial Public Class BudgetWeekly
     Inherits System.Windows.Forms.Form
 
-    ' Opens the budget chosen in ListBox1, as the Open button does.
-    Private ReadOnly ags As EventHandler = AddressOf Button1_Click
-
     ''' <summary>
     ''' Returns the whole sheet to its blank state: four incomes at zero, totals empty, all
     ''' twenty-eight bills unpaid and dated today, and every bill's name, amount and note emptied.
@@ -237,7 +234,8 @@ Partial Public Class BudgetWeekly
 
     Private Sub ListBox1_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ListBox1.MouseDoubleClick
 
-        ags(sender, e)
+        ' Opens the budget chosen in ListBox1, as the Open button does.
+        Button1_Click(sender, e)
 
     End Sub
 

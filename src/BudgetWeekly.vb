@@ -193,6 +193,8 @@ Partial Public Class BudgetWeekly
     ''' Example: "Rent $ 1200 Landlord monthly fee" gives one "Rent", value "1200", two "Landlord",
     ''' three "monthly fee". The text needs a whitespace before the "$" and at least two more
     ''' whitespace characters after the amount, or it does not match.
+    ''' Used as the regex pattern for the bill text; the handlers read its groups named value, one,
+    ''' two and three, and a name the pattern lacks gives an empty value.
     ''' </summary>
     Dim pattern As String = "(?<one>.*?)\s\$\s?(?<value>[+-]?\d+(\.\d+)?)\s(?<two>.*?)\s(?<three>.*)"
     ''' <summary>
