@@ -41,7 +41,7 @@ Partial Class Form1
     Friend WithEvents fsw As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents USDBalance As System.Windows.Forms.TextBox
     Friend WithEvents fsy As System.Windows.Forms.Label
-    Friend WithEvents fsz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents C6AAA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fta As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EURSymbol As System.Windows.Forms.Label

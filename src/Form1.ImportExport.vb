@@ -23,7 +23,7 @@ Partial Public Class Form1
     ''' Nothing is reset after a post, so each field keeps its value until a later line matches its
     ''' pattern again.
     ''' </summary>
-    Private Sub ImportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles fvt.Click
+    Private Sub ImportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles ImportQifMenuItem.Click
 
         Try
             Dim result As Integer
@@ -105,7 +105,7 @@ Partial Public Class Form1
     ''' Writes the register as four lines per row: "D" with column 1, "T" with the amount column,
     ''' "P" with column 2, and a "^" line that ends the row.
     ''' </summary>
-    Private Sub ExportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles fvv.Click
+    Private Sub ExportQif(ByVal e As Object, ByVal o As System.EventArgs) Handles ExportQifMenuItem.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
@@ -183,7 +183,7 @@ Partial Public Class Form1
     ''' Same steps as the export above, but each row is written as one comma-joined line: column 1,
     ''' column 2, then the amount column chosen by DefaultCurrency, each field as CsvField writes it.
     ''' </summary>
-    Private Sub ExportCsv(ByVal e As Object, ByVal o As System.EventArgs) Handles fvw.Click
+    Private Sub ExportCsv(ByVal e As Object, ByVal o As System.EventArgs) Handles ExportCsvMenuItem.Click
         Dim fileName As String = ""
         Dim column As Integer = 9
         Try
@@ -241,7 +241,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Reads the whole file at once, and each match of transactionPattern is one transaction.
     ''' </summary>
-    Private Sub ImportOfx(ByVal e As Object, ByVal o As System.EventArgs) Handles fvx.Click
+    Private Sub ImportOfx(ByVal e As Object, ByVal o As System.EventArgs) Handles ImportOfxMenuItem.Click
         Try
             If ((CurrentTable <> "") Or (CurrentTable <> Nothing)) Then
                 Dim fileName, fileText, memo As String : fileName = "" : fileText = "" : memo = "" : Dim dayText, monthText, yearText As String : dayText = "" : monthText = "" : yearText = "" : Dim result As Integer
@@ -298,12 +298,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ShowDebtReduce_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles fvz.Click
+    Private Sub ShowDebtReduce_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles DebtReduceMenuItem.Click
         Dim dec As New WindowsApplication1.DebtReduce
         dec.Show()
     End Sub
 
-    Private Sub ShowSaveIt_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles BC0AA.Click
+    Private Sub ShowSaveIt_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles SaveItMenuItem.Click
         Dim sit As New WindowsApplication1.SaveIt
         sit.Show()
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class Form1
     ''' Asks first, and only a Yes goes on. The command built from FG04A.fiu and the selected table
     ''' name is run, then the table list is rebuilt from the connection's schema.
     ''' </summary>
-    Private Sub DeleteTable_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles fwa.Click, fwb.Click, C5AAA.Click
+    Private Sub DeleteTable_Click(ByVal e As Object, ByVal o As System.EventArgs) Handles DeleteTableMenuItem.Click, DeleteTableFormMenuItem.Click, DeleteTableListMenuItem.Click
         Dim answer As Long = MsgBox(FG04A.fiq, MsgBoxStyle.YesNo, FG04A.fis)
         ' MsgBox returns the button's numeric value, so the compare is made against the Yes value
         ' as an integer.

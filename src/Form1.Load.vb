@@ -661,7 +661,7 @@ cont1:
     Private Sub Exit_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fth.Click, B8AAA.Click
         Me.Close()
     End Sub
-    Private Sub ShowAbout_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles fsz.Click, fud.Click
+    Private Sub ShowAbout_Click(ByVal e As System.Object, ByVal o As System.EventArgs) Handles AboutMenuItem.Click, AboutFormMenuItem.Click
         Dim about_box As Object = New WindowsApplication1.AboutBox1()
         ' The method named by FG04A.ccy is resolved at run time, so a missing member fails only
         ' when clicked.

@@ -3,7 +3,7 @@ Partial Class Form1
 
     Friend WithEvents sepMenu1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents fuc As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fud As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutFormMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblCaption1 As System.Windows.Forms.Label
     Friend WithEvents C4AAA As System.Windows.Forms.Label
     Friend WithEvents fue As System.Windows.Forms.ListBox
@@ -50,16 +50,16 @@ Partial Class Form1
     Friend WithEvents fvq As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvr As System.Windows.Forms.OpenFileDialog
     Friend WithEvents mnuItem13 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportQifMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fvu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvv As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvw As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvx As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportQifMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportCsvMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportOfxMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuItem19 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fvz As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BC0AA As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fwa As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents fwb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebtReduceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveItMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteTableMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteTableFormMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fwc As System.Windows.Forms.ListBox
     Friend WithEvents lblCaption3 As System.Windows.Forms.Label
     Friend WithEvents lblCaption4 As System.Windows.Forms.Label

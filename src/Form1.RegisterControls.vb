@@ -9,7 +9,7 @@ Partial Public Class Form1
     Friend WithEvents RegisterGroup As System.Windows.Forms.GroupBox
     Friend WithEvents EURBalance As System.Windows.Forms.TextBox
     Friend WithEvents TableMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents C5AAA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteTableListMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RegisterMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents fwn As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents fwo As System.Windows.Forms.ToolStripMenuItem

@@ -232,7 +232,7 @@ Public Class RegisterTools
         CreateRegister("home_chkbk", "Rent, May", -350, "Payday", 1000)
         OpenRegister("home_chkbk", "Euro") ' the export's currency names are hidden: column 9, seven times each amount
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
-        WithDialogs(AddressOf Main.fvw.PerformClick, Sub(d) If d.GetType().Name = "DialogForm" Then ChooseFile(d, file) Else d.Close())
+        WithDialogs(AddressOf Main.ExportCsvMenuItem.PerformClick, Sub(d) If d.GetType().Name = "DialogForm" Then ChooseFile(d, file) Else d.Close())
         ' its first line is a hidden header
         Assert.Equal({"", "3/1/2009,""Rent, May"",-2450", "3/1/2009,Payday,7000"}, IO.File.ReadAllLines(file))
     End Sub
