@@ -972,8 +972,7 @@ Partial Public Class Form1
             ' type. It covers the case where the service cannot be reached.
             MainForm.BackColor = System.Drawing.Color.LightYellow
             Dim ask As Long = MsgBox("Would you like to enter Foreign currency rate manually?", MsgBoxStyle.YesNo, "Internet not available")
-            ' MsgBox returns 6 for Yes and 7 for No.
-            If ask = 6 Then
+            If ask = MsgBoxResult.Yes Then
                 ' yes
                 Dim frm As New EnterManual
                 ' ShowDialog blocks until the manual entry form is closed. Only then are the
@@ -981,7 +980,7 @@ Partial Public Class Form1
                 frm.ShowDialog()
                 DBGTables()
 
-            ElseIf ask = 7 Then
+            ElseIf ask = MsgBoxResult.No Then
                 ' no
                 MsgBox("OK. You can use the last exchange rate, if exists, or do it manually.", MsgBoxStyle.OkOnly)
                 ' The combo box is filled from whatever rates are already stored.
@@ -993,13 +992,13 @@ Partial Public Class Form1
         Catch exc As Exception
 
             Dim ask As Long = MsgBox("Would you like to enter Foreign currency rate manually?", MsgBoxStyle.YesNo, "General Exception")
-            If ask = 6 Then
+            If ask = MsgBoxResult.Yes Then
                 ' yes
                 Dim frm As New EnterManual
                 frm.ShowDialog()
                 DBGTables()
 
-            ElseIf ask = 7 Then
+            ElseIf ask = MsgBoxResult.No Then
                 ' no
                 MsgBox("OK. You can use the last exchange rate, if exists, or do it manually.", MsgBoxStyle.OkOnly)
                 ' Only the general-failure path sets ratesFlag. The network-failure path leaves it

@@ -289,8 +289,7 @@ Partial Public Class Form1
             Dim style As MsgBoxStyle = MsgBoxStyle.YesNo
             Dim response As Long = MsgBox(message, style, title)
 
-            ' 6 is MsgBoxResult.Yes.
-            If response = 6 Then
+            If response = MsgBoxResult.Yes Then
 
                 ' Read before the lists are cleared, because Clear drops the selection. With
                 ' no selection, no row id matches.
